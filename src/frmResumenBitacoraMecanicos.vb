@@ -1,0 +1,287 @@
+Public Class frmResumenBitacoraMecanicos
+
+    ''' <summary>
+    ''' Columns are addressed by index, so reordering them in the designer shifts these alignments.
+    ''' Column 12 keeps the designer alignment, and this font replaces the designer's bold Calibri.
+    ''' </summary>
+    Private Sub FormateaGrid()
+        Grid.Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomLeft
+        Grid.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomLeft
+        Grid.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(7).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(8).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(10).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.Columns(11).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
+    End Sub
+    Private Function EstableceSql() As String
+        Dim Sql As String = ""
+        Sql = Sql & " SELECT  P.Puesto , E.NOMBRE  as  Empleado ,"
+        ' DATEDIFF(HH) counts hour boundaries crossed, not elapsed time: 08:50 to 09:10 gives 1
+        ' and 08:10 to 08:50 gives 0.
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        ' Week of month is the week number of the date minus the week number of the 1st of that
+        ' month, plus 1. If the 1st falls in week 35 and the date in week 37, the date is in week
+        ' 3.
+        Sql = Sql _
+        & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ") AND " _
+        & "( DATENAME(WEEKDAY ,B.Fecha )='LUNES' OR DATENAME(WEEKDAY ,B.Fecha )='MONDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
+        & "  GROUP BY B.FECHA) AS LUNES,"
+
+        ' Each weekday is matched by its Spanish or English name, so the day columns fill under
+        ' either server language.
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql _
+        & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
+        & "( DATENAME(WEEKDAY ,B.Fecha )='MARTES' OR DATENAME(WEEKDAY ,B.Fecha )='TUESDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
+        & " GROUP BY B.FECHA) AS MARTES,"
+
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql _
+        & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
+        & "( DATENAME(WEEKDAY ,B.Fecha )='MIERCOLES' OR DATENAME(WEEKDAY ,B.Fecha )='WEDNESDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
+        & " GROUP BY B.FECHA) AS MIERCOLES,"
+
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql _
+        & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
+        & "( DATENAME(WEEKDAY ,B.Fecha )='JUEVES' OR DATENAME(WEEKDAY ,B.Fecha )='THURSDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
+        & " GROUP BY B.FECHA) AS JUEVES,"
+
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql _
+        & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
+        & "( DATENAME(WEEKDAY ,B.Fecha )='VIERNES' OR DATENAME(WEEKDAY ,B.Fecha )='FRIDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
+        & " GROUP BY B.FECHA) AS VIERNES,"
+
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql _
+        & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
+        & "( DATENAME(WEEKDAY ,B.Fecha )='SABADO' OR DATENAME(WEEKDAY ,B.Fecha )='SATURDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
+        & " GROUP BY B.FECHA) AS SABADO,"
+
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql _
+        & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
+        & "( DATENAME(WEEKDAY ,B.Fecha )='DOMINGO' OR DATENAME(WEEKDAY ,B.Fecha )='SUNDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
+        & " GROUP BY B.FECHA) AS DOMINGO,"
+
+
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql _
+        & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = 3)  AND " _
+        & " year(b.fecha)=2014 and month(b.Fecha) =9" _
+        & " ) AS HORASLABORADAS,"
+
+        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " INNER JOIN RecepcionMaquinaria R ON B.Servicio =R.Movimiento "
+        Sql = Sql & " INNER JOIN facturas F ON F.MovimientoTaller=R.MOVIMIENTO"
+        ' Billed hours count only MO or MOP lines commissioned to the same employee, on invoices
+        ' with status NORMAL tied to that workshop reception.
+        Sql = Sql & " INNER JOIN facturasdet FD ON FD.MOVIMIENTO=F.movimiento AND FD.Id_Empleado_Comision =B.ID_EMPLEADO   AND FD.ARTICULO IN ('MO','MOP')"
+        Sql = Sql & " WHERE F.estatus ='NORMAL'"
+        Sql = Sql _
+        & " AND B.Id_Empleado=E.ID_EMPLEADO AND " _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " _
+        & " " & Val(CboSemana.Text) & ")  AND " _
+        & " year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
+        & ") AS HORASFACTURADAS"
+
+
+        Sql = Sql & " FROM  Nom_Empleados E "
+        ' Only employees whose department description starts with TALLER are listed. The inner
+        ' joins drop anyone with no matching department or position.
+        Sql = Sql & " INNER JOIN Nom_Departamentos D ON E.CVE_DEPTO =D.cve_depto and  d.Descripcion  like 'TALLER%'"
+        Sql = Sql & " INNER JOIN Nom_Puestos P ON E.Id_Puesto  =P.Id_Puesto "
+        Sql = Sql & " ORDER BY E.Nombre "
+        Return Sql
+    End Function
+    Private Sub RellenaGrid()
+        Dim Renglon As Integer
+        On Error GoTo Err_Renamed
+        Dim Sql As String
+        Sql = EstableceSql()
+
+
+        Dim Cmd As New SqlClient.SqlCommand
+        Dim Data As SqlClient.SqlDataReader
+        Cmd = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
+        Data = Cmd.ExecuteReader
+        ' The grid is cleared only after ExecuteReader succeeds. A failing query jumps to the
+        ' handler and leaves the previous rows on screen.
+        Grid.Rows.Clear()
+        Cursor = Cursors.WaitCursor
+        Dim tmpKm As Integer = 0
+        Dim tmpHoras As Integer = 0
+        Dim tmpEfiencia As Integer = 0
+        If Data.HasRows = True Then
+            Do While Data.Read
+                ' The values must follow the designer column order: Puesto, Nombre, Monday to
+                ' Sunday, then the four hour and efficiency columns. A day with no log comes back
+                ' as DBNull and is shown as 0.
+                Grid.Rows.Add( _
+                    Data("Puesto"), Trim(Data("Empleado")), IIf(IsDBNull(Data("Lunes")), 0, Data("Lunes")), IIf(IsDBNull(Data("Martes")), 0, Data("Martes")), IIf(IsDBNull(Data("Miercoles")), 0, Data("Miercoles")), IIf(IsDBNull(Data("Jueves")), 0, Data("Jueves")), IIf(IsDBNull(Data("Viernes")), 0, Data("Viernes")), IIf(IsDBNull(Data("Sabado")), 0, Data("Sabado")), IIf(IsDBNull(Data("Domingo")), 0, Data("Domingo")), Trim(tmpKm), Trim(tmpHoras), Trim(tmpEfiencia), 0)
+                Renglon = Renglon + 1
+
+            Loop
+        End If
+
+        Cursor = Cursors.Default
+        Me.Text = "Resumen de Actividades de Bitacora (" & Renglon & " Dias Consultados ) "
+        Data.Close()
+        Data = Nothing
+        Cmd = Nothing
+        Exit Sub
+Err_Renamed:
+        Cmd = Nothing
+        Data = Nothing
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid ) ")
+    End Sub
+
+    Private Sub frmProduccionLeche_Load(sender As Object, e As EventArgs) Handles Me.Load
+        FormateaGrid()
+
+        ' The current year is added first, so selecting index 0 later picks it.
+        CboEjercicio.Items.Add(Year(Today))
+        CboEjercicio.Items.Add(Year(Today) - 1)
+        CboEjercicio.Items.Add(Year(Today) - 2)
+
+        Dim Result As New DataTable("Temp")
+        Result.Columns.Add("Id", GetType(System.Int32))
+        Result.Columns.Add("Clasificaicon", GetType(System.String))
+
+        With Result
+            .Rows.Add(1, "Enero")
+            .Rows.Add(2, "Febrero")
+            .Rows.Add(3, "Marzo")
+            .Rows.Add(4, "Abril")
+            .Rows.Add(5, "Mayo")
+            .Rows.Add(6, "Junio")
+            .Rows.Add(7, "Julio")
+            .Rows.Add(8, "Agosto")
+            .Rows.Add(9, "Septiembre")
+            .Rows.Add(10, "Octubre")
+            .Rows.Add(11, "Noviembre")
+            .Rows.Add(12, "Diciembre")
+        End With
+        CboMes.DataSource = Result
+        ' Caption defaults to the column name, so renaming a column also changes the display and
+        ' value members.
+        CboMes.DisplayMember = Result.Columns(1).Caption.ToString
+        ' With Id as the value member, SelectedValue gives the month number 1 to 12 that the query
+        ' reads.
+        CboMes.ValueMember = Result.Columns(0).Caption.ToString.Trim
+        CboMes.SelectedValue = Today.Month
+        CboEjercicio.SelectedIndex = 0
+        ' The string is day first, so DateValue reads it as the 1st of the month only under a
+        ' culture that parses day/month/year.
+        Dim sFechaTmp As String = "01/" & Today.Month & "/" & Today.Year
+        ' This uses the same week-of-month shape as the query, with Monday as the first day.
+        ' CboSemana only lists 1 to 5, so a sixth week finds no item to select.
+        CboSemana.Text = DatePart("ww", Today.Date, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1) - DatePart("ww", DateValue(sFechaTmp), FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1) + 1
+    End Sub
+
+    Private Sub GridProduccion_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+        RellenaGrid()
+    End Sub
+
+    Private Sub cmdRefrescar_Click(sender As Object, e As EventArgs) Handles cmdRefrescar.Click
+        RellenaGrid()
+    End Sub
+
+    Private Sub cmdSalir_Click(sender As Object, e As EventArgs) Handles cmdSalir.Click
+        Me.Close()
+    End Sub
+
+    Private Sub BtnReporte_Click(sender As Object, e As EventArgs) Handles BtnReporte.Click
+        If MsgBox("Deseas Generar el Reporte de Produccion de Leche ? ", vbQuestion + vbYesNo, "Generar Reporte Produccion") = vbNo Then Exit Sub
+        ' The viewer opens only when GeneraReporteProduccion reports success.
+        If GeneraReporteProduccion() = True Then
+            Dim Forma As New FrmReporte
+            NombreReporteCrystal = "rptProdLeche.rpt"
+            Forma.Text = "Reporte de Produccion Mensual : " & Trim(CboEjercicio.Text) & " - " & Trim(CboMes.Text)
+            Forma.WindowState = FormWindowState.Maximized
+            Forma.Show()
+        End If
+    End Sub
+    ''' <summary>
+    ''' Returns True only when the query produced rows. Any error shows a message and returns False,
+    ''' so no viewer opens.
+    ''' </summary>
+    Private Function GeneraReporteProduccion() As Boolean
+        On Error GoTo Err_Renamed
+        Dim Sql As String
+        Sql = EstableceSql()
+        GeneraReporteProduccion = False
+        Dim Cmd As New SqlClient.SqlCommand
+        Dim Data As SqlClient.SqlDataReader
+        Cmd = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
+        Data = Cmd.ExecuteReader
+        Cursor = Cursors.WaitCursor
+        If Data.HasRows = True Then
+            Do While Data.Read
+                Sql = ""
+                Sql = Sql & " Insert Into   "
+                Sql = Sql & " RptProdLeche( "
+                Sql = Sql & " Fecha,        "
+                Sql = Sql & " ProdA,        "
+                Sql = Sql & " VacasA,       "
+                Sql = Sql & " ProdB,        "
+                Sql = Sql & " VacasB,       "
+                Sql = Sql & " ProdC,        "
+                Sql = Sql & " VacasC,       "
+                Sql = Sql & " ProdD,        "
+                Sql = Sql & " VacasD,       "
+                Sql = Sql & " TotVacas,     "
+                Sql = Sql & " TotLitros)    "
+                Sql = Sql & " Values  (     "
+
+                Sql = Sql & "'" & Format(Data("Fecha"), "yyyy/MM/dd") & "',"
+                Sql = Sql & "'" & Trim(Data("ProdA")) & "',       "
+                Sql = Sql & "'" & Trim(Data("VacasA")) & "',      "
+                Sql = Sql & "'" & Trim(Data("ProdB")) & "',       "
+                Sql = Sql & "'" & Trim(Data("VacasB")) & "',      "
+                Sql = Sql & "'" & Trim(Data("ProdC")) & "',       "
+                Sql = Sql & "'" & Trim(Data("VacasC")) & "',      "
+                Sql = Sql & "'" & Trim(Data("ProdD")) & "',       "
+                Sql = Sql & "'" & Trim(Data("VacasD")) & "',      "
+                Sql = Sql & "'" & Trim(Data("TotVacas")) & "',    "
+                Sql = Sql & "'" & Trim(Data("TotLitros")) & "')   "
+
+
+            Loop
+            GeneraReporteProduccion = True
+        End If
+
+        Cursor = Cursors.Default
+        Data.Close()
+        Data = Nothing
+        Cmd = Nothing
+        Exit Function
+Err_Renamed:
+        Cmd = Nothing
+        Data = Nothing
+        GeneraReporteProduccion = False
+        MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteProduccion )")
+    End Function
+
+    Private Sub frmProduccionLeche_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+        On Error Resume Next
+        ' The tab area takes the form height minus the action panel and 40 pixels for the frame.
+        ' With a 440 form and the 57 panel it is 343. Any error while resizing is ignored.
+        SSTab.Height = Me.Height - FrameAcciones.Height - 40
+    End Sub
+End Class
