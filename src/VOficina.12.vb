@@ -626,12 +626,4 @@ Err_Renamed:
         MsgBox(Err.Description, MsgBoxStyle.OKOnly, "Error ( EliminaExistenciaNula )")
     End Function
 
-    ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a '...' literal, for example a'b becomes
-    ''' a''b. Nothing else is escaped.
-    ''' </summary>
-    Private Function TextoLiteralSql(ByVal Valor As String) As String
-        Return Replace(Valor, "'", "''")
-    End Function
-
 End Module

@@ -114,7 +114,7 @@ Partial Module VOficina
         Dim datosBytes As Byte() = Encoding.UTF8.GetBytes(contenidoToken)
 
         ' Codifica los bytes en formato base64
-        Dim tokenBase64 As String = Convert.ToBase64String(datosBytes)
+        Dim tokenBase64 As String = System.Convert.ToBase64String(datosBytes)
 
         ' Retorna el token generado
         Return tokenBase64

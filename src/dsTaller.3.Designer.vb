@@ -8,6 +8,13 @@ Partial Public Class dsTaller
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabledtInspeccionDiaria = CType(Me.Table,dtInspeccionDiariaDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
         Public Property Id_Maquinaria() As String
             Get
                 Try 
@@ -557,6 +564,81 @@ Partial Public Class dsTaller
             End Get
             Set
                 Me(Me.tabledtInspeccionDiaria.MotorColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Property Carroceria() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledtInspeccionDiaria.CarroceriaColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'Carroceria' de la tabla 'dtInspeccionDiaria' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledtInspeccionDiaria.CarroceriaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Property MandosDireccion() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledtInspeccionDiaria.MandosDireccionColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'MandosDireccion' de la tabla 'dtInspeccionDiaria' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledtInspeccionDiaria.MandosDireccionColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Property MtoCorrectivo() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledtInspeccionDiaria.MtoCorrectivoColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'MtoCorrectivo' de la tabla 'dtInspeccionDiaria' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledtInspeccionDiaria.MtoCorrectivoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Property ID() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledtInspeccionDiaria.IDColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'ID' de la tabla 'dtInspeccionDiaria' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledtInspeccionDiaria.IDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Property Horas() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tabledtInspeccionDiaria.HorasColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("El valor de la columna 'Horas' de la tabla 'dtInspeccionDiaria' es DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tabledtInspeccionDiaria.HorasColumn) = value
             End Set
         End Property
         

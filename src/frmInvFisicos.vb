@@ -58,7 +58,5 @@ Partial Public Class frmInvFisicos
     Private Transa As SqlTransaction
     Private RowTemDetalle As DataRow
     Private rowTempCredito As DataRow
-    Private iOpcEx1 As Integer
-    Private iOpcCbos As Integer
     Private iSelectTab As Integer
 End Class

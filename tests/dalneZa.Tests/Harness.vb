@@ -1,0 +1,117 @@
+Imports System.Collections.Concurrent
+Imports System.Configuration
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's screens for the tests on one thread, as the program does: the main window
+''' is started through its own Load, screens open through lF_oFormulario, and modal dialogs and
+''' message boxes are answered by a timer that runs inside their modal loop.
+''' </summary>
+Public Module Harness
+    Private hilo As Thread
+    Private ReadOnly cola As New BlockingCollection(Of Action)
+    Private temporizador As System.Windows.Forms.Timer
+
+    ''' <summary>Texts of the message boxes shown since the last call to EnPantalla.</summary>
+    Public ReadOnly Mensajes As New List(Of String)
+    ''' <summary>Answers for the next message boxes (OK or Yes when none is queued).</summary>
+    Public ReadOnly Respuestas As New Queue(Of DialogResult)
+    ''' <summary>What to do with the next modal forms that are not message boxes (Cancel when none is queued).</summary>
+    Public ReadOnly Dialogos As New Queue(Of Action(Of Form))
+
+    ''' <summary>Runs the action on the screens' thread and waits for it.</summary>
+    Public Sub EnPantalla(ByVal accion As Action)
+        If hilo Is Nothing Then
+            hilo = New Thread(AddressOf Bucle) With {.IsBackground = True}
+            hilo.SetApartmentState(ApartmentState.STA)
+            hilo.Start()
+        End If
+        Dim listo As New ManualResetEventSlim(False)
+        Dim fallo As Exception = Nothing
+        cola.Add(Sub()
+                     Try
+                         accion()
+                         Application.DoEvents()
+                     Catch ex As Exception
+                         fallo = ex
+                     Finally
+                         listo.Set()
+                     End Try
+                 End Sub)
+        If Not listo.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("La pantalla no respondió")
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+    End Sub
+
+    Public Function EnPantalla(Of T)(ByVal funcion As Func(Of T)) As T
+        Dim resultado As T
+        EnPantalla(Sub() resultado = funcion())
+        Return resultado
+    End Function
+
+    Private Sub Bucle()
+        temporizador = New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler temporizador.Tick, AddressOf ContestaDialogos
+        temporizador.Start()
+        For Each accion In cola.GetConsumingEnumerable()
+            accion()
+        Next
+    End Sub
+
+    Private Sub ContestaDialogos(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Not f.Modal OrElse Not f.Visible Then Continue For
+            If f.GetType.Name = "MessageBoxForm" Then
+                Dim campo = f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Mensajes.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
+                Dim respuesta = If(Respuestas.Count > 0, Respuestas.Dequeue, DialogResult.None)
+                If respuesta = DialogResult.None Then
+                    Dim botones = f.GetType.GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic)
+                    Dim tipo = If(botones Is Nothing, MessageBoxButtons.OK, CType(botones.GetValue(f), MessageBoxButtons))
+                    respuesta = If(tipo = MessageBoxButtons.YesNo OrElse tipo = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+                End If
+                f.DialogResult = respuesta
+            ElseIf Dialogos.Count > 0 Then
+                Dialogos.Dequeue()(f)
+            Else
+                f.DialogResult = DialogResult.Cancel
+            End If
+            Exit For
+        Next
+    End Sub
+
+    ''' <summary>Starts the program's main window once, through its own Load.</summary>
+    Public Function Principal() As dalneZa.MdiPrincipal
+        Dim mdi = dalneZa.My.MyProject.Forms.MdiPrincipal
+        If Not mdi.Visible Then mdi.Show()
+        Return mdi
+    End Function
+
+    ''' <summary>Opens a screen from the main window's menu, as the program does, and returns it.</summary>
+    Public Function Abrir(Of T As Form)(ByVal nombre As String) As T
+        Principal()
+        dalneZa.VOficina.lF_oFormulario(nombre)
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T).Last
+    End Function
+
+    ''' <summary>Reads the database on a connection of the test's own.</summary>
+    Public Function Consulta(ByVal sql As String, ParamArray parametros() As Object) As DataTable
+        Using cnn As New SqlConnection(ConfigurationManager.ConnectionStrings("dalneZa").ConnectionString)
+            cnn.Open()
+            Dim cmd As New SqlCommand(sql, cnn)
+            For i = 0 To parametros.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
+            Next
+            Dim dt As New DataTable
+            dt.Load(cmd.ExecuteReader)
+            Return dt
+        End Using
+    End Function
+
+    ''' <summary>A key no other test has used, for rows a test makes.</summary>
+    Public Function Unico(ByVal prefijo As String) As String
+        Return prefijo & DateTime.Now.ToString("HHmmssfff")
+    End Function
+End Module
