@@ -20,3 +20,120 @@ INSERT INTO Gob_Rel_DirEmpSuc (Id_Empresa, Id_Sucursal, Clave, Id_Sucursal_Talle
 INSERT INTO Gob_Usuarios (Usuario, Nombre, Password, Grupo, Email, Autoriza) VALUES
  ('ADMIN', 'ADMINISTRADOR DEL SISTEMA', 'admin', 'ADMINISTRADORES', 'admin@dalneza.local', 'NO'),
  ('SUPERVISOR', 'SUPERVISOR DE TALLER', 'super', 'SUPERVISORES', 'supervisor@dalneza.local', 'SI');
+
+-- == Maquinaria ==
+INSERT INTO Marcas (Marca) VALUES
+ ('JOHN DEERE'), ('CATERPILLAR'), ('NEW HOLLAND'), ('KOMATSU');
+
+INSERT INTO Familias (Division, Depto, Familia, Nombre) VALUES
+ ('01', '', '', 'MAQUINARIA'),
+ ('01', '0101', '', 'MAQUINARIA NUEVA'),
+ ('01', '0101', '010101', 'TRACTORES NUEVOS'),
+ ('01', '0101', '010102', 'EXCAVADORAS NUEVAS'),
+ ('01', '0102', '', 'MAQUINARIA USADA'),
+ ('01', '0102', '010201', 'TRACTORES USADOS'),
+ ('01', '0102', '010202', 'EXCAVADORAS USADAS'),
+ ('02', '', '', 'REFACCIONES'),
+ ('02', '0201', '', 'MOTOR'),
+ ('02', '0201', '020101', 'FILTROS');
+
+INSERT INTO TiposMovimientoMaquinaria (Id_TipoMovimiento, TipoMovimiento) VALUES
+ (1, 'ENTRADA'), (2, 'VENTA'), (3, 'RENTA'), (4, 'PRESTAMO');
+
+-- Own units are registered under client 000000 (FrmMaquinaria)
+INSERT INTO Clientes (Id_Cliente, Nombre, Estatus) VALUES ('000000', 'MAQUINARIA PROPIA', 'NORMAL');
+
+-- == Taller ==
+INSERT INTO Tipo_OrdenesServicio (Id_OS, Clasificacion) VALUES
+ (1, 'FACTURABLE'), (2, 'PROPIO'), (3, 'GARANTIA'), (4, 'REPROCESO'), (5, 'CONCESION'),
+ (6, 'PDI'), (7, 'VTA_ANTICIPADA'), (8, 'LEVANTAMIENTO');
+
+INSERT INTO TiposMO (Id_TipoMO, Descripcion) VALUES
+ (1, 'MANO DE OBRA TALLER'), (2, 'MANO DE OBRA CAMPO'), (3, 'DIAGNOSTICO');
+
+INSERT INTO DeptosCompra (Depto, Nombre) VALUES
+ ('ALMACEN', 'ALMACEN DE REFACCIONES'), ('TRASLADOS', 'TRASLADOS DE MECANICOS');
+
+-- The AUTONUMERO series of each branch (the operations' own series the screens create)
+INSERT INTO Operaciones (Id_Empresa, Id_Sucursal, Tipo, Folio) VALUES
+ ('01', '01', 'AUTONUMERO', 0), ('01', '02', 'AUTONUMERO', 0), ('01', '03', 'AUTONUMERO', 0),
+ ('02', '01', 'AUTONUMERO', 0);
+
+-- Parts and their stock; TRA is the line of a mechanic's exit (TRASLADO order)
+INSERT INTO alm_Articulos (articulo, estatus, codigo, CodigoProveedor, division, depto, familia, nombre, iva, unidadvta, Inventariable, PrecioVenta, CostoMinimo, CostoMaximo) VALUES
+ ('REF-FILTRO-01', 'ACTIVO', 9001, 'FA-100', '01', '0101', '010101', 'FILTRO DE ACEITE MOTOR', 16, 'PZA', 0, 350, 150, 250),
+ ('REF-BANDA-02', 'ACTIVO', 9002, 'BV-220', '01', '0101', '010101', 'BANDA DE VENTILADOR', 16, 'PZA', 0, 480, 250, 350),
+ ('REF-ACEITE-03', 'ACTIVO', 9003, 'AC-15W40', '01', '0102', '010201', 'ACEITE 15W40 CUBETA 19 L', 16, 'CUB', 1, 1900, 1100, 1500),
+ ('TRA', 'ACTIVO', 9004, 'TRA', '00', '0000', '000000', 'TRASLADO DE MECANICO', 16, 'SERV', 0, 0, 0, 0);
+
+INSERT INTO Existencias (Id_Empresa, Articulo, Tienda, Existencia, Disponible, CostoUltimo, CostoProm) VALUES
+ ('01', 'REF-FILTRO-01', '03', 40, 40, 200, 200),
+ ('01', 'REF-BANDA-02', '03', 25, 25, 300, 300),
+ ('01', 'REF-ACEITE-03', '03', 10, 10, 1300, 1300),
+ ('01', 'REF-FILTRO-01', '01', 15, 15, 200, 200),
+ ('01', 'REF-BANDA-02', '01', 8, 8, 300, 300);
+
+-- The workshop's technicians (FrmServicioTaller lists the mechanics of the post "Tecnico")
+INSERT INTO Nom_Puestos (Id_Puesto, Descripcion, Puesto) VALUES (10, 'TECNICO', 'TECNICO');
+INSERT INTO Nom_Empleados (Cve_Empleado, Nombre, Cve_Depto, Id_Puesto, Id_Sucursal) VALUES
+ ('T001', 'ROBERTO SANCHEZ RUIZ', 'TAL', 10, '02'),
+ ('T002', 'MARIO CASTRO LEYVA', 'TAL', 10, '02');
+
+-- Who may finish a service of each type (ChecaPermisoDeUsuario FINALIZAR_SERVICIO_<tipo>)
+INSERT INTO Gob_PermisosUsuario (Usuario, Permiso) VALUES
+ ('ADMIN', 'FINALIZAR_SERVICIO_FACTURABLE'), ('ADMIN', 'FINALIZAR_SERVICIO_PROPIO'),
+ ('ADMIN', 'FINALIZAR_SERVICIO_GARANTIA');
+
+-- == Herramientas ==
+INSERT INTO ClasificacionBitacora (Id_ClasificacionBitacora, Descripcion) VALUES
+ (1, 'SERVICIO DE TALLER'), (2, 'PERMISOS'), (3, 'LIMPIEZA DE TALLER'), (4, 'CAPACITACION'), (5, 'TIEMPO MUERTO');
+
+INSERT INTO Nom_Departamentos (Cve_Depto, Descripcion) VALUES
+ ('TAL', 'TALLER MECANICO'), ('ADM', 'ADMINISTRACION');
+
+INSERT INTO Nom_Puestos (Id_Puesto, Descripcion, Puesto) VALUES
+ (1, 'MECANICO', 'MECANICO'), (2, 'AYUDANTE DE MECANICO', 'AYUDANTE DE MECANICO'), (3, 'AUXILIAR ADMINISTRATIVO', 'AUXILIAR ADMINISTRATIVO');
+
+INSERT INTO Nom_Empleados (Cve_Empleado, Nombre, Cve_Depto, Id_Puesto, Id_Sucursal) VALUES
+ ('M001', 'JUAN PEREZ LOPEZ', 'TAL', 1, '02'),
+ ('M002', 'PEDRO RAMIREZ SOTO', 'TAL', 2, '02'),
+ ('A001', 'LAURA GOMEZ DIAZ', 'ADM', 3, '01');
+
+-- == Inventarios ==
+INSERT INTO Sucursales (Id_Empresa, Id_Sucursal, Clave, Nombre) VALUES
+ ('01', '01', '01', 'MATRIZ'),
+ ('01', '02', '02', 'TALLER CULIACAN'),
+ ('01', '03', '03', 'MOSTRADOR');
+
+INSERT INTO Articulos (Articulo, Descripcion, Division, Depto, Familia) VALUES
+ ('FIL-ACE-01', 'FILTRO DE ACEITE', '02', '0201', '020101'),
+ ('FIL-AIR-01', 'FILTRO DE AIRE', '02', '0201', '020101'),
+ ('LLAVE-TOR-01', 'LLAVE DE TORQUE', '02', '0201', '020101');
+
+INSERT INTO Existencias (Id_Empresa, Tienda, Articulo, Existencia, CostoProm) VALUES
+ ('01', '02', 'FIL-ACE-01', 10, 150),
+ ('01', '02', 'FIL-AIR-01', 5, 320),
+ ('01', '02', 'LLAVE-TOR-01', 3, 2500);
+
+-- == Checador ==
+INSERT INTO Nom_Checadores (Id_Checador, Id_Empresa, Ip_Checador, Puerto_Checador, Pass_Checador, EstaSincronizado) VALUES
+ (1, '01', '127.0.0.1', 4370, '', 0);
+
+-- == Comun ==
+INSERT INTO Clientes (Id_Cliente, Nombre, Rfc, Direccion, Ciudad, Edo, Pais, Telefono, Tipo, Estatus) VALUES
+ ('C00001', 'AGRICOLA EL PORVENIR SA DE CV', 'APO010101AA1', 'CARRETERA A NAVOLATO KM 7', 'CULIACAN', 'SINALOA', 'MEXICO', '667-555-0101', 'AGRICOLA', 'NORMAL'),
+ ('C00002', 'CONSTRUCTORA DEL PACIFICO SA DE CV', 'CPA020202BB2', 'BLVD. COSTA RICA 500', 'MAZATLAN', 'SINALOA', 'MEXICO', '669-555-0202', 'CONSTRUCCION', 'NORMAL'),
+ ('C00003', 'TRANSPORTES RAMIREZ', 'TRA030303CC3', 'AV. OBREGON 1200', 'LOS MOCHIS', 'SINALOA', 'MEXICO', '668-555-0303', 'TRANSPORTE', 'SUSPENDIDO');
+
+INSERT INTO Contactos (CliPro, Codigo, Nombre, Puesto, Telefono, Email) VALUES
+ ('CLI', 'C00001', 'ROBERTO SANCHEZ', 'GERENTE DE CAMPO', '667-555-0111', 'rsanchez@porvenir.example'),
+ ('CLI', 'C00002', 'MARIA LOPEZ', 'COMPRAS', '669-555-0222', 'mlopez@pacifico.example');
+
+-- The supervisor may approve every change the screens ask approval for
+INSERT INTO Gob_PermisosUsuario (Usuario, Permiso) VALUES
+ ('SUPERVISOR', 'MODIFICA_MAQUINARIA'), ('SUPERVISOR', 'ELIMINAR_MAQUINARIA'),
+ ('SUPERVISOR', 'MODIFICAR_SERVICIO'), ('SUPERVISOR', 'ELIMINAR_SERVICIO'),
+ ('SUPERVISOR', 'SERVICIO_SIN_CHECKLIST'), ('SUPERVISOR', 'MODIFICAR_SERVICIOxCONTRATO'),
+ ('SUPERVISOR', 'ELIMINAR_SERVICIOxCONTRATO'), ('SUPERVISOR', 'MODIFICAR_CASO'),
+ ('SUPERVISOR', 'AGREGA_MAQ_EN_SERVICIO'), ('SUPERVISOR', 'ELIMINA_ASIGHERAMIENTA'),
+ ('SUPERVISOR', 'ELIMINA_REG_BITACORA');

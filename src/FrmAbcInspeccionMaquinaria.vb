@@ -358,7 +358,7 @@ L0:
         Result = SP_DeleteInspeccionMaq(Params)
         If Val(Result(0)) = 0 Then
             MsgBox("El Folio  " & Folio & " de Inspeccion de Maquinaria se ha eliminado satisfactoriamente", vbInformation, "Check List Eliminado")
-            Reset()
+            RellenaGrid()
         Else
             MsgBox("El Registro no se Elimino ", vbExclamation, "Error al intentar eliminar el Check List")
         End If
@@ -374,6 +374,27 @@ L0:
     Private Sub GenerarReporte()
         If Grid.Rows.Count > 1 Then
             Dim Qy As String
+            ' The report prints the rows of the list as shown; the yellow blank row is left out.
+            Dim dtTempCheckList As New DataTable("CheckList")
+            For Each Col As DataGridViewColumn In Grid.Columns
+                dtTempCheckList.Columns.Add(Col.Name, GetType(String))
+            Next
+            For Each Renglon As DataGridViewRow In Grid.Rows
+                If Trim(Renglon.Cells("ColSeriechk").Value & "") <> "" Then
+                    Dim rowTemp As DataRow = dtTempCheckList.NewRow
+                    For Each Col As DataGridViewColumn In Grid.Columns
+                        rowTemp(Col.Name) = Renglon.Cells(Col.Index).Value & ""
+                    Next
+                    dtTempCheckList.Rows.Add(rowTemp)
+                End If
+            Next
+            Dim frm As New FrmReporte
+            NombreReporteCrystal = "rptCheckListMaquinaria.rpt"
+            Reporte.Load(GlbRutaAccesoReportes & "\" & NombreReporteCrystal)
+            Reporte.SetDataSource(dtTempCheckList)
+            frm.Visor.ReportSource = Reporte
+            frm.WindowState = FormWindowState.Maximized
+            frm.Show()
         End If
     End Sub
 

@@ -151,7 +151,7 @@ Public Class FrmAntMaquinariaVenta
         cmd.Parameters.AddWithValue("@Ubicacion", CmbUbicacion.Text)
         ' Records which user made the save.
         cmd.Parameters.AddWithValue("@Id_Usuario", Glb_Id_Usuario)
-        cmd.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+        cmd.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
 
         cmd.ExecuteNonQuery()
         cmd = Nothing
@@ -208,7 +208,7 @@ Err_Renamed:
         Sql = Sql & " Ubicacion         = @Ubicacion, "
         Sql = Sql & " Id_Usuario        = @Id_Usuario, "
         Sql = Sql & " Fum               = @Fum "
-        Sql = Sql & " Where Id_Maquinaria = @Id_Maquinaria "
+        Sql = Sql & " Where Id_MaquinariaEnVta = @Id_Maquinaria "
 
         cmd = New SqlClient.SqlCommand(Sql, Conexiones.Glb_cnnServer())
 
@@ -244,7 +244,7 @@ Err_Renamed:
         cmd.Parameters.AddWithValue("@Horas", TxtHoras.Text)
         cmd.Parameters.AddWithValue("@Ubicacion", CmbUbicacion.Text)
         cmd.Parameters.AddWithValue("@Id_Usuario", Glb_Id_Usuario)
-        cmd.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+        cmd.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
 
         cmd.ExecuteNonQuery()
         cmd = Nothing
@@ -277,7 +277,7 @@ Err_Renamed:
             Exit Sub
         End If
         If Accion = 1 Then
-            InsertarMaquinaria()
+            If InsertarMaquinaria() Then Accion = 2
         ElseIf Accion = 2 Then
             ModificarMaquinaria()
         End If
@@ -383,10 +383,10 @@ Err_Renamed:
             End If
 
             Accion = 2
-            rd.Close()
         Else
             Accion = 1
         End If
+        rd.Close()
 
         cmd = Nothing
         rd = Nothing

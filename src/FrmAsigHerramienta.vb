@@ -137,10 +137,8 @@ Public Class FrmAsigHerramienta
             ' DpFecha is not used.
             cmd1.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
             cmd1.Parameters.AddWithValue("@usuario", Trim(Glb_Usuario))
-            ' The row is keyed on whichever grid row is current when Aceptar is pressed, not on
-            ' Id_Registro. The grid stays visible while editing, so the selection must not move
-            ' between Modificar and Aceptar.
-            cmd1.Parameters.AddWithValue("@id", Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value.ToString)
+            ' The row is the one Modificar loaded (Id_Registro), whatever row the grid shows now.
+            cmd1.Parameters.AddWithValue("@id", Id_Registro)
 
             ' Success means the statement ran; the affected-row count is not checked. Estatus is
             ' not touched, so an inactive row stays inactive.
@@ -180,9 +178,7 @@ Public Class FrmAsigHerramienta
             Sql = Sql & " WHERE ID = @id"
 
             Dim cmd1 As New SqlCommand(Sql, Glb_cnnServer)
-            ' The Id argument is not used here. The row comes from the grid's current row, column
-            ' 0, so the caller must leave that row selected.
-            cmd1.Parameters.AddWithValue("@id", Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value.ToString)
+            cmd1.Parameters.AddWithValue("@id", Id)
             Registro = cmd1.ExecuteNonQuery
             cmd1 = Nothing
             ' Zero affected rows means the grid ID no longer exists in the table.
@@ -464,7 +460,7 @@ L0:
                 RellenaGrid()
 
             Case 2
-                If MsgBox("Deseas Modificar Registro de Bitacora con ID: " & TxtId_Registro.Text & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.No Then
+                If MsgBox("Deseas Modificar Registro de Bitacora con ID: " & Id_Registro & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.No Then
                     Exit Sub
                 End If
 
@@ -491,7 +487,7 @@ L0:
                 ' Supervisor is reset before the dialog, so only a "SI" set by frmSupervisor
                 ' during this call authorizes the delete.
                 Supervisor = "NO"
-                If MsgBox("Deseas Eliminar el Registro de  Bitacora: " & TxtId_Registro.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Eliminar Registro Bitacora") = MsgBoxResult.No Then
+                If MsgBox("Deseas Eliminar el Registro de  Bitacora: " & Id_Registro & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Eliminar Registro Bitacora") = MsgBoxResult.No Then
                     Exit Sub
                 End If
 
@@ -539,9 +535,8 @@ L0:
             txtId_EmpleadoFiltro.Text = ""
             txtEmpleadoFiltro.Text = ""
         Else
-            ' The lookup runs only while the edit panel's TxtNomEmpleado is empty, not the
-            ' filter's own name box.
-            If Not Len(TxtNomEmpleado.Text.Trim) > 0 Then
+            ' The lookup runs only while the filter's name box is empty.
+            If Not Len(txtEmpleadoFiltro.Text.Trim) > 0 Then
                 txtEmpleadoFiltro.Text = Conexiones.TraeEmpleado(CInt(Trim(txtId_EmpleadoFiltro.Text)))
             End If
         End If
@@ -582,6 +577,22 @@ L0:
         ' Returns when the grid has zero or one row.
         If Grid.Rows.Count <= 1 Then Exit Sub
 
+        ' The report shows the list as the grid shows it, one text column per grid column.
+        Dim dtReporte As New DataTable("dtAsigHerramienta")
+        For Each Col As DataGridViewColumn In Grid.Columns
+            dtReporte.Columns.Add(Col.HeaderText, GetType(String))
+        Next
+        For Each Renglon As DataGridViewRow In Grid.Rows
+            dtReporte.Rows.Add(Renglon.Cells.Cast(Of DataGridViewCell).Select(Function(c) CObj(Convert.ToString(c.FormattedValue))).ToArray)
+        Next
+
+        Dim FrmImprimir As New FrmReporte
+        NombreReporteCrystal = "rptAsigHerramienta.rpt"
+        Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+        Reporte.SetDataSource(dtReporte)
+        FrmImprimir.Visor.ReportSource = Reporte
+        FrmImprimir.WindowState = FormWindowState.Maximized
+        FrmImprimir.Show()
     End Sub
 
     Private Function EstableceSqlReporte() As String

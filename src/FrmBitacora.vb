@@ -155,7 +155,7 @@ Public Class FrmBitacora
             If CmbPermisos.Visible Then
                 sSQL += " , Subclasificacion = @Subclasificacion"
             End If
-            sSQL += " , Fum= '" & Format(Date.Now, "yyyy/MM/dd hh:mm:ss") & "'   "
+            sSQL += " , Fum= '" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "'   "
             ' The row updated comes from the shared Id_Registro set in CmdModificar_Click, not
             ' from the Id argument.
             sSQL += "WHERE Id_registro=" & Id_Registro
@@ -454,7 +454,7 @@ L0:
             sSQL = sSQL & "@Servicio,"
             sSQL = sSQL & "@Codigo,"
             sSQL = sSQL & Glb_Id_Usuario & ","
-            sSQL = sSQL & "'" & Format(Date.Now, "yyyy/MM/dd hh:mm:ss") & "',"
+            sSQL = sSQL & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "',"
             If CmbPermisos.Visible Then
                 sSQL = sSQL & "@Subclasificacion,"
             End If
@@ -576,7 +576,7 @@ L0:
                 NetVariables.Supervisor = "NO"
 
                 ' A delete is confirmed twice: once in CmdEliminar_Click and once here.
-                Resp = MsgBox("Deseas Eliminar el Registro de  Bitacora: " & TxtId_Registro.Text & "?",
+                Resp = MsgBox("Deseas Eliminar el Registro de  Bitacora: " & Id_Registro & "?",
                    MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Eliminar Registro Bitacora")
 
                 If Resp = MsgBoxResult.No Then Exit Sub
@@ -630,7 +630,7 @@ L0:
             txtId_EmpleadoFiltro.Text = ""
             txtEmpleadoFiltro.Text = ""
         Else
-            If Not Len(TxtNomEmpleado.Text.Trim) > 0 Then
+            If Not Len(txtEmpleadoFiltro.Text.Trim) > 0 Then
                 txtEmpleadoFiltro.Text = TraeEmpleado(Trim(txtId_EmpleadoFiltro.Text))
             End If
         End If
@@ -669,6 +669,23 @@ L0:
         If Not Grid.Rows.Count > 1 Then
             Exit Sub
         End If
+
+        ' The report shows the list as the grid shows it, one text column per grid column.
+        Dim dtReporte As New DataTable("dtBitacora")
+        For Each Col As DataGridViewColumn In Grid.Columns
+            dtReporte.Columns.Add(Col.HeaderText, GetType(String))
+        Next
+        For Each Renglon As DataGridViewRow In Grid.Rows
+            dtReporte.Rows.Add(Renglon.Cells.Cast(Of DataGridViewCell).Select(Function(c) CObj(Convert.ToString(c.FormattedValue))).ToArray)
+        Next
+
+        Dim FrmImprimir As New FrmReporte
+        NombreReporteCrystal = "rptBitacora.rpt"
+        Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+        Reporte.SetDataSource(dtReporte)
+        FrmImprimir.Visor.ReportSource = Reporte
+        FrmImprimir.WindowState = FormWindowState.Maximized
+        FrmImprimir.Show()
     End Sub
 
     Private Function EstableceSqlReporte() As String
@@ -759,13 +776,14 @@ L0:
         sSql += " And YEAR(B.FECHA)=" & DpFecha.Value.Year
         sSql += " And MONTH(B.FECHA)=" & DpFecha.Value.Month
         sSql += " And DAY(B.FECHA)=" & DpFecha.Value.Day
-        ' This counts the employee's entries that day whose start-to-end range contains the new
-        ' start time. For example, with 08:00–10:00 already logged, a start of 09:15 gives 1 and
-        ' is rejected, while 10:30 gives 0.
-        sSql += " And @HrInicio >= B.HrInicio And  @HrInicio <= B.HrFin "
+        ' This counts the employee's entries that day whose start-to-end range meets the new
+        ' range. For example, with 08:00–10:00 already logged, 09:15–09:45, 07:00–09:00 and
+        ' 07:00–11:00 give 1 and are rejected, while 10:30–11:00 gives 0.
+        sSql += " And @HrInicio <= B.HrFin And  @HrFin >= B.HrInicio "
         Dim cmd As New SqlClient.SqlCommand(sSql, Glb_cnnServer)
         cmd.Parameters.AddWithValue("@Id_Empleado", TxtId_Empleado.Text)
         cmd.Parameters.AddWithValue("@HrInicio", TxtInicio.Text.Trim)
+        cmd.Parameters.AddWithValue("@HrFin", TxtFin.Text.Trim)
         Dim Cantidad As Integer = cmd.ExecuteScalar
         cmd = Nothing
         If Cantidad > 0 Then

@@ -257,7 +257,7 @@ lerror:
         MsgBox(Err.Description, , "Error ( SP_ModificarInspeccionesDiarias )")
     End Function
 
-    Private Sub FrmMaquinaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmMaquinaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' iChange stays 0 while the filter combo is filled and preselected, and becomes 1 only
         ' afterwards. Code that checks it can tell setup from user changes.
         iChange = 0
@@ -292,7 +292,7 @@ lerror:
         iChange = 1
 
     End Sub
-    Private Sub FrmMaquinaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmMaquinaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         ' Sizing errors are ignored so a very small form does not raise.
         On Error Resume Next
         ' Example: form height 600 and options frame 100 give a tab height of 460, and the grid
@@ -373,15 +373,15 @@ lerror:
                                 Trim(Registros("TipoMaquinaria")),
                                 Trim(Registros("empleado")),
                                 Format(Registros("Fecha"), "dd/MM/yyyy hh:mm:ss"),
-                                Trim(Registros("Id_Usuario")),
-                                Format(Registros("fum"), "dd/MM/yyyy hh:mm:ss")
+                                Format(Registros("fum"), "dd/MM/yyyy hh:mm:ss"),
+                                Trim(Registros("Id_Usuario"))
                                  )
                 ' i counts the rows read and is shown in the form title.
                 i = i + 1
             End While
         End If
 
-        Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Yellow
+        If Grid.Rows.Count > 0 Then Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Yellow
         Me.Text = My.Application.Info.ProductName & " (" & i & ") Registros Encontrados "
         Me.Cursor = Cursors.Default
         Registros.Close()

@@ -178,9 +178,7 @@ Partial Public Class FrmInspeccionDiaria
 
     Private Sub CmdReporte_Click(sender As Object, e As EventArgs) Handles CmdReporte.Click
 
-        ' This check refuses a grid that has exactly one row, which Consultar and Eliminar would
-        ' accept.
-        If Grid.Rows.Count <= 1 Then
+        If Grid.Rows.Count < 1 Then
             MsgBox("No ahi ningun registro seleccionado, verifica la informacion", vbExclamation, "Inspeccion diaria")
             Exit Sub
         End If

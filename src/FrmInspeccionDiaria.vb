@@ -75,5 +75,5 @@ Partial Public Class FrmInspeccionDiaria
     ''' Unlike the Shared fields above, this typed table belongs to each form instance, so two open
     ''' windows hold separate rows.
     ''' </summary>
-    Private dtInspeccionDiaria As dsTaller.dtInspeccionDiariaDataTable
+    Private dtInspeccionDiaria As New dsTaller.dtInspeccionDiariaDataTable
 End Class

@@ -91,6 +91,7 @@ Partial Public Class FrmMaquinaria
         TxtUsuario.Text = ""
         txtIVA.Text = CStr(0)
         chk_EsPropia.Checked = False
+        pictureBox1.Image = Nothing
     End Sub
 
     Private Sub ActivaControles()
@@ -139,7 +140,7 @@ Partial Public Class FrmMaquinaria
         CboClasificacion.Enabled = False
     End Sub
 
-    Private Sub FrmMaquinaria_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmMaquinaria_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' iChange stays 0 while the lookup lists are filled and bound, and is set to 1 only as the
         ' last step, so anything reading it during load sees the form as not ready.
         iChange = 0
@@ -190,7 +191,7 @@ Partial Public Class FrmMaquinaria
         iChange = 1
     End Sub
 
-    Private Sub FrmMaquinaria_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub FrmMaquinaria_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' Errors while resizing are ignored so that a failed height assignment does not interrupt
         ' the resize.
         On Error Resume Next

@@ -65,7 +65,7 @@ Partial Public Class FrmMaquinaria
         SQL.Parameters.AddWithValue("@Es_Propia", IIf(chk_EsPropia.Checked = True, 1, 0))
         SQL.Parameters.AddWithValue("@Clasificacion", Trim(CboClasificacion.SelectedValue))
         SQL.Parameters.AddWithValue("@Id_Maquinaria", IdMaquinaria)
-        SQL.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+        SQL.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
         ' A missing photo is sent as DBNull. A parameter whose Value is Nothing counts as not
         ' supplied, and the command would fail.
         If IsNothing(Fi) Then
@@ -115,11 +115,11 @@ Partial Public Class FrmMaquinaria
 
             Dim SQL0 As New SqlClient.SqlCommand(strsql, Glb_cnnServer)
 
-            ' This update takes division, depto and familia from the "Mnueva" fields whatever the
-            ' classification is.
-            SQL0.Parameters.AddWithValue("@division", Trim(txtDivisionMnueva.Text))
-            SQL0.Parameters.AddWithValue("@depto", Trim(txtDeptoMnueva.Text))
-            SQL0.Parameters.AddWithValue("@familia", Trim(txtFamiliaMnueva.Text))
+            ' Classification 1 takes division, depto and familia from the "Mnueva" fields; every
+            ' other value takes them from the "Musada" fields, as the insert below does.
+            SQL0.Parameters.AddWithValue("@division", Trim(IIf(CboClasificacion.SelectedValue = 1, txtDivisionMnueva.Text, txtDivisionMusada.Text)))
+            SQL0.Parameters.AddWithValue("@depto", Trim(IIf(CboClasificacion.SelectedValue = 1, txtDeptoMnueva.Text, txtDeptoMusada.Text)))
+            SQL0.Parameters.AddWithValue("@familia", Trim(IIf(CboClasificacion.SelectedValue = 1, txtFamiliaMnueva.Text, txtFamiliaMusada.Text)))
             ' The item name is type, brand, model and serial joined by single spaces, for example
             ' "Tipo Marca Modelo Serie".
             SQL0.Parameters.AddWithValue("@nombre", Trim(CboTipoMaquinaria.Text & " " & CboMarca.Text.Trim & " " & CboModelo.Text.Trim & " " & TxtSerie.Text))
@@ -221,9 +221,9 @@ Partial Public Class FrmMaquinaria
                 SQL1.Parameters.AddWithValue("@unidadvta", "PZA")
                 SQL1.Parameters.AddWithValue("@tipo", "AC FIJO")
                 SQL1.Parameters.AddWithValue("@origen", "NACIONAL")
-                SQL1.Parameters.AddWithValue("@fecha", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+                SQL1.Parameters.AddWithValue("@fecha", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
                 SQL1.Parameters.AddWithValue("@NombreIngles", "")
-                SQL1.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+                SQL1.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
                 SQL1.Parameters.AddWithValue("@id_usuario", Trim(Glb_Usuario))
                 SQL1.Parameters.AddWithValue("@unidad_empaque", "PZA")
                 SQL1.Parameters.AddWithValue("@capacidad_empaque", 1)
@@ -313,7 +313,7 @@ Merr:
         ' The last location comes from the most recent movement by date whose inspection has a
         ' non-blank TipoTransporte. With default SQL Server settings, a NULL in any of the four
         ' parts makes the whole text NULL, and Coalesce then turns it into ''.
-        strsql = strsql & " Coalesce((Select Top 1 I.A + ' ' + I.ACiudad + ', ' + I.AEdo + ', '+ I.APais  From  MovimientosMaquinaria U "
+        strsql = strsql & " Coalesce((Select Top 1 I.ADir + ' ' + I.ACiudad + ', ' + I.AEdo + ', '+ I.APais  From  MovimientosMaquinaria U "
         strsql = strsql & " Inner Join InspeccionMaq I On U.SerieCheckList = I.Serie and U.FolioCheckList= I.Folio"
         strsql = strsql & " Where U.Id_Maquinaria = M.Id_Maquinaria  and Len(rTrim(I.TipoTransporte)) >0 order by U.Fecha desc"
         strsql = strsql & " ),'') as UltimaUbicacion,"

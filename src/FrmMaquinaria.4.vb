@@ -168,7 +168,7 @@ Partial Public Class FrmMaquinaria
         End If
         ' FechaAlta takes only the date from the picker; Fum takes the current date and time.
         Sql = Sql + "'" + Format(DpFecha.Value, "yyyy/MM/dd ") + "',"
-        Sql = Sql + "'" + Format(Date.Now, "yyyy/MM/dd hh:mm:ss") + "', "
+        Sql = Sql + "'" + Format(Date.Now, "yyyy/MM/dd HH:mm:ss") + "', "
         Sql = Sql + "'" + Trim(Glb_Id_Usuario) + "') "
         cmd = New SqlCommand(Sql, glb_cnnServer)
         cmd.Parameters.AddWithValue("@Id_Cliente", Trim(TxtId_Cliente.Text))
@@ -240,9 +240,9 @@ Partial Public Class FrmMaquinaria
                 Sql = Sql + "'PZA',"
                 Sql = Sql + "'AC FIJO',"
                 Sql = Sql + "'NACIONAL',"
-                Sql = Sql + "'" + Format(Date.Now, "yyyy/MM/dd hh:mm:ss") + "', "
+                Sql = Sql + "'" + Format(Date.Now, "yyyy/MM/dd HH:mm:ss") + "', "
                 Sql = Sql + "'',"
-                Sql = Sql + "'" + Format(Date.Now, "yyyy/MM/dd hh:mm:ss") + "', "
+                Sql = Sql + "'" + Format(Date.Now, "yyyy/MM/dd HH:mm:ss") + "', "
                 Sql = Sql + "'" & Trim(Glb_Usuario) & "',"
                 Sql = Sql + "'PZA',"
                 Sql = Sql + "1,"
@@ -290,7 +290,7 @@ L0:
     End Function
 
     Private Sub CmdModificar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdModificar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count < 1 OrElse Not IsNumeric(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value) Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -305,8 +305,8 @@ L0:
             Supervisor = "NO"
         End If
         iAccion = 2
-        ' The id comes from the first cell of the current grid row; CInt throws if that cell is
-        ' not numeric.
+        ' The id comes from the first cell of the current grid row, which the check above has
+        ' found numeric.
         iId_Maquinaria = CInt(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value.ToString)
 
         If Not TraerDatos(iId_Maquinaria) Then
@@ -475,7 +475,7 @@ L0:
     End Sub
 
     Private Sub CmdConsultar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdConsultar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count < 1 OrElse Not IsNumeric(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value) Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -494,7 +494,7 @@ L0:
     End Sub
 
     Private Sub CmdEliminar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdEliminar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count < 1 OrElse Not IsNumeric(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value) Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -518,6 +518,27 @@ L0:
         If Grid.Rows.Count <= 1 Then
             Exit Sub
         End If
+        ' The report prints the list as shown: one column per visible text column of the grid,
+        ' without the yellow end row.
+        Dim dtMaquinaria As New DataTable("dtMaquinaria")
+        For Each Col As DataGridViewColumn In Grid.Columns
+            If Col.Visible And Not TypeOf Col Is DataGridViewButtonColumn Then dtMaquinaria.Columns.Add(Col.Name)
+        Next
+        For iRenglon As Integer = 0 To Grid.Rows.Count - 2
+            Dim Renglon As DataRow = dtMaquinaria.NewRow()
+            For Each Campo As DataColumn In dtMaquinaria.Columns
+                Renglon(Campo.ColumnName) = Convert.ToString(Grid.Rows(iRenglon).Cells(Campo.ColumnName).Value)
+            Next
+            dtMaquinaria.Rows.Add(Renglon)
+        Next
+
+        Dim FrmImprimir As New FrmReporte
+        NombreReporteCrystal = "rptMaquinaria.rpt"
+        Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+        Reporte.SetDataSource(dtMaquinaria)
+        FrmImprimir.Visor.ReportSource = Reporte
+        FrmImprimir.WindowState = FormWindowState.Maximized
+        FrmImprimir.Show()
     End Sub
 
     Private Function EstableceSqlReporte() As String

@@ -147,11 +147,11 @@ MError:
                 txtFamiliaMusada.Text = Trim(Reg.Item("MUsadaFamilia"))
                 TraerDatos = True
             Loop
-            ' Closing the reader frees the shared Glb_cnnServer connection for the next command.
-            Reg.Close()
-            Reg = Nothing
-            Tabla = Nothing
         End If
+        ' Closing the reader frees the shared Glb_cnnServer connection for the next command.
+        Reg.Close()
+        Reg = Nothing
+        Tabla = Nothing
         Exit Function
 Mierror:
         Reg = Nothing
@@ -200,7 +200,7 @@ Mierror:
 
     Private Sub cmdModificar_Click(ByVal sender As System.Object,
                                    ByVal e As System.EventArgs) Handles CmdModificar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count < 1 OrElse Not IsNumeric(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value) Then
             Call MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion",
                         MsgBoxStyle.Information,
                         "Celda Invalida")
@@ -226,7 +226,7 @@ Mierror:
     Private Sub cmdConsultar_Click(ByVal sender As System.Object,
                                    ByVal e As System.EventArgs) Handles CmdConsultar.Click
         ' Because of the trailing blank row, a count of 1 or less means no model rows are listed.
-        If Grid.Rows.Count <= 1 Then
+        If Grid.Rows.Count <= 1 OrElse Not IsNumeric(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value) Then
             Call MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion",
                         MsgBoxStyle.Information,
                         "Celda Invalida")
@@ -249,7 +249,7 @@ Mierror:
 
     Private Sub cmdEliminar_Click(ByVal sender As System.Object,
                                   ByVal e As System.EventArgs) Handles CmdEliminar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count < 1 OrElse Not IsNumeric(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value) Then
             Call MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion",
                         MsgBoxStyle.Information,
                         "Celda Invalida")

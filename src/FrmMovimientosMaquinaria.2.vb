@@ -5,7 +5,7 @@ Partial Public Class FrmMovimientosMaquinaria
     Private WithEvents CmdReporte As System.Windows.Forms.Button
     Public WithEvents Label15 As System.Windows.Forms.Label
 
-    Private Sub FrmMovimientosMaquinaria_Load(sender As Object, e As EventArgs)
+    Private Sub FrmMovimientosMaquinaria_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call CargaMarcasMaquinaria(CboMarcaFiltro, True)
         Call CargaTiposMovimientoMaquinaria(CboTipoMovimiento, False)
         Call CargaTiposMovimientoMaquinaria(cboTipoDoctoConsulta, True)
@@ -26,7 +26,7 @@ Partial Public Class FrmMovimientosMaquinaria
         iAccionMovMaq = 1
         Call ActivaOpciones()
         Call ActivaControles()
-        Reset()
+        Resetear()
         ResetTABS()
         ' The formatted string is converted back to a Date, so the picker gets the current time to
         ' the whole second.

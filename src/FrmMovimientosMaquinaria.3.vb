@@ -149,7 +149,7 @@ ErrorLLenado:
         MsgBox(Err.Description, vbOKOnly, "Error (RellenaGrid)")
     End Sub
 
-    Private Sub FrmMovimientosMaquinaria_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub FrmMovimientosMaquinaria_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' The tab control fills the form minus the action frame and a 40 pixel margin. The grid
         ' fills the tab minus the query frame and another 40. For example, a form of 800 with a
@@ -236,7 +236,7 @@ ErrorLLenado:
                     .TxtSerie.Text = Trim(drd.Item("Serie"))
                     .txtSerieMotor.Text = Trim(drd.Item("SerieMotor"))
                     .txtSerieTransmision.Text = Trim(drd.Item("SerieTransmision"))
-                    .CboEntrego.SelectedValue = Trim(drd.Item("Entrego"))
+                    .CboEntrego.Text = Trim(drd.Item("Entrego"))
                     .DpFecha.Text = Format(drd.Item("Fecha"), "dd/MM/yyyy")
                     .txtMovimiento.Text = Trim(drd.Item("Movimiento"))
                     .txtSerieInspeccionMaq.Text = Trim(drd.Item("SerieCheckList"))
@@ -361,7 +361,7 @@ ErrorDatos:
                 Me.Cursor = Cursors.Default
         End Select
         'Limpiamos Variables
-        Reset()
+        Resetear()
         DesActivaControles()
         iAccionMovMaq = 0
         ResetTABS()

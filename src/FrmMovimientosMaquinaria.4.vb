@@ -371,4 +371,12 @@ L0:
 
     Private Sub CboTipoMovimiento_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboTipoMovimiento.SelectedIndexChanged
     End Sub
+
+    Private Sub BtnExportarAExcel_Click(sender As Object, e As EventArgs) Handles BtnExportarAExcel.Click
+        If MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exportar a Excel") = MsgBoxResult.Yes Then
+            Me.Cursor = Cursors.WaitCursor
+            ExportaraExcel(Me.Grid, Me, "")
+            Me.Cursor = Cursors.Default
+        End If
+    End Sub
 End Class

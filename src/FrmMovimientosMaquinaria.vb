@@ -96,10 +96,8 @@ Partial Public Class FrmMovimientosMaquinaria
     Dim sMovimiento, sTipoMovimiento, sReferencia As String
 
     ''' <summary>
-    ''' Typed table from the dsTaller dataset. The field starts as Nothing, so it has to be created
-    ''' or assigned before any rows are read or added. Otherwise the first access throws a
-    ''' NullReferenceException.
+    ''' Typed table from the dsTaller dataset.
     ''' </summary>
-    Dim dtTempMovtoMaq As dsTaller.dtMovtoMaquinariaDataTable
+    Dim dtTempMovtoMaq As New dsTaller.dtMovtoMaquinariaDataTable
 
 End Class

@@ -81,7 +81,7 @@ Public Class FrmPedidoArticulosTaller
         txtPrecioVta.Text = 0
         txtIva.Text = 0
         txtImpuestoP.Text = 0
-        txtTotalC.Text = 0
+        txtTotalP.Text = 0
     End Sub
 
     Private Sub Limpia()
@@ -590,7 +590,7 @@ L0:
     End Function
 
     Private Sub CmdCancela_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancela.Click
-        Limpia()
+        Reset()
         ' In add mode the form stays open with txtAccion set to 0. After that, Aceptar matches no
         ' mode and does nothing.
         If Trim(txtAccion.Text) = ("1") Then

@@ -33,8 +33,7 @@ Public Class FrmRentaMaquinaria
         iAccionMovMaq = 1
         ActivaOpciones()
         ActivaControles()
-        ' This is Reset, not Resetear. Resetear runs only from ResetTABS in mode 0.
-        Reset()
+        Resetear()
         ResetTABS()
         DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
         Text = My.Application.Info.ProductName & " ( Nuevo Regsitro de Recepcion de Maquinaria )"
@@ -467,7 +466,7 @@ L5:
                     pbCheck.SizeMode = PictureBoxSizeMode.StretchImage
                 End If
 
-                CboEntrego.SelectedValue = Trim(dr("Entrego"))
+                CboEntrego.Text = Trim(dr("Entrego"))
 
                 DpFecha.Text = Format(dr("Fecha"), "dd/MM/yyyy")
                 txtMovimiento.Text = Trim(dr("Movimiento"))
@@ -589,7 +588,7 @@ L0:
 
         End Select
 
-        Reset()
+        Resetear()
         DesActivaControles()
         ' Set to 0 before ResetTABS so the browse tab returns and the fields are cleared.
         iAccionMovMaq = 0
@@ -802,4 +801,11 @@ L0:
         pbCheck.Image = Nothing
     End Sub
 
+    Private Sub BtnExportarAExcel_Click(sender As Object, e As EventArgs) Handles BtnExportarAExcel.Click
+        If MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exportar a Excel") = MsgBoxResult.Yes Then
+            Me.Cursor = Cursors.WaitCursor
+            ExportaraExcel(Me.Grid, Me, "")
+            Me.Cursor = Cursors.Default
+        End If
+    End Sub
 End Class

@@ -114,7 +114,7 @@ Partial Public Class FrmServicioTaller
 
         ' This counts the employee's labour entries on the same calendar day whose stored range
         ' holds the whole new range, with a start at or after the stored start and an end at or
-        ' before the stored end. myCount is given this count, and that is the value tested below.
+        ' before the stored end. It is added to the Bitacora count, and the sum is tested below.
         sSQL = sSQL + " Select COUNT(*) from PedidosTallerMO  M "
         sSQL = sSQL + " Where  M.Id_Empleado = @Id_Empleado"
         sSQL = sSQL + " And YEAR(M.FECHA)=" & DpFecha.Value.Year
@@ -129,7 +129,7 @@ Partial Public Class FrmServicioTaller
         cmdMO.Parameters.AddWithValue("@Id_Empleado", TxtId_Empleado.Text)
         cmdMO.Parameters.AddWithValue("@HrInicio", dtpHrInicio.Text)
         cmdMO.Parameters.AddWithValue("@HrFin", dtpHrFin.Text)
-        myCount = cmdMO.ExecuteScalar
+        myCount = myCount + cmdMO.ExecuteScalar
         cmdMO = Nothing
 
         If myCount > 0 Then

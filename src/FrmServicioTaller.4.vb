@@ -315,7 +315,7 @@ mError:
                     MsgBox("La Solicitud No Tiene Estatus de Captura, No Es Posible Imprimirlo", MsgBoxStyle.Critical, "Estatus Incorrecto")
                     Exit Sub
                 End If
-            ElseIf TipoPedido <> "MO" Then
+            Else
 
                 NetVariables.NombreReporteCrystal = "rptPedidosTallerServicio.rpt"
 

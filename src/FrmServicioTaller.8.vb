@@ -299,7 +299,7 @@ L1:
             iServicioPreFacturado = 0
         End If
         EstatusServicio = DameEstatusServicioTaller(MovimientoTaller).ToUpper.Trim
-        EstatusCaso = DameEstatusCaso(MovimientoTaller).ToUpper.Trim
+        EstatusCaso = DameEstatusCaso(GridServicios.Rows(GridServicios.CurrentCell.RowIndex).Cells("ColidFolioCaso").Value.ToString).ToUpper.Trim
         ' Editing needs all three: service status SERVICIO, case ACTIVO and not pre-invoiced. The
         ' supervisor approval above is already spent when one of them blocks.
         If EstatusServicio.Trim.ToUpper <> "SERVICIO" Then MsgBox("El Servicio no cuenta con un estatus de Servicio no es posible modificar su informacion general", MsgBoxStyle.Exclamation, "Accion no Permitida") : Exit Sub

@@ -272,6 +272,10 @@ L0:
                 If Actualizar(sMovimiento) = True Then
                     MsgBox("Los Datos se Actualizaron Satisfactoriamente ", MsgBoxStyle.Information, "Actualizacion de Datos de Maquinaria ")
                 End If
+            Case 4
+                If Eliminar(MovimientoTaller) = True Then
+                    MsgBox("La Recepcion de Maquinaria Folio: " & Id_Recepcion & " Ha Sido Eliminada", MsgBoxStyle.Information, "Recepcion Eliminada")
+                End If
         End Select
         ' The screen goes back after any outcome, including a declined confirmation or a failed
         ' save.
@@ -353,6 +357,26 @@ L0:
 L0:
         Insertar = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( InsertarRecepcionMaquinaria )")
+    End Function
+    ''' <summary>
+    ''' Deletes the reception of the movement and frees its checklist for another reception.
+    ''' </summary>
+    Private Function Eliminar(sMov As String) As Boolean
+        On Error GoTo L0
+        Eliminar = False
+        Dim cmd As New SqlCommand("Delete From RecepcionMaquinaria Where Movimiento = @Movimiento", Glb_cnnServer)
+        cmd.Parameters.AddWithValue("@Movimiento", Trim(sMov))
+        If cmd.ExecuteNonQuery() <= 0 Then
+            MsgBox("La Recepcion de Maquinaria " & Trim(sMov) & " No Ha Sido Localizada, Refresca Los Datos", MsgBoxStyle.Critical, "Registro no Localizado")
+            Exit Function
+        End If
+        cmd = New SqlCommand("Update InspeccionMaq Set Movimiento = '' Where Movimiento = @Movimiento", Glb_cnnServer)
+        cmd.Parameters.AddWithValue("@Movimiento", Trim(sMov))
+        cmd.ExecuteNonQuery()
+        Return True
+L0:
+        Eliminar = False
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( EliminarRecepcionMaquinaria )")
     End Function
 
 

@@ -116,11 +116,10 @@ Partial Public Class FrmServicioTaller
     Private AutorizaFactura As String
     Private iServicioPreFacturado As Integer
     ''' <summary>
-    ''' These typed tables are Nothing until assigned; no instance is created here, so using one
-    ''' earlier throws NullReferenceException.
+    ''' These typed tables are created with the form and reused by every print.
     ''' </summary>
-    Private dtTempPedidosAlmacen As dsAlmacen.dtPedidosAlmacenDataTable
-    Private dtTempRptServicio As dsTaller.dtMovtosTallerDataTable
+    Private dtTempPedidosAlmacen As New dsAlmacen.dtPedidosAlmacenDataTable
+    Private dtTempRptServicio As New dsTaller.dtMovtosTallerDataTable
     ''' <summary>
     ''' A DataRow belongs to the table that created it. Adding it to a different table throws
     ''' ArgumentException; ImportRow or a new row is needed there.

@@ -84,7 +84,8 @@ L0:
     End Sub
     Private Sub DesActivaOpciones()
         btnAgregarMaq.Enabled = False
-        BtnEliminarMaq.Enabled = True
+        BtnEliminarMaq.Enabled = False
+        Button1.Enabled = False
 
     End Sub
     Private Sub Reset()
@@ -105,11 +106,14 @@ L0:
             txtModelo.Text = ""
             txtTipoMaquinaria.Text = ""
             txtSerie.Text = ""
+            txtContrato.Text = ""
+            GridMaquinaria.Rows.Clear()
         End If
     End Sub
 
     Private Sub ActivaControles()
         Me.TxtId_Cliente.Enabled = True
+        Me.txtContrato.Enabled = True
         Me.BtnBuscaCliente.Enabled = True
         Me.DpFechaContrato.Enabled = True
         Me.TxtConcepto.Enabled = True
@@ -117,6 +121,7 @@ L0:
 
     Private Sub DesActivaControles()
         Me.TxtId_Cliente.Enabled = False
+        Me.txtContrato.Enabled = False
         Me.BtnBuscaCliente.Enabled = False
         Me.DpFechaContrato.Enabled = False
         Me.TxtConcepto.Enabled = False
@@ -195,7 +200,7 @@ L0:
 
                 ' Rows.Add fills columns by position, so the value order must follow the column
                 ' order of GridMaquinaria.
-                GridMaquinaria.Rows.Add(DReg!Id_Maquinaria, Trim(DReg!TipoMaquinaria), Trim(DReg!Marca), Trim(DReg!Modelo), Trim(DReg!Serie), Format(DReg!fum, "dd/MM/yyyy hh:mm:ss"), Trim(DReg!Id_Usuario))
+                GridMaquinaria.Rows.Add(DReg!Id_Maquinaria, Trim(DReg!TipoMaquinaria), Trim(DReg!Marca), Trim(DReg!Modelo), Trim(DReg!Serie), "", "", Format(DReg!fum, "dd/MM/yyyy hh:mm:ss"), Trim(DReg!Id_Usuario), Trim(DReg!Movimiento))
                 Cont = Cont + 1
 
             Loop
@@ -216,11 +221,22 @@ L0:
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGridMaquina )")
     End Sub
 
-    Private Function InsertaMaquina(ByVal sTipo As String, sDepto As String, sConcepto As String) As Boolean
+    Private Function InsertaMaquina(ByVal sMovto As String, ByVal iId_Maquinaria As Integer) As Boolean
         On Error GoTo L0
 
         InsertaMaquina = False
         Me.Cursor = Cursors.WaitCursor
+        Dim Sel As String
+        Dim Cmd As SqlCommand
+        Sel = " Insert Into ServiciosContratoMaq (Movimiento, Id_Maquinaria, Estatus, Id_Usuario, Fum)"
+        Sel = Sel & " Values (@Movimiento, @Id_Maquinaria, 'Activo', @Id_Usuario, getdate())"
+        Cmd = New SqlCommand(Sel, Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Movimiento", sMovto.Trim)
+        Cmd.Parameters.AddWithValue("@Id_Maquinaria", iId_Maquinaria)
+        Cmd.Parameters.AddWithValue("@Id_Usuario", Glb_Usuario)
+        Cmd.ExecuteNonQuery()
+        Cmd = Nothing
+        InsertaMaquina = True
         Me.Cursor = Cursors.Default
 
         Exit Function
@@ -244,7 +260,7 @@ L0:
 
         GeneraReporteServicio = False
         Cmd = New SqlCommand(Sel, Glb_cnnServer)
-        Cmd.Parameters.AddWithValue("@Folio", GridServicios.Rows(GridServicios.CurrentCell.RowIndex).Cells("ColFolioServicio").Value)
+        Cmd.Parameters.AddWithValue("@Folio", GridServicios.Rows(GridServicios.CurrentCell.RowIndex).Cells("ColMovimiento").Value)
         DReg = Cmd.ExecuteReader
         Me.Cursor = Cursors.WaitCursor
 
@@ -386,7 +402,7 @@ L0:
         Return Sel
     End Function
 
-    Private Sub BtnReporteResumido_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReporteResumido_Click(sender As Object, e As EventArgs) Handles CmdReporte.Click
         Dim TabName As String
 
         TabName = Me.SSTab.SelectedTab.Name.Trim.ToUpper
@@ -401,7 +417,7 @@ L0:
             If Trim(UCase(Glb_TipoConexion)) = "REMOTO" Then
                 sConexRpt = "http://dwh.workshop.example/DWH/Reportes.aspx?"
             Else
-                sConexRpt = "http://192.168.1.1/DWH/Reportes.aspx?"
+                sConexRpt = System.Configuration.ConfigurationManager.AppSettings("UrlReportesDWH")
             End If
             ' The movement is escaped so characters such as '&' or spaces cannot break the query
             ' string. The base address depends on whether Glb_TipoConexion is REMOTO.
@@ -409,7 +425,7 @@ L0:
         End If
     End Sub
 
-    Private Sub CmdRefrescar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmdRefrescar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdRefrescar.Click
         RellenaGridServicios()
     End Sub
 
@@ -471,11 +487,7 @@ L0:
             Do While DReg.Read
                 ' Rows.Add fills columns by position, so the order of values here must follow the
                 ' designer's column order of GridServicios.
-                GridServicios.Rows.Add(Trim(DReg!Movimiento), Trim(DReg!Id_Cliente), Trim(DReg!Nombre), Format(DReg!FechaContrato, "dd/MM/yyyy"), Trim(DReg!Concepto), DReg!NMaq, Trim(DReg!Estatus), Format(DReg!fum, "dd/MM/yyyy hh:mm:ss"), DReg!Id_Usuario)
-
-                If Trim(DReg!id_FolioServicio) = "0" Then
-                    GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(1).Style.BackColor = Color.DarkOrchid
-                End If
+                GridServicios.Rows.Add(Trim(DReg!Movimiento), Trim(DReg!Id_Cliente), Trim(DReg!Nombre), Trim(DReg!Contrato), Format(DReg!FechaContrato, "dd/MM/yyyy"), Trim(DReg!Concepto), DReg!NMaq, Trim(DReg!Estatus), Format(DReg!fum, "dd/MM/yyyy hh:mm:ss"), DReg!Id_Usuario)
 
                 Select Case Trim(UCase(DReg!Estatus))
                     Case "ACTIVO"
@@ -607,7 +619,7 @@ L3:
         End If
     End Sub
 
-    Private Sub cmdBuscaClienteFiltro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdBuscaClienteFiltro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuscaClienteFiltro.Click
         On Error Resume Next
         ' frmSelCliente reports its choice through Glb_IdCliente, which is read once the dialog
         ' closes.
@@ -643,6 +655,7 @@ L3:
     Private Sub CmdNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdNuevo.Click
         Accion = 1
         ActivaControles()
+        ActivaOpciones()
         ' At this point the list tab is still selected, and Reset clears fields only on the data
         ' tab.
         Reset()
@@ -654,6 +667,7 @@ L3:
     Private Sub ActivaOpciones()
         btnAgregarMaq.Enabled = True
         BtnEliminarMaq.Enabled = True
+        Button1.Enabled = True
     End Sub
 
     Private Sub CmdModificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdModificar.Click
@@ -681,7 +695,8 @@ L3:
 
         If TraerDatos(sMovimiento) Then
             ActivaOpciones()
-            ResetTABS(2)
+            ActivaControles()
+            ResetTABS(1)
             Me.Text = My.Application.Info.ProductName & "( Modificar Datos de Recepcion de Maquinaria Folio: " & Id_Recepcion & " )"
         Else
             MsgBox("La Recepcion de Maquinaria Folio: " & Id_Recepcion & " No Ha Sido Localizada, Refresca Los Datos", MsgBoxStyle.Critical, "Registro no Localizado")
@@ -696,46 +711,33 @@ L3:
         Dim DReg As SqlDataReader
 
         Sel = ""
-        Sel = "   select  R.*,C.Id_cliente,C.nombre as Cliente,E.id_empresa as Empresa,s.id as id_Taller,s.Id_Sucursal as sucursal_taller,s2.id as id_Proveedor,s2.Id_Sucursal as sucursal_proveedor, "
-        Sel = Sel & " M2.marca,T.TipoMaquinaria,M.id_modelo,m3.modelo,M.serie,U.nombre as Recibio,R.id_usuario_Recibio,U.Nombre as NombreUsuario,U2.Usuario,coalesce(R.HorasServicio,0) HorasServicio, "
-        Sel = Sel & " C.Estatus as EstatusCliente "
-        Sel = Sel & " From RecepcionMaquinaria R "
-        Sel = Sel & " inner join Empresas E on E.id=R.id_Empresa "
-        Sel = Sel & " inner join sucursales S on S.id=R.id_sucursal_Taller and S.Id_empresa=E.Id_empresa "
-        Sel = Sel & " inner join sucursales S2 on S2.id=R.id_sucursal_Proveedor and S2.Id_empresa=E.Id_empresa"
-        Sel = Sel & " inner join Gob_Usuarios U on r.id_usuario_Recibio=u.id "
-        Sel = Sel & " inner join Gob_Usuarios U2 on r.id_usuario=U2.id "
-        Sel = Sel & " inner join Maquinaria M on M.Id_Maquinaria = R.Id_Maquinaria "
-        Sel = Sel & " inner join  Clientes C on M.id_cliente=C.Id_cliente  "
-        Sel = Sel & " inner join Marcas M2 on M.id_marca=M2.Id_marca "
-        Sel = Sel & " inner join ModeloMaquinaria  M3 on M.Id_Modelo =M3.Id_modelo"
-        Sel = Sel & " inner join TipoMaquinaria T on T.Id_TipoMaquinaria = M3.Id_TipoMaquinaria"
-        Sel = Sel & " Where R.Folio = @Folio"
+        Sel = "   select  S.*,C.Id_cliente,C.nombre as Cliente "
+        Sel = Sel & " From ServiciosContrato S "
+        Sel = Sel & " inner join  Clientes C on S.id_cliente=C.Id_cliente  "
+        Sel = Sel & " Where S.Movimiento = @Movimiento"
 
         Cmd = New SqlCommand(Sel, Glb_cnnServer)
-        Cmd.Parameters.AddWithValue("@Folio", sMovto.Trim)
+        Cmd.Parameters.AddWithValue("@Movimiento", sMovto.Trim)
         DReg = Cmd.ExecuteReader
         Dim Cont = 0
 
         If DReg.HasRows Then
-            ' If several receptions share the folio, each row overwrites the fields and the last
-            ' one read is what remains. sMovimiento is also replaced as a side effect.
+            ' sMovimiento is also replaced as a side effect.
             Do While DReg.Read
                 Cont = Cont + 1
-                Txt_Movto.Text = Trim(DReg!Folio)
+                Txt_Movto.Text = Trim(DReg!Movimiento)
                 lblEstatusServicio.Text = Trim(DReg!Estatus).ToUpper
 
-                ' Only the date part of FechaRecepcion is shown.
-                DpFechaContrato.Value = Format(DReg!FechaRecepcion, "dd/MM/yyyy")
+                ' Only the date part of FechaContrato is shown.
+                DpFechaContrato.Value = Format(DReg!FechaContrato, "dd/MM/yyyy")
 
                 sMovimiento = Trim(DReg!Movimiento)
                 TxtId_Cliente.Text = Trim(DReg!Id_Cliente)
                 TxtNomCliente.Text = Trim(DReg!Cliente)
-                txt_Id_Maquinaria.Text = DReg!Id_Maquinaria
+                txtContrato.Text = Trim(DReg!Contrato)
                 TxtConcepto.Text = DReg!Concepto
             Loop
-            ' True when at least one row matched. The inner joins mean a reception missing any
-            ' related row counts as not found.
+            ' True when the contract was found. Its machines are loaded below.
             TraerDatos = True
         Else
             TraerDatos = False
@@ -744,6 +746,7 @@ L3:
         DReg.Close()
         Cmd = Nothing
         DReg = Nothing
+        If TraerDatos Then RellenaGridMaquinas()
 
         Exit Function
 L0:
@@ -762,12 +765,11 @@ L0:
         End If
 
         Accion = 3
-        Id_Recepcion = GridServicios.Rows(GridServicios.CurrentCell.RowIndex).Cells("ColFolioServicio").Value.ToString
+        Id_Recepcion = GridServicios.Rows(GridServicios.CurrentCell.RowIndex).Cells("ColMovimiento").Value.ToString
         If TraerDatos(Id_Recepcion) Then
             ActivaOpciones()
             DesActivaControles()
-            ' With option 3, ResetTABS leaves the tabs unchanged.
-            ResetTABS(3)
+            ResetTABS(1)
             Me.Text = My.Application.Info.ProductName & "( Consultando Datos de Recepcion de Maquinaria Folio " & Trim(Id_Recepcion) & " )"
         Else
             MsgBox("El Registro de Recepcion de Maquinaria Folio : " & Trim(Id_Recepcion) & " No Ha Sido Localizada, Refresca Los Datos", MsgBoxStyle.Critical, "Registro no Localizado")
@@ -803,22 +805,26 @@ L0:
         If Eliminar(sMovimiento) Then
             MsgBox("El Registro se elimino Satisfactoriamente con Folio:" & Txt_Movto.Text & " Ha Sido Eliminado Correctamente", MsgBoxStyle.Information, "Recpecion  Eliminada")
             Reset()
-            ResetTABS(2)
+            RellenaGridServicios()
             DesActivaControles()
             ActivaAcciones()
             DesActivaOpciones()
         End If
         Me.Text = My.Application.Info.ProductName & "( Eliminar Resgistro de Recepcion de Maquinaria Folio : " & Trim(Id_Recepcion) & " )"
-        ' Accion is 4 here, so CmdAceptar_Click skips both the field checks and the Select and
-        ' only runs Regresar. This also happens when Eliminar returns False.
-        CmdAceptar_Click(sender, e)
 
     End Sub
 
     Private Function Eliminar(ByVal Movto As String) As Boolean
         On Error GoTo L0
+        Dim Cmd As SqlCommand
 
-        Return True
+        ' The contract is kept, cancelled.
+        Cmd = New SqlCommand("Update ServiciosContrato Set Estatus = 'CANCELADO', Id_Usuario = @Id_Usuario, Fum = getdate() Where Movimiento = @Movimiento", Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Id_Usuario", Glb_Usuario)
+        Cmd.Parameters.AddWithValue("@Movimiento", Movto.Trim)
+        Eliminar = Cmd.ExecuteNonQuery() > 0
+        Cmd = Nothing
+        Exit Function
 
 L0:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( EliminarRecepcionMaquinaira)")
@@ -846,6 +852,9 @@ L0:
         End If
         Select Case Accion
             Case 1
+                If Insertar() Then
+                    MsgBox("El Servicio por Contrato " & txtContrato.Text.Trim & " Ha Sido Registrado Satisfactoriamente con Movimiento [" & sMovimiento & "]", MsgBoxStyle.Information, "Alta de Servicio por Contrato")
+                End If
             Case 2
                 If MsgBox("Deseas Modificar el registro de Servicio por Contrato para el Cliente: " & TxtNomCliente.Text & " , con Movimiento [" & Txt_Movto.Text.Trim & "] ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.No Then
                     Exit Sub
@@ -873,15 +882,69 @@ L0:
     End Sub
 
     Private Function Actualizar(ByVal sMov As String) As Boolean
+        On Error GoTo L0
+        Dim Sel As String
+        Dim Cmd As SqlCommand
 
-        Return True
+        Actualizar = False
+        Sel = " Update ServiciosContrato Set Id_Cliente = @Id_Cliente, Contrato = @Contrato, FechaContrato = @FechaContrato,"
+        Sel = Sel & " Concepto = @Concepto, Id_Usuario = @Id_Usuario, Fum = getdate()"
+        Sel = Sel & " Where Movimiento = @Movimiento"
+        Cmd = New SqlCommand(Sel, Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Id_Cliente", TxtId_Cliente.Text.Trim)
+        Cmd.Parameters.AddWithValue("@Contrato", txtContrato.Text.Trim)
+        Cmd.Parameters.AddWithValue("@FechaContrato", DpFechaContrato.Value.Date)
+        Cmd.Parameters.AddWithValue("@Concepto", TxtConcepto.Text.Trim)
+        Cmd.Parameters.AddWithValue("@Id_Usuario", Glb_Usuario)
+        Cmd.Parameters.AddWithValue("@Movimiento", sMov.Trim)
+        Cmd.ExecuteNonQuery()
 
+        ' The machines of the contract are the ones left in the grid.
+        Cmd = New SqlCommand("Delete From ServiciosContratoMaq Where Movimiento = @Movimiento", Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Movimiento", sMov.Trim)
+        Cmd.ExecuteNonQuery()
+        Cmd = Nothing
+        For Each Renglon As DataGridViewRow In GridMaquinaria.Rows
+            If Not InsertaMaquina(sMov, Val(Renglon.Cells("ColId_Maquinaria").Value)) Then Exit Function
+        Next
+        Actualizar = True
+        Exit Function
+L0:
+        Actualizar = False
+        MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( ActualizarRegistroServicioxContrato )")
     End Function
 
-    Private Function Insertar(ByVal iFolioCaso As Integer) As Boolean
+    Private Function Insertar() As Boolean
         On Error GoTo L0
+        Dim Sel As String
+        Dim Cmd As SqlCommand
+        Dim iFolio As Integer
 
         Insertar = False
+        ' The movement of a new contract is its folio, the next after the last one.
+        Cmd = New SqlCommand("Select Coalesce(Max(Folio),0) + 1 From ServiciosContrato", Glb_cnnServer)
+        iFolio = Cmd.ExecuteScalar
+        sMovimiento = CStr(iFolio)
+
+        Sel = " Insert Into ServiciosContrato (Movimiento, Id_Empresa, Folio, Id_Cliente, Contrato, FechaContrato, Concepto, Estatus, Id_Usuario, Fum)"
+        Sel = Sel & " Values (@Movimiento, @Id_Empresa, @Folio, @Id_Cliente, @Contrato, @FechaContrato, @Concepto, 'ACTIVO', @Id_Usuario, getdate())"
+        Cmd = New SqlCommand(Sel, Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Movimiento", sMovimiento)
+        Cmd.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim)
+        Cmd.Parameters.AddWithValue("@Folio", iFolio)
+        Cmd.Parameters.AddWithValue("@Id_Cliente", TxtId_Cliente.Text.Trim)
+        Cmd.Parameters.AddWithValue("@Contrato", txtContrato.Text.Trim)
+        Cmd.Parameters.AddWithValue("@FechaContrato", DpFechaContrato.Value.Date)
+        Cmd.Parameters.AddWithValue("@Concepto", TxtConcepto.Text.Trim)
+        Cmd.Parameters.AddWithValue("@Id_Usuario", Glb_Usuario)
+        Cmd.ExecuteNonQuery()
+        Cmd = Nothing
+        Txt_Movto.Text = sMovimiento
+
+        For Each Renglon As DataGridViewRow In GridMaquinaria.Rows
+            If Not InsertaMaquina(sMovimiento, Val(Renglon.Cells("ColId_Maquinaria").Value)) Then Exit Function
+        Next
+        Insertar = True
 
         Exit Function
 L0:
@@ -907,7 +970,7 @@ L0:
         TxtId_Cliente.Focus()
     End Sub
 
-    Private Sub BtnBuscaMaquinaria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnBuscaMaquinaria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
         If TxtId_Cliente.Text.Trim.Length <= 0 Then
             MsgBox("Seleccione un Cliente ", MsgBoxStyle.Information, "Atencion")
@@ -935,5 +998,32 @@ L0:
             Me.TxtConcepto.SelectedText = Char.ToUpper(e.KeyChar)
             e.Handled = True
         End If
+    End Sub
+
+    Private Sub btnAgregarMaq_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregarMaq.Click
+        If Val(txt_Id_Maquinaria.Text) <= 0 Then
+            MsgBox("Selecciona la Maquinaria que se Agrega al Contrato", MsgBoxStyle.Information, "Atencion")
+            Exit Sub
+        End If
+        For Each Renglon As DataGridViewRow In GridMaquinaria.Rows
+            If Val(Renglon.Cells("ColId_Maquinaria").Value) = Val(txt_Id_Maquinaria.Text) Then
+                MsgBox("La Maquinaria " & txt_Id_Maquinaria.Text & " ya esta en el Contrato", MsgBoxStyle.Information, "Atencion")
+                Exit Sub
+            End If
+        Next
+        GridMaquinaria.Rows.Add(txt_Id_Maquinaria.Text, txtTipoMaquinaria.Text, txtMarca.Text, txtModelo.Text, txtSerie.Text, "", "", "", "", Txt_Movto.Text)
+        txt_Id_Maquinaria.Text = ""
+        txtMarca.Text = ""
+        txtModelo.Text = ""
+        txtTipoMaquinaria.Text = ""
+        txtSerie.Text = ""
+    End Sub
+
+    Private Sub BtnEliminarMaq_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEliminarMaq.Click
+        If GridMaquinaria.CurrentRow Is Nothing Then
+            MsgBox("Selecciona la Maquinaria que se Quita del Contrato", MsgBoxStyle.Information, "Atencion")
+            Exit Sub
+        End If
+        GridMaquinaria.Rows.Remove(GridMaquinaria.CurrentRow)
     End Sub
 End Class

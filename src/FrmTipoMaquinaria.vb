@@ -121,12 +121,12 @@ L0:
                 txtIVA.Text = drd.Item("iva")
                 TraerDatos = True
             End While
-            drd.Close()
-            drd = Nothing
-            Comando = Nothing
             ' The title changes only when a row was found.
             Me.Text = My.Application.Info.ProductName & " (" & RegLeidos & ") Tipo Maquinaria Encontrada "
         End If
+        drd.Close()
+        drd = Nothing
+        Comando = Nothing
         Exit Function
 L0:
         drd = Nothing

@@ -164,7 +164,7 @@ Partial Public Class frmAbcCasos
                 Grid.Rows.Add(Trim(Rec!Caso), _
                               Trim(Rec!Prioridad), _
                               Format(Rec!FechaCreacion, "dd/MM/yyyy"), _
-                              Trim(Rec!id_FolioServicio), _
+                              Trim(Rec!TipoCaso), _
                               UCase(Trim(Rec!Descripcion)), _
                               Trim(Rec!EstatusCaso), _
                               Trim(Rec!id_Cliente), _
@@ -347,7 +347,7 @@ ErrGrid:
                 ' The text must match the stored Tipo exactly as written here. Incoming calls use
                 ' image 1 and outgoing calls use image 0.
                 Select Case Trim(Rec!Tipo)
-                    Case "LLAMDA ENTRANTE"
+                    Case "LLAMADA ENTRANTE"
                         imagen = ListaImagenes.Images(1)
 
                     Case "LLAMADA SALIENTE"

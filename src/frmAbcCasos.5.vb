@@ -230,7 +230,7 @@ Error_ActualizaFolioCasoEnterado:
             .ShowDialog()
         End With
 
-        RellenaGridLlamadas(TxtFolioCaso.Text)
+        RellenaGridComentarios(TxtFolioCaso.Text)
     End Sub
 
 
@@ -413,7 +413,7 @@ Error_GeneraReportePedidos:
                 ' the case opened in VerDetalle.
                 .txtId_Genera.Text = CStr(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("colId_Genero").Value)
                 .txtFolioCaso.Text = Trim(FolioCaso)
-                .txtIdCliente.Text = Trim(id_ClienteCaso)
+                .txtIdCliente.Text = Trim(TxtIdCliente.Text)
                 .txtGeneraCaso.Text = txtGeneroCaso.Text
                 .txtNuevoEstatus.Text = "FINALIZADO"
                 .OptFinalizado.Checked = True

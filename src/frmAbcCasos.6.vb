@@ -80,7 +80,7 @@ Partial Public Class frmAbcCasos
         Consulta = Consulta & " inner join Pedidostaller P on P.Pedido=D.Pedido  "
         Consulta = Consulta & " Where P.Movimiento=CASOS.ServicioTaller ),'') AS FACTURA ,"
 
-        Consulta = Consulta & " COALESCE((Select MAX(D.Factura)  "
+        Consulta = Consulta & " COALESCE((Select MAX(D.Cotizacion)  "
         Consulta = Consulta & " FROM  PedidosTallerDet D  "
         Consulta = Consulta & " inner join Pedidostaller P on P.Pedido=D.Pedido  "
         Consulta = Consulta & " Where P.Movimiento=CASOS.ServicioTaller ),'') AS COTIZACION,"

@@ -863,7 +863,7 @@ Partial Class frmAbcCasos
         'ColPrioridadActividad
         '
         Me.ColPrioridadActividad.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
-        Me.ColPrioridadActividad.HeaderText = "Prioridad"
+        Me.ColPrioridadActividad.HeaderText = "Contacto"
         Me.ColPrioridadActividad.Name = "ColPrioridadActividad"
         Me.ColPrioridadActividad.Width = 73
         '

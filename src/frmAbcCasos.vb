@@ -97,10 +97,9 @@ Partial Public Class frmAbcCasos
     Private Id_GeneroCaso As Integer
 #Region "VARIABLES RESUMEN SERVICIO"
     ''' <summary>
-    ''' This typed table is Nothing until assigned. Any code that fills it for the service summary
-    ''' must create it first, or the first Rows access throws NullReferenceException.
+    ''' This typed table is created with the form and refilled for the service summary.
     ''' </summary>
-    Private dtTempRptServicio As dsAlmacen.dtMovtosTallerDataTable
+    Private dtTempRptServicio As New dsAlmacen.dtMovtosTallerDataTable
     ''' <summary>
     ''' A DataRow can only be added to the table whose NewRow created it. A row made from one table
     ''' and added to another throws, so keep rowTemp tied to the table that produced it.
@@ -111,10 +110,9 @@ Partial Public Class frmAbcCasos
 
 #Region "DATOS GENERALES SERVICIO PARA REPORTE"
     ''' <summary>
-    ''' This is also Nothing until assigned. It must be created before rows are added for the
-    ''' summarized service report.
+    ''' This is also created with the form and refilled for the summarized service report.
     ''' </summary>
-    Private dtTempRptCasosResumido As dsControlTaldedex.dtCasosServicioResumidoDataTable
+    Private dtTempRptCasosResumido As New dsControlTaldedex.dtCasosServicioResumidoDataTable
 
 #End Region
 

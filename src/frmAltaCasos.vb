@@ -136,7 +136,7 @@ errHandler:
         ' The expiry date is always sent; the "SI"/"NO" flag tells whether it applies. The case
         ' stores the assigned user's SelectedValue (an id), while the email uses that combo's
         ' display text.
-        If InsertaCaso(Format(Me.DpFechaCreacion.Value, "yyyy/MM/dd"), Trim(Glb_Id_Empresa), Trim(CboSucursal.Text), Trim(Me.TxtIdCliente.Text), Trim("0"), Trim(Me.CmbTipoCaso.Text), Trim(Me.CmbEstatus.Text), 0, Trim(Me.CmbOrigen.Text), Trim(Me.CmbPrioridad.Text), Trim(Vence), Format(Me.DpFechaVence.Value, "yyyy/MM/dd"), Trim(Me.TxtDescripcion.Text), Trim(Me.CmbUsuarioAsignado.SelectedValue), 0, Format(Date.Now, "yyyy/MM/dd hh:mm:ss"), Glb_Usuario) = True Then
+        If InsertaCaso(Format(Me.DpFechaCreacion.Value, "yyyy/MM/dd"), Trim(Glb_Id_Empresa), Trim(CboSucursal.Text), Trim(Me.TxtIdCliente.Text), Trim("0"), Trim(Me.CmbTipoCaso.Text), Trim(Me.CmbEstatus.Text), 0, Trim(Me.CmbOrigen.Text), Trim(Me.CmbPrioridad.Text), Trim(Vence), Format(Me.DpFechaVence.Value, "yyyy/MM/dd"), Trim(Me.TxtDescripcion.Text), Trim(Me.CmbUsuarioAsignado.SelectedValue), 0, Format(Date.Now, "yyyy/MM/dd HH:mm:ss"), Glb_Usuario) = True Then
             MsgBox("El Caso se Registro Correctamente", MsgBoxStyle.Information, "Caso Registrado")
             If Me.ChkEnviarCorreo.Checked = True Then
                 Call Me.EnviarCorreoAltaCaso()
@@ -164,7 +164,7 @@ errHandler:
         Me.DpFechaCreacion.Value = Format(Date.Today, "dd/MM/yyyy")
         Me.TxtIdCliente.Text = ""
         Me.TxtNomCliente.Text = ""
-        Me.CmbTipoCaso.Text = "CONSULTA"
+        Me.CmbTipoCaso.Text = "INFORMACION"
         Me.CmbEstatus.Text = "ACTIVO"
         Me.CmbOrigen.Text = "TELEFONO"
         Me.CmbPrioridad.Text = "NORMAL"
@@ -213,6 +213,10 @@ errHandler:
         Call pubRellenarCboSucursales(CboSucursal, Glb_Id_Empresa, New String() {Glb_GrupoUsuario, False, TrcId_Opcion.RegistraCliente})
         Call Conexiones.pubRellenarCboUsuarios(CmbUsuarioAsignado, True)
 
+    End Sub
+
+    Private Sub ChkVence_CheckedChanged(sender As Object, e As EventArgs) Handles ChkVence.CheckedChanged
+        Me.DpFechaVence.Enabled = Me.ChkVence.Checked
     End Sub
     
 End Class

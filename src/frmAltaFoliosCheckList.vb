@@ -185,22 +185,24 @@ L0:
     Private Sub RellenaDatatable()
         On Error GoTo L0
         Dim Sql As String = ""
-        Sql += " SELECT F.Id_Sucursal,F.Cve_Sucursal,F.Folio,F.Usado , I.Tipo,I.Movimiento,F.Fum,F.Id_Usuario "
+        Sql += " SELECT F.Serie,F.Folio,F.Usado , I.Tipo,I.Movimiento,F.Fum,F.Id_Usuario "
         Sql += " From "
         Sql += " Folios_InspeccionMAQ F"
         Sql += " Left join InspeccionMaq I on F.Folio = I.Folio  "
-        Sql += " and F.Cve_Sucursal =i.cve_sucursal "
-        Sql += " WHERE F.FOLIO BETWEEN " & Trim(RangoFolio1) & " and " & Trim(RangoFolio2)
+        Sql += " and F.Serie =i.Serie "
+        Sql += " WHERE F.Id_Empresa = @Id_Empresa and F.Serie = @Serie and F.FOLIO BETWEEN " & Trim(RangoFolio1) & " and " & Trim(RangoFolio2)
         Sql += " ORDER by F.Folio Asc"
         Me.Cursor = Cursors.WaitCursor
         Dim cmd As New SqlCommand(Sql, Glb_cnnServer)
+        cmd.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim)
+        cmd.Parameters.AddWithValue("@Serie", txtSerieConsulta.Text)
         Dim Rs As SqlDataReader = cmd.ExecuteReader
         ' The table belongs to the form and is reused, so it is cleared before every print.
         dtTempInspeccionMaquinaria.Rows.Clear()
         If Rs.HasRows Then
             Do While Rs.Read
                 dtTempInspeccionMaquinaria.Rows.Add( _
-                            (Trim(Rs.Item("Cve_Sucursal")) & Trim(Rs.Item("FOLIO"))))
+                            (Trim(Rs.Item("Serie")) & Trim(Rs.Item("FOLIO"))))
             Loop
         End If
 
@@ -248,13 +250,11 @@ L0:
         If Not (Trim(TxtRangoFolio1.Text) = "" And Trim(TxtRangoFolio2.Text) = "") And GbRangoFolios.Visible = True Then
             Dim Num1 As Integer = Convert.ToInt32(TxtRangoFolio1.Text)
             Dim Num2 As Integer = Convert.ToInt32(TxtRangoFolio2.Text)
-            ' Equal bounds are refused too, so an issued range always has at least two folios. For
-            ' example, 5 to 5 is rejected.
-            If Num1 >= Num2 Then
+            If Num1 > Num2 Then
                 MsgBox("El rango 1 no puede ser mayor al rango 2.", MsgBoxStyle.Critical, "Rango erroneo")
                 Exit Sub
             End If
-            If Num1 < Num2 Then
+            If Num1 <= Num2 Then
                 Call InsertaFolioRango()
                 Call RellenaGrid()
             End If
@@ -263,7 +263,7 @@ L0:
     Private Sub CmdImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdImprimir.Click
         Dim frm As New FrmReporte
         NombreReporteCrystal = "InspeccionMaquinaria.rpt"
-        Reporte.Load("C:\NetVOficina\NetTaller\Reportes\" & NombreReporteCrystal)
+        Reporte.Load(GlbRutaAccesoReportes & "\" & NombreReporteCrystal)
         ' The table must be filled before SetDataSource, because the report reads the rows present
         ' at that moment.
         Call RellenaDatatable()

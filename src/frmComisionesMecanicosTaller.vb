@@ -61,8 +61,14 @@ Public Class frmComisionesMecanicosTaller
 
     Private Sub BtnReporte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReporte.Click
         If MsgBox("Deseas Generar el Reporte del Catalogo de Empleados ? ", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Generar Reporte de Empleados") = vbYes Then
-
-
+            ' The report shows the lines of the last refresh.
+            Dim FrmImprimir As New FrmReporte
+            NombreReporteCrystal = "rptComisionesMecanicosTaller.rpt"
+            Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+            Reporte.SetDataSource(dtDetalleComisiones)
+            FrmImprimir.Visor.ReportSource = Reporte
+            FrmImprimir.WindowState = FormWindowState.Maximized
+            FrmImprimir.Show()
         End If
     End Sub
 
@@ -109,6 +115,8 @@ Public Class frmComisionesMecanicosTaller
 
         dtDetalleComisiones.Rows.Clear()
         Grid.Rows.Clear()
+        txtTotalMO.Text = FormatCurrency(0, 2)
+        txtComision.Text = FormatCurrency(0, 2)
 
         Barra.Minimum = 0
         Barra.Value = 0
@@ -159,9 +167,8 @@ Public Class frmComisionesMecanicosTaller
             Next
 
             ' This is the totals row. It has one value per grid column in grid order, with blanks
-            ' where a sum would mean nothing, such as prices and text. If every value in a summed
-            ' column is null, Compute returns DBNull, the format call raises, and control jumps to
-            ' L0.
+            ' where a sum would mean nothing, such as prices and text. sp_ComisionesMO returns 0,
+            ' never null, in every summed column, so Compute always has a number to format.
             Grid.Rows.Add("", "", "", "", "", "", "", FormatNumber(dtDetalleComisiones.Compute("SUM(HorasReales)", ""), 2), _
                           FormatNumber(dtDetalleComisiones.Compute("SUM(HorasFacturables)", ""), 2), _
                           "", _

@@ -182,9 +182,8 @@ Partial Public Class frmInvFisicos
     Private Function EstableceSql() As String
         Dim lsSql As String = ""
         lsSql = lsSql & " select F.Movimiento,F.Id_Sucursal,F.Ejercicio,F.Periodo,   "
-        ' An open count has no closing date, so the opening date is returned in its place. This
-        ' keeps Format from ever receiving a null FechaCierre.
-        lsSql = lsSql & " Coalesce(F.Estatus,0) as Estatus ,F.FechaApertura,coalesce(F.FechaCierre,F.FechaApertura) as FechaCierre,"
+        ' An open count has no closing date: its FechaCierre comes back null and shows blank.
+        lsSql = lsSql & " Coalesce(F.Estatus,0) as Estatus ,F.FechaApertura,F.FechaCierre,"
         lsSql = lsSql & " (select nombre from Gob_Usuarios where id=F.responsable) as Responsable,"
         ' The cost totals are the detail rows' CostoPromedio times system stock and times physical
         ' stock, summed per movement.
@@ -257,7 +256,7 @@ Partial Public Class frmInvFisicos
                             lDr("Periodo"), _
                             Trim(lstrEstatus), _
                             Format(lDr("FechaApertura"), "dd/MM/yyyy"), _
-                            Format(lDr("FechaCierre"), "dd/MM/yyyy"), _
+                            IIf(IsDBNull(lDr("FechaCierre")), "", Format(lDr("FechaCierre"), "dd/MM/yyyy")), _
                             Trim(lDr("Responsable")), _
                             FormatNumber(lDr("CostoTotalSistema"), 2), _
                             FormatNumber(lDr("CostoTotalFisico"), 2), _

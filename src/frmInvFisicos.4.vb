@@ -61,7 +61,7 @@ Partial Public Class frmInvFisicos
 
         If MsgBox("Deseas Eliminar El Registro de Inventario : " + Trim(InvMovimiento) + " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.Yes Then
 
-            Dim ResultadoSp() As String = New String(2) {}
+            Dim ResultadoSp() As String = SP_CancelaInvFisico(InvMovimiento)
             If ResultadoSp(0).ToString.Trim = "0" Then
                 MsgBox("El Registro de Inventarios  " + InvMovimiento.Trim + " se ha eliminado satisfactoriamente ", MsgBoxStyle.Exclamation, "Atencion")
                 RellenaGrid()
@@ -119,7 +119,7 @@ errores:
                 cboSucursal.Text = Trim(OReader.Item("id_sucursal"))
                 txtMovimiento.Text = Trim(OReader.Item("Movimiento"))
                 CboEjercicio.Text = OReader.Item("Ejercicio")
-                CboMes.SelectedValue = OReader.Item("Periodo")
+                CboMes.Text = OReader.Item("Periodo")
                 TxtEjercicio.Text = OReader.Item("Ejercicio")
                 TxtMes.Text = OReader.Item("Periodo")
                 ' Only statuses 0 and 1 set the label. Any other value leaves the previous text in
@@ -295,14 +295,15 @@ errores:
         End If
 
 
-        ' The parameter order is company, branch, year, period, responsible. Year and period are
-        ' taken from TxtEjercicio and TxtMes, not from the combos validated above.
+        ' The parameter order is company, branch, year, period, responsible and, when editing,
+        ' the movement. Year and period come from the combos validated above.
         Dim [ParamArray](5) As String
         [ParamArray](0) = Glb_Id_Empresa.Trim
         [ParamArray](1) = cboSucursal.Text.Trim
-        [ParamArray](2) = TxtEjercicio.Text
-        [ParamArray](3) = TxtMes.Text
+        [ParamArray](2) = CboEjercicio.Text
+        [ParamArray](3) = CboMes.Text
         [ParamArray](4) = CboResponsable.SelectedValue
+        [ParamArray](5) = txtMovimiento.Text.Trim
 
         Dim ResultadoSp() As String = New String(3) {}
 
@@ -329,7 +330,7 @@ errores:
 
             Case 2
 
-
+                ResultadoSp = SP_ActualizaInvFisico([ParamArray], DpFechaApertura.Value)
                 If Val(ResultadoSp(2)) = 0 Then
                     If (SP_UpdateInventFisicosDet(dtDetalleInvFisico)) Then
                         MsgBox("El Inventario Fisico " + Trim(txtMovimiento.Text) + " se ha modificado satisfactoriamente", MsgBoxStyle.Information, "Registro de Inventarios")
@@ -468,13 +469,15 @@ errores:
 
                 Movimiento = Me.GridArti.Rows(e.RowIndex).Cells("MovimientoDet").Value
                 Articulo = Me.GridArti.Rows(e.RowIndex).Cells("Articulo").Value
+                RowTemDetalle = CType(Me.GridArti.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
                 ' An emptied cell counts as 0, so clearing a count saves zero stock rather than
                 ' leaving the old value.
                 CantidadNueva = IIf(IsDBNull(Me.GridArti.Rows(e.RowIndex).Cells("ExistenciaFisica").Value), 0, Me.GridArti.Rows(e.RowIndex).Cells("ExistenciaFisica").Value)
                 ExistenciaSistema = Me.GridArti.Rows(e.RowIndex).Cells("ExistenciaSistema").Value
-                ' The row is written by the grid's row index, so this relies on GridArti still
-                ' showing dtDetalleInvFisico rows in their original order.
-                dtDetalleInvFisico.Rows(e.RowIndex).Item("ExistenciaFisica") = CantidadNueva
+                ' The row is the table row the grid row shows, however the grid is sorted. The
+                ' physical cost follows the counted quantity.
+                RowTemDetalle.Item("ExistenciaFisica") = CantidadNueva
+                RowTemDetalle.Item("CostoTotalExistenciaFisica") = RowTemDetalle.Item("CostoPromedio") * CantidadNueva
                 ' Diferencia is system stock minus counted stock. For example, system 10 and
                 ' counted 7 give 3, recorded as AjusteSalidas 3; system 10 and counted 12 give -2,
                 ' recorded as AjusteEntradas 2. When the two match, both adjustments stay 0,
@@ -489,11 +492,11 @@ errores:
                 End If
 
 
-                dtDetalleInvFisico.Rows(e.RowIndex).Item("DIFERENCIA") = Diferencia
+                RowTemDetalle.Item("DIFERENCIA") = Diferencia
                 GridArti.Rows(e.RowIndex).Cells("DIFERENCIA").Value = Diferencia
-                dtDetalleInvFisico.Rows(e.RowIndex).Item("AJUSTESALIDAS") = AjusteSalidas
+                RowTemDetalle.Item("AJUSTESALIDAS") = AjusteSalidas
                 GridArti.Rows(e.RowIndex).Cells("AJUSTESALIDAS").Value = AjusteSalidas
-                dtDetalleInvFisico.Rows(e.RowIndex).Item("AJUSTEENTRADAS") = AjusteEntradas
+                RowTemDetalle.Item("AJUSTEENTRADAS") = AjusteEntradas
                 GridArti.Rows(e.RowIndex).Cells("AJUSTEENTRADAS").Value = AjusteEntradas
                 ' The cell is locked once edited, so each counted quantity can be entered only
                 ' once per load of the detail.
@@ -516,11 +519,11 @@ errores:
                 ' show unsaved figures.
                 If (Val(ResultadoSp(0)) <> 0) Then
                     Me.GridArti.CurrentCell.Value = 0
-                    dtDetalleInvFisico.Rows(e.RowIndex).Item("DIFERENCIA") = 0
+                    RowTemDetalle.Item("DIFERENCIA") = 0
                     GridArti.Rows(e.RowIndex).Cells("DIFERENCIA").Value = 0
-                    dtDetalleInvFisico.Rows(e.RowIndex).Item("AJUSTESALIDAS") = 0
+                    RowTemDetalle.Item("AJUSTESALIDAS") = 0
                     GridArti.Rows(e.RowIndex).Cells("AJUSTESALIDAS").Value = 0
-                    dtDetalleInvFisico.Rows(e.RowIndex).Item("AJUSTEENTRADAS") = 0
+                    RowTemDetalle.Item("AJUSTEENTRADAS") = 0
                     GridArti.Rows(e.RowIndex).Cells("AJUSTEENTRADAS").Value = 0
 
                     MsgBox("El Registro de Inventarios No Pudo Actualizar Correctamente El Fisico, verifique informacion e intente nuevamente ", MsgBoxStyle.Information, "Registro Detalle Inventarios")
@@ -536,7 +539,8 @@ errores:
 
                 Movimiento = Me.GridArti.Rows(e.RowIndex).Cells("MovimientoDet").Value
                 Articulo = Me.GridArti.Rows(e.RowIndex).Cells("Articulo").Value
-                dtDetalleInvFisico.Rows(e.RowIndex).Item("ARANCEL") = Me.GridArti.Rows(e.RowIndex).Cells("ARANCEL").Value
+                RowTemDetalle = CType(Me.GridArti.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
+                RowTemDetalle.Item("ARANCEL") = Me.GridArti.Rows(e.RowIndex).Cells("ARANCEL").Value
                 Me.GridArti.CurrentCell.ReadOnly = True
                 Me.GridArti.Rows(e.RowIndex).Cells("ARANCEL").Style.BackColor = Color.White
                 Me.GridArti.Rows(e.RowIndex).Cells("ARANCEL").Style.ForeColor = Color.Maroon
@@ -552,7 +556,7 @@ errores:
                 ' On failure the tariff is cleared in both the table and the grid.
                 If (Val(ResultadoSp(0)) <> 0) Then
                     Me.GridArti.CurrentCell.Value = 0
-                    dtDetalleInvFisico.Rows(e.RowIndex).Item("ARANCEL") = ""
+                    RowTemDetalle.Item("ARANCEL") = ""
                     GridArti.Rows(e.RowIndex).Cells("ARANCEL").Value = ""
 
                     MsgBox("El Registro de Inventarios No Pudo Actualizar Correctamente el Arancel, verifique informacion e intente nuevamente ", MsgBoxStyle.Information, "Registro Detalle Inventarios")

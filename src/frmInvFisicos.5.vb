@@ -157,8 +157,16 @@ Partial Public Class frmInvFisicos
                         dtDetalleInvFisico.Rows.Add(row)
                     End If
                 Loop
+                ' The differences, adjustments and physical costs follow the new counts.
+                For Each row In dtDetalleInvFisico.Rows
+                    row("Diferencia") = row("ExistenciaSistema") - row("ExistenciaFisica")
+                    row("AjusteEntradas") = IIf(row("Diferencia") < 0, -row("Diferencia"), 0)
+                    row("AjusteSalidas") = IIf(row("Diferencia") > 0, row("Diferencia"), 0)
+                    row("CostoTotalExistenciaFisica") = row("CostoPromedio") * row("ExistenciaFisica")
+                Next
                 ' The table is rebound only after the whole file has been read.
                 GridArti.DataSource = dtDetalleInvFisico
+                TotalesInFisico()
 
             End Using 'cierra el archivo disco
         End If

@@ -43,9 +43,9 @@ Partial Public Class frmOrdenServicio
 
         dtDetallePedidoMO.Columns.Add("Descripcion", GetType(String))
         dtDetallePedidoMO.Columns.Add("PrecioVenta", GetType(String))
-        dtDetallePedidoMO.Columns.Add("ImportePrecioVenta", GetType(Integer))
+        dtDetallePedidoMO.Columns.Add("ImportePrecioVenta", GetType(Decimal))
         dtDetallePedidoMO.Columns.Add("Iva", GetType(String))
-        dtDetallePedidoMO.Columns.Add("ImpIvaPrecioVenta", GetType(Integer))
+        dtDetallePedidoMO.Columns.Add("ImpIvaPrecioVenta", GetType(Decimal))
         dtDetallePedidoMO.Columns.Add("SubtotalPrecioVenta", GetType(String))
         dtDetallePedidoMO.Columns.Add("Pedido", GetType(String))
 
@@ -296,6 +296,15 @@ Partial Public Class frmOrdenServicio
 
             End If
 
+
+            ' The caller's filter: the workshop service (SERVICIO TALLER) or the case of the orders.
+            If TxtFiltro.Text.Trim.Length > 0 Then
+                If CboFiltrar.Text.Trim.ToUpper = "CASO" Then
+                    sSql = sSql & " And S.FolioCaso = @Filtro"
+                Else
+                    sSql = sSql & " And S.MovimientoTaller = @Filtro"
+                End If
+            End If
 
             If txtOCFiltro.Text.Trim.Length > 0 Then
                 sSql = sSql & " And s.orden ='" & Replace(txtOCFiltro.Text.Trim, "'", "''") & "'"

@@ -13,6 +13,7 @@ Partial Public Class frmOrdenServicio
         Dim sSel As String = ""
         sSel = EstableceSql(1)
         Dim xComando As SqlCommand = New SqlCommand(sSel, Glb_cnnServer)        'Crear instruccion de SQL
+        If TxtFiltro.Text.Trim.Length > 0 Then xComando.Parameters.AddWithValue("@Filtro", TxtFiltro.Text.Trim)
         Dim xRegistros As SqlDataReader = xComando.ExecuteReader()     'Crear lector de informacion
         Dim xNoReg As Integer = 0
 

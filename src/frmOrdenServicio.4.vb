@@ -109,9 +109,8 @@ Partial Public Class frmOrdenServicio
                 Param(8) = CasoSel
 
 
-                ' The confirmation and update run only while GridMO has no rows. In every case
-                ' execution continues to the reset below.
-                If Not GridMO.Rows.Count > 0 Then
+                ' The confirmation and update run whether or not GridMO has rows; a failed update
+                ' stops before the reset below.
                     Dim Msg
                     Msg = MsgBox("Deseas Modificar la Ordenes de Servcio : " & Trim(txtMovimiento.Text) & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar")
                     If Msg = vbNo Then
@@ -124,7 +123,6 @@ Partial Public Class frmOrdenServicio
                         MsgBox("El documento no se modifico verifique informacion  ", MsgBoxStyle.Information, "Ordenes de Servcio")
                         Exit Sub
                     End If
-                End If
         End Select
         ' AccionOS must be 0 before ResetTABS so that it switches to the consultation tab.
         AccionOS = 0
@@ -473,7 +471,7 @@ MyErr:
             lblCaso.Text = ""
             lblAsuntoCaso.Text = ""
             lblServicioTaller.Text = ""
-            sPedidoTallerMO = ""
+            lblPedidoMO.Text = ""
         Else
             lblCaso.Text = nCasoServicio
             lblAsuntoCaso.Text = sAsuntoCasoServicio

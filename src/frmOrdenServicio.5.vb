@@ -10,8 +10,8 @@ Partial Public Class frmOrdenServicio
 
 
     ''' <summary>
-    ''' A non-numeric id clears both filter boxes; the name lookup runs only while TxtNomEmpleado is
-    ''' empty. Errors are ignored by On Error Resume Next.
+    ''' A non-numeric id clears both filter boxes; the name lookup runs only while txtEmpleadoFiltro
+    ''' is empty. Errors are ignored by On Error Resume Next.
     ''' </summary>
     Private Sub txtId_EmpleadoFiltro_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtId_EmpleadoFiltro.LostFocus
         On Error Resume Next
@@ -19,7 +19,7 @@ Partial Public Class frmOrdenServicio
             txtId_EmpleadoFiltro.Text = ""
             txtEmpleadoFiltro.Text = ""
         Else
-            If Not Len(TxtNomEmpleado.Text.Trim) > 0 Then
+            If Not Len(txtEmpleadoFiltro.Text.Trim) > 0 Then
                 txtEmpleadoFiltro.Text = TraeEmpleado(CInt(Trim(txtId_EmpleadoFiltro.Text)))
             End If
         End If

@@ -54,12 +54,12 @@ Partial Public Class frmOrdenServicio
     ''' until Commit or Rollback is called.
     ''' </summary>
     Dim Transa As SqlTransaction
-    Dim dtDetallePedidoMO As DataTable
+    Dim dtDetallePedidoMO As New DataTable
     ''' <summary>
     ''' This is a typed table from dsTaller, so its columns are checked when the code is compiled.
     ''' The untyped dtDetallePedidoMO only resolves column names when the code runs.
     ''' </summary>
-    Dim dtOrdenServicio As dsTaller.dtOrdenServicioDataTable
+    Dim dtOrdenServicio As New dsTaller.dtOrdenServicioDataTable
     Dim RowTemDetalle As DataRow
     Dim sEmpresa As String
     Dim iOpcEx1 As Integer '1=Busca texto en cualquier parte, 2=Busca coicidencia exacta de texto, 3=Filtria cuando empieza como el texto

@@ -111,8 +111,6 @@ Err:
         Me.Cursor = Cursors.WaitCursor
         Me.GridComentarios.Rows.Clear()
 
-        Me.Text = CUANTOSFILAS & " Comentarios Encontrados"
-
 
         Dim cmd As New SqlClient.SqlCommand(SqlStr, Glb_cnnServer)
         cmd.Parameters.AddWithValue("@Caso", Trim(Me.txtFolioCaso.Text))
@@ -127,6 +125,7 @@ Err:
                 T = T + 1
             Loop
         End If
+        Me.Text = T & " Comentarios Encontrados"
         Me.Cursor = Cursors.Default
         rs.Close()
         rs = Nothing

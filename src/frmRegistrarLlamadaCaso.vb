@@ -47,8 +47,7 @@ Public Class frmRegistrarLlamadaCaso
 
                 ' Values fill the grid columns by position, so this order must follow the column
                 ' order set in the designer.
-                GridActividades.Rows.Add(Trim(drd("Id")), Trim(drd("Tipo")), Format(drd("Fecha"), "dd/MM/yyyy"),
-                                         Trim(drd("Contacto")),
+                GridActividades.Rows.Add(Trim(drd("Id")), Nothing, Trim(drd("Tipo")), Format(drd("Fecha"), "dd/MM/yyyy"),
                                          Trim(drd("Observaciones")), Trim(drd("Id_Usuario")))
                 Ren = Ren + 1
 
@@ -127,7 +126,7 @@ Public Class frmRegistrarLlamadaCaso
         If InsertaLlamadaCaso(Format(DpFechaCreacion.Value, "yyyy/MM/dd"), Trim(txtFolioCaso.Text),
                               CStr(IIf(Len(Trim(TxtIdContacto.Text)) <= 0, 0, TxtIdContacto.Text)),
                               Trim(CmbTipoLlamada.Text),
-                              Trim(TxtDescripcion.Text), Format(System.DateTime.Now, "yyyy/MM/dd hh:mm:ss"), Trim(Glb_Usuario)) = True Then
+                              Trim(TxtDescripcion.Text), Format(System.DateTime.Now, "yyyy/MM/dd HH:mm:ss"), Trim(Glb_Usuario)) = True Then
             MsgBox("La " & Trim(CmbTipoLlamada.Text) & " Se Registro Correctamente", vbInformation, "Llamada Registrada")
             RellenaGridLlamadas()
 

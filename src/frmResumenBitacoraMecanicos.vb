@@ -82,17 +82,18 @@ Public Class frmResumenBitacoraMecanicos
         Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
         Sql = Sql _
         & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
-        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = 3)  AND " _
-        & " year(b.fecha)=2014 and month(b.Fecha) =9" _
+        & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
+        & " year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
         & " ) AS HORASLABORADAS,"
 
         Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
-        Sql = Sql & " INNER JOIN RecepcionMaquinaria R ON B.Servicio =R.Movimiento "
+        Sql = Sql & " WHERE EXISTS (SELECT R.Movimiento FROM RecepcionMaquinaria R "
         Sql = Sql & " INNER JOIN facturas F ON F.MovimientoTaller=R.MOVIMIENTO"
-        ' Billed hours count only MO or MOP lines commissioned to the same employee, on invoices
-        ' with status NORMAL tied to that workshop reception.
+        ' Billed hours count the logged hours of services with MO or MOP lines commissioned to the
+        ' same employee, on invoices with status NORMAL tied to that workshop reception; each
+        ' logged entry counts once, however many such lines there are.
         Sql = Sql & " INNER JOIN facturasdet FD ON FD.MOVIMIENTO=F.movimiento AND FD.Id_Empleado_Comision =B.ID_EMPLEADO   AND FD.ARTICULO IN ('MO','MOP')"
-        Sql = Sql & " WHERE F.estatus ='NORMAL'"
+        Sql = Sql & " WHERE B.Servicio =R.Movimiento AND F.estatus ='NORMAL')"
         Sql = Sql _
         & " AND B.Id_Empleado=E.ID_EMPLEADO AND " _
         & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " _
@@ -129,11 +130,16 @@ Public Class frmResumenBitacoraMecanicos
         Dim tmpEfiencia As Integer = 0
         If Data.HasRows = True Then
             Do While Data.Read
+                ' Hours worked and invoiced in the week; the efficiency is the invoiced share of
+                ' the hours worked, in percent.
+                tmpKm = IIf(IsDBNull(Data("HorasLaboradas")), 0, Data("HorasLaboradas"))
+                tmpHoras = IIf(IsDBNull(Data("HorasFacturadas")), 0, Data("HorasFacturadas"))
+                tmpEfiencia = IIf(tmpKm = 0, 0, tmpHoras * 100 / tmpKm)
                 ' The values must follow the designer column order: Puesto, Nombre, Monday to
                 ' Sunday, then the four hour and efficiency columns. A day with no log comes back
                 ' as DBNull and is shown as 0.
                 Grid.Rows.Add( _
-                    Data("Puesto"), Trim(Data("Empleado")), IIf(IsDBNull(Data("Lunes")), 0, Data("Lunes")), IIf(IsDBNull(Data("Martes")), 0, Data("Martes")), IIf(IsDBNull(Data("Miercoles")), 0, Data("Miercoles")), IIf(IsDBNull(Data("Jueves")), 0, Data("Jueves")), IIf(IsDBNull(Data("Viernes")), 0, Data("Viernes")), IIf(IsDBNull(Data("Sabado")), 0, Data("Sabado")), IIf(IsDBNull(Data("Domingo")), 0, Data("Domingo")), Trim(tmpKm), Trim(tmpHoras), Trim(tmpEfiencia), 0)
+                    Data("Puesto"), Trim(Data("Empleado")), IIf(IsDBNull(Data("Lunes")), 0, Data("Lunes")), IIf(IsDBNull(Data("Martes")), 0, Data("Martes")), IIf(IsDBNull(Data("Miercoles")), 0, Data("Miercoles")), IIf(IsDBNull(Data("Jueves")), 0, Data("Jueves")), IIf(IsDBNull(Data("Viernes")), 0, Data("Viernes")), IIf(IsDBNull(Data("Sabado")), 0, Data("Sabado")), IIf(IsDBNull(Data("Domingo")), 0, Data("Domingo")), Trim(tmpKm), Trim(tmpHoras), Trim(tmpKm - tmpHoras), Trim(tmpEfiencia))
                 Renglon = Renglon + 1
 
             Loop
@@ -211,69 +217,39 @@ Err_Renamed:
         ' The viewer opens only when GeneraReporteProduccion reports success.
         If GeneraReporteProduccion() = True Then
             Dim Forma As New FrmReporte
-            NombreReporteCrystal = "rptProdLeche.rpt"
-            Forma.Text = "Reporte de Produccion Mensual : " & Trim(CboEjercicio.Text) & " - " & Trim(CboMes.Text)
+            Dim Reporte As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            NombreReporteCrystal = "rptResumenBitacoraMecanicos.rpt"
+            Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+            Reporte.SetDataSource(dtResumen)
+            Forma.Visor.ReportSource = Reporte
+            Forma.Text = "Resumen Semanal de Bitacora : " & Trim(CboEjercicio.Text) & " - " & Trim(CboMes.Text) & " - Semana " & Trim(CboSemana.Text)
             Forma.WindowState = FormWindowState.Maximized
             Forma.Show()
         End If
     End Sub
+
     ''' <summary>
-    ''' Returns True only when the query produced rows. Any error shows a message and returns False,
+    ''' The report's rows: the summary the grid shows, one text column per grid column.
+    ''' </summary>
+    Private dtResumen As DataTable
+
+    ''' <summary>
+    ''' Returns True only when the grid shows rows. Any error shows a message and returns False,
     ''' so no viewer opens.
     ''' </summary>
     Private Function GeneraReporteProduccion() As Boolean
         On Error GoTo Err_Renamed
-        Dim Sql As String
-        Sql = EstableceSql()
         GeneraReporteProduccion = False
-        Dim Cmd As New SqlClient.SqlCommand
-        Dim Data As SqlClient.SqlDataReader
-        Cmd = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
-        Data = Cmd.ExecuteReader
-        Cursor = Cursors.WaitCursor
-        If Data.HasRows = True Then
-            Do While Data.Read
-                Sql = ""
-                Sql = Sql & " Insert Into   "
-                Sql = Sql & " RptProdLeche( "
-                Sql = Sql & " Fecha,        "
-                Sql = Sql & " ProdA,        "
-                Sql = Sql & " VacasA,       "
-                Sql = Sql & " ProdB,        "
-                Sql = Sql & " VacasB,       "
-                Sql = Sql & " ProdC,        "
-                Sql = Sql & " VacasC,       "
-                Sql = Sql & " ProdD,        "
-                Sql = Sql & " VacasD,       "
-                Sql = Sql & " TotVacas,     "
-                Sql = Sql & " TotLitros)    "
-                Sql = Sql & " Values  (     "
-
-                Sql = Sql & "'" & Format(Data("Fecha"), "yyyy/MM/dd") & "',"
-                Sql = Sql & "'" & Trim(Data("ProdA")) & "',       "
-                Sql = Sql & "'" & Trim(Data("VacasA")) & "',      "
-                Sql = Sql & "'" & Trim(Data("ProdB")) & "',       "
-                Sql = Sql & "'" & Trim(Data("VacasB")) & "',      "
-                Sql = Sql & "'" & Trim(Data("ProdC")) & "',       "
-                Sql = Sql & "'" & Trim(Data("VacasC")) & "',      "
-                Sql = Sql & "'" & Trim(Data("ProdD")) & "',       "
-                Sql = Sql & "'" & Trim(Data("VacasD")) & "',      "
-                Sql = Sql & "'" & Trim(Data("TotVacas")) & "',    "
-                Sql = Sql & "'" & Trim(Data("TotLitros")) & "')   "
-
-
-            Loop
-            GeneraReporteProduccion = True
-        End If
-
-        Cursor = Cursors.Default
-        Data.Close()
-        Data = Nothing
-        Cmd = Nothing
+        dtResumen = New DataTable("dtResumenBitacoraMecanicos")
+        For Each Col As DataGridViewColumn In Grid.Columns
+            dtResumen.Columns.Add(Col.HeaderText, GetType(String))
+        Next
+        For Each Renglon As DataGridViewRow In Grid.Rows
+            dtResumen.Rows.Add(Renglon.Cells.Cast(Of DataGridViewCell).Select(Function(c) CObj(Convert.ToString(c.Value))).ToArray)
+        Next
+        GeneraReporteProduccion = dtResumen.Rows.Count > 0
         Exit Function
 Err_Renamed:
-        Cmd = Nothing
-        Data = Nothing
         GeneraReporteProduccion = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteProduccion )")
     End Function

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmSelArticuloTaldedex
+Partial Class FrmSelArtTaldedex
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -24,7 +24,7 @@ Partial Class frmSelArticuloTaldedex
     Private Sub InitializeComponent()
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSelArticuloTaldedex))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmSelArtTaldedex))
         Me.Grid = New System.Windows.Forms.DataGridView()
         Me.Codigo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Nombre = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -38,6 +38,7 @@ Partial Class frmSelArticuloTaldedex
         Me.FrameOpciones = New System.Windows.Forms.GroupBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.TxtFamilia = New System.Windows.Forms.TextBox()
+        Me.txtBandera = New System.Windows.Forms.TextBox()
         Me.TxtCosto = New System.Windows.Forms.TextBox()
         Me.TxtArticulo = New System.Windows.Forms.TextBox()
         Me.TxtSucursal = New System.Windows.Forms.TextBox()
@@ -133,6 +134,7 @@ Partial Class frmSelArticuloTaldedex
         '
         Me.FrameOpciones.Controls.Add(Me.Label2)
         Me.FrameOpciones.Controls.Add(Me.TxtFamilia)
+        Me.FrameOpciones.Controls.Add(Me.txtBandera)
         Me.FrameOpciones.Controls.Add(Me.TxtCosto)
         Me.FrameOpciones.Controls.Add(Me.TxtArticulo)
         Me.FrameOpciones.Controls.Add(Me.TxtSucursal)
@@ -172,6 +174,14 @@ Partial Class frmSelArticuloTaldedex
         Me.TxtFamilia.Size = New System.Drawing.Size(63, 21)
         Me.TxtFamilia.TabIndex = 6
         Me.TxtFamilia.Visible = False
+        '
+        'txtBandera
+        '
+        Me.txtBandera.Location = New System.Drawing.Point(339, 40)
+        Me.txtBandera.Name = "txtBandera"
+        Me.txtBandera.Size = New System.Drawing.Size(46, 21)
+        Me.txtBandera.TabIndex = 23
+        Me.txtBandera.Visible = False
         '
         'TxtCosto
         '
@@ -341,6 +351,7 @@ Partial Class frmSelArticuloTaldedex
     Friend WithEvents TxtCosto As System.Windows.Forms.TextBox
     Friend WithEvents lvArticulos As System.Windows.Forms.ListView
     Friend WithEvents TxtFamilia As System.Windows.Forms.TextBox
+    Friend WithEvents txtBandera As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Codigo As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Nombre As System.Windows.Forms.DataGridViewTextBoxColumn

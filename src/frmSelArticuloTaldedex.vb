@@ -2,7 +2,7 @@
 ''' Item picker. The choice is returned through Glb_Articulo, Glb_NombreArticulo, TxtCosto and
 ''' TxtFamilia, which the caller reads after the form closes.
 ''' </summary>
-Public Class frmSelArticuloTaldedex
+Public Class FrmSelArtTaldedex
     Private Shared sCveSucursal As String
     Private Shared sCveEmpresa As String
 
@@ -15,6 +15,8 @@ Public Class frmSelArticuloTaldedex
     Private Sub frmSelArticuloTaldedex_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Grid.Rows.Clear()
         lvArticulos.Clear()
+        ' The "HER" (tools only) mark is the caller's for this one showing.
+        txtBandera.Text = ""
     End Sub
 
     Public Sub Limpiar()
@@ -31,7 +33,9 @@ Public Class frmSelArticuloTaldedex
         Limpiar()
         TxtArticulo.Focus()
         ' The branch key is looked up from TxtSucursal at load, so the caller has to set
-        ' TxtSucursal and txtEmpresa before showing the form.
+        ' TxtSucursal and txtEmpresa before showing the form. A caller that sets no company
+        ' gets the session's one.
+        If txtEmpresa.Text.Trim = "" Then txtEmpresa.Text = Glb_Id_Empresa
         sCveSucursal = pubTraerClaveSucursal(TxtSucursal.Text.Trim)
         sCveEmpresa = PubTraerClaveEmpresa(txtEmpresa.Text.Trim)
     End Sub
@@ -55,8 +59,17 @@ Public Class frmSelArticuloTaldedex
 
         strSelect = strSelect & " From articulos a inner join "
         strSelect = strSelect & " existencias e on a.articulo =e.articulo "
-        strSelect = strSelect & " WHERE e.tienda=@tienda "
+        ' With no branch set by the caller, the stock of every branch of the company is listed.
+        If sCveSucursal.Trim <> "" Then
+            strSelect = strSelect & " WHERE e.tienda=@tienda "
+        Else
+            strSelect = strSelect & " WHERE 1=1 "
+        End If
         strSelect = strSelect & " AND e.id_empresa=@empresa "
+        ' "HER" in txtBandera lists only tools: the articles of the tool departments.
+        If txtBandera.Text.Trim = "HER" Then
+            strSelect = strSelect & " AND a.Depto In (Select t.campo1 From tablas t Where t.tabla = 'tipoherramienta') "
+        End If
 
         ' Adds one parameter per item in lvArticulos, numbered from zero. For three items this
         ' gives "not in (@art0,@art1,@art2)". The names must match the ones added in the loop

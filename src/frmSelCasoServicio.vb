@@ -120,9 +120,9 @@ L0:
         End If
         sSql = sSql & " And Casos.EstatusCaso ='ACTIVO' "
         If txtCaso.Text.Trim.Length > 0 Then
-            ' With type "CASO" the number is matched against the case number; with any other type
-            ' it is matched against the service folio.
-            If cmbTipoCaso.Text = "CASO" Then
+            ' With type "SERVICIO TALLER" the number is matched against the service folio; with any
+            ' other type it is matched against the case number.
+            If cmbTipoCaso.Text <> "SERVICIO TALLER" Then
                 sSql = sSql & " And Casos.caso = @Caso"
             Else
                 sSql = sSql & " And Casos.Id_FolioServicio = @Caso"
@@ -164,7 +164,7 @@ L0:
                 ' a grid column shifts every value after it.
                 Grid.Rows.Add(New Object() {Trim(olRs("Caso")), Trim(olRs("ServicioTaller")), Trim(olRs("Prioridad")),
                                             Format(olRs("FechaCreacion"), "dd/MM/yyyy"),
-                                            Trim(olRs("id_FolioServicio")), UCase(Trim(olRs("Descripcion"))),
+                                            Trim(olRs("TipoCaso")), UCase(Trim(olRs("Descripcion"))),
                                             Trim(olRs("EstatusCaso")), Trim(olRs("UsuarioResponsable")),
                                             Trim(olRs("UsuarioGenera")), Trim(olRs("MecanicoResponsable")),
                                             Trim(olRs("PedidoMO")),
@@ -268,7 +268,6 @@ L12:
             sPedidoTallerMO = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColPedidoMO").Value.ToString
 
         Else
-            Me.Text = Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColFolio").Value.ToString) & " - " & Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColAsunto").Value.ToString)
             nCasoServicio = 0
             sAsuntoCasoServicio = ""
             sFechaCasoServicio = ""
@@ -311,7 +310,10 @@ L12:
         sAsuntoCasoServicio = ""
         sFechaCasoServicio = ""
         sResponsableCasoServicio = ""
+        nMovimientoServicio = ""
         nId_MecanicoResponsable = 0
+        sMecanicoResponsable = ""
+        sPedidoTallerMO = ""
         Me.Close()
     End Sub
 

@@ -98,7 +98,7 @@ Partial Class frmSelContrato
         Me.cmbEstatus.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbEstatus.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmbEstatus.FormattingEnabled = True
-        Me.cmbEstatus.Items.AddRange(New Object() {"TODOS", "NORMAL", "ELIMINADO"})
+        Me.cmbEstatus.Items.AddRange(New Object() {"TODOS", "ACTIVO", "CANCELADO", "SUSPENDIDO"})
         Me.cmbEstatus.Location = New System.Drawing.Point(302, 63)
         Me.cmbEstatus.Name = "cmbEstatus"
         Me.cmbEstatus.Size = New System.Drawing.Size(110, 21)

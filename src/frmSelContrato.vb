@@ -129,16 +129,8 @@ Err_Datos:
     Private Sub Grid_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
 
         If Me.Grid.Rows.Count >= 1 Then
-            ' Cells 0, 1 and 2 hold contract, movement and company, so these shared variables
-            ' receive those values.
-            iId_EmpleadoSel = Trim(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells(0).Value.ToString())
-            sClave_EmpleadoSel = Trim(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells(1).Value.ToString())
+            ' Cells 0 and 1 hold contract and movement.
             Me.Text = Trim(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells(0).Value.ToString()) + " - " + Trim(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells(1).Value.ToString())
-            sNombreEmpleadoSel = Trim(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells(2).Value.ToString())
-        Else
-            iId_EmpleadoSel = 0
-            sNombreEmpleadoSel = ""
-            sClave_EmpleadoSel = ""
         End If
     End Sub
 
@@ -168,7 +160,7 @@ Err_Datos:
     End Sub
 
     Private Sub cmdCancelar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancelar.Click
-        Reset()
+        Glb_Contrato = ""
         Me.Close()
     End Sub
 End Class

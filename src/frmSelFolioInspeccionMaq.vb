@@ -192,7 +192,7 @@ L0:
         Else
             Text = "Check List  " & Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColSeriechk").Value.ToString) & " - " & Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColFoliochk").Value.ToString)
             sSerieCheckList = ""
-            iFolioCheckList = ""
+            iFolioCheckList = 0
             sResponsableCheckList = ""
             dFechaCheckList = ""
             sDeDir = ""
@@ -238,7 +238,7 @@ L0:
         ' Cancel blanks the folio, date and route values so the caller sees that no folio was
         ' chosen.
         sSerieCheckList = ""
-        iFolioCheckList = ""
+        iFolioCheckList = 0
         sResponsableCheckList = ""
         dFechaCheckList = Nothing
         sDeDir = ""

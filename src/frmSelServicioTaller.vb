@@ -73,6 +73,9 @@ Public Class frmSelServicioTaller
     If Len(Trim(TxtSerieFiltro.Text)) > 0 Then
       Qry &= " And q.Serie Like '%' + @SerieFiltro + '%'"
     End If
+    If Val(txtId_Empleado.Text) > 0 Then
+      Qry &= " And R.Id_Empleado = @Id_Empleado"
+    End If
     Qry &= " Order By r.Movimiento "
     Grid.Rows.Clear()
     Me.Cursor = Cursors.WaitCursor
@@ -81,11 +84,12 @@ Public Class frmSelServicioTaller
     Barra.Value = 0
     Dim Reg As Integer
     Dim cmm As New SqlClient.SqlCommand(Qry, Glb_cnnServer())
-    ' All four parameters are always sent, even when the query does not use them.
+    ' All five parameters are always sent, even when the query does not use them.
     cmm.Parameters.AddWithValue("@Estatus", Trim(cmbEstatus.Text))
     cmm.Parameters.AddWithValue("@Filtro", Trim(txtFiltro.Text))
     cmm.Parameters.AddWithValue("@MovFiltro", Trim(txtMovFiltro.Text))
     cmm.Parameters.AddWithValue("@SerieFiltro", Trim(TxtSerieFiltro.Text))
+    cmm.Parameters.AddWithValue("@Id_Empleado", CInt(Val(txtId_Empleado.Text)))
     Dim rsT As SqlClient.SqlDataReader = cmm.ExecuteReader
     If rsT.HasRows Then
       Me.Cursor = Cursors.WaitCursor

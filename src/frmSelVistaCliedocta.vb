@@ -47,6 +47,7 @@ Public Class frmSelVistaCliedocta
         'SE ESTAN LLENANDO LOS COMBOS QUE PERMITIRAN FILTRAR LAS CUENTAS
         pubRellenarCboSucursales(cboSucursal, Glb_Id_Empresa, {Glb_GrupoUsuario, False, ""})
         pubRellenarCbos(CboVendedor, "vendedores", "id_vendedor", "Nombre", False, True)
+        pubRellenarCbos(CmbTipoDocumento, "tipodoctos", "serie", "tipo", False, True)
 
         ' Set before the combos are filled so that CmbTipoDocumento_SelectedIndexChanged copies
         ' the series. consultar then sets it back to 0 while it loads the record.

@@ -474,6 +474,8 @@ L0:
         ' columns to exist.
         CrearDtDetalleArticulos()
 
+        pubRellenarCbos(CboMetodoPago, "MetodosPago", "MetodoPago", "Descripcion", False, True)
+        pubRellenarCbos(CboVendedor, "vendedores", "id_vendedor", "Nombre", False, True)
         consultar()
 
     End Sub

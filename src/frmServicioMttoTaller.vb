@@ -192,7 +192,10 @@ Public Class frmServicioMttoTaller
             Case 3
                 Call Reset() : Me.SSTab.SelectedTab = TabConsulta : ActivaAcciones() : DesActivaOpciones()
             Case 4
-
+                If EliminaServicio(txtId.Text) Then
+                    MsgBox("La Relacion  Servicio (" & Trim(CboServicioMttoTaller.Text) & ") " & Trim(Cbo_TipoMaquinaria.Text) & vbCr & CboMarca.Text.Trim & " " & CboModelo.Text.Trim & " se Elimino Satisfactoriamente ", MsgBoxStyle.Information, "Relacion Servicio Mtto Taller ")
+                    Call Reset() : Me.SSTab.SelectedTab = TabConsulta : ActivaAcciones() : DesActivaOpciones() : GridArticulos.Rows.Clear() : Call RellenaGrid()
+                End If
         End Select
         ' The title is reset on every path that gets past the three checks above, including a
         ' failed insert.
@@ -215,7 +218,7 @@ Public Class frmServicioMttoTaller
         If reader.HasRows = True Then
             While reader.Read
                 ' Se captura la información devuelta por la consulta
-                Grid.Rows.Add(reader.Item("Id_RelSeMttoTaller"), Trim(reader.Item("Marca")), Trim(reader.Item("TipoMaquinaria")), Trim(reader.Item("Modelo")), Trim(reader.Item("Id_ServicioMttoTaller")), Trim(reader.Item("Tipo")), Trim(reader.Item("Descripcion")), Trim(reader.Item("Periodicidad")), Trim(reader.Item("Unidad")), Format(Now(), "yyyy/MM/dd HH:mm:ss"), Trim(reader.Item("Id_Usuario")))
+                Grid.Rows.Add(reader.Item("Id_RelSeMttoTaller"), Trim(reader.Item("Marca")), Trim(reader.Item("TipoMaquinaria")), Trim(reader.Item("Modelo")), Trim(reader.Item("Id_ServicioMttoTaller")), Trim(reader.Item("Tipo")), Trim(reader.Item("Descripcion")), Trim(reader.Item("Periodicidad")), Trim(reader.Item("Unidad")), Format(reader.Item("Fum"), "yyyy/MM/dd HH:mm:ss"), Trim(reader.Item("Id_Usuario")))
                 cc += 1 'Incrementa Contador
             End While
         End If
@@ -366,7 +369,12 @@ L0:
         regSrv.Parameters.AddWithValue("@Equipo", Trim(Glb_EQUIPO))
         regSrv.Parameters.AddWithValue("@Ip", Trim(Glb_IP))
         regSrv.Parameters.AddWithValue("@MAC", Trim(Glb_MAC))
-        regSrv.ExecuteNonQuery() : regSrv = Nothing
+        regSrv.ExecuteNonQuery()
+        ' The new relation's id is read back, so the articles added next go to it.
+        regSrv = New SqlClient.SqlCommand("Select Max(Id_RelSeMttoTaller) From Rel_SeMttoTaller Where Id_ServicioMttoTaller = @Id_ServicioMttoTaller And Id_ModeloMaquinaria = @Id_ModeloMaquinaria", Glb_cnnServer)
+        regSrv.Parameters.AddWithValue("@Id_ServicioMttoTaller", Trim(CboServicioMttoTaller.SelectedValue))
+        regSrv.Parameters.AddWithValue("@Id_ModeloMaquinaria", CboModelo.SelectedValue)
+        txtId.Text = regSrv.ExecuteScalar : iRelSeMttoTall = Val(txtId.Text) : regSrv = Nothing
         Return True
 L0:
         regSrv = Nothing : InsertaServicio = False : MsgBox(Err.Description, MsgBoxStyle.Critical, "Error (Insertar Rel_SeMttoTaller)") : Exit Function
@@ -375,11 +383,12 @@ L0:
     Private Function EliminaServicio(ByVal id_servicio As String) As Boolean
         On Error GoTo L0
         Dim strSQL As String = ""
-        strSQL &= " Delete ServicioMttoTaller    "
-        strSQL &= " Where  id_ServicioMttoTaller     = @id_servicio "
+        strSQL &= " Delete From Rel_SeMttoTaller    "
+        strSQL &= " Where  Id_RelSeMttoTaller     = @id_servicio "
         Dim regSrv As SqlClient.SqlCommand = New SqlClient.SqlCommand(strSQL, Glb_cnnServer)
         regSrv.Parameters.AddWithValue("@id_servicio", Trim(id_servicio))
-        regSrv.ExecuteNonQuery() : Return True
+        regSrv.ExecuteNonQuery()
+        regSrv.CommandText = " Delete From Rel_SeMttoTallerDet Where Id_RelSeMttoTaller = @id_servicio" : regSrv.ExecuteNonQuery() : Return True
 L0:
         regSrv = Nothing : EliminaServicio = False : MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (EliminaServicio)")
     End Function

@@ -56,8 +56,9 @@ Friend Class modSincronizaChecador
             iEsta_Conectado_el_checador = AxCZKEM1.Connect_Net(Trim(sIp_Checador), sPuerto_Checador)
             If iEsta_Conectado_el_checador = True Then
                 ' Disables the clock while its log is read and cleared; every path after a
-                ' successful connect re-enables it.
+                ' successful connect re-enables it, an error too (Finally).
                 AxCZKEM1.EnableDevice(1, False)
+                Try
                 Dim iValor As Integer = 0
                 If AxCZKEM1.GetDeviceStatus(1, 6, iValor) = False Then
                     AxCZKEM1.GetLastError(idwErrorCode)
@@ -98,7 +99,11 @@ Friend Class modSincronizaChecador
                     AxCZKEM1.GetLastError(idwErrorCode)
                     iRegreso = 1
                 End If
-                AxCZKEM1.EnableDevice(1, True)
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Error ( SincronizaRelojChecador )")
+                Finally
+                    AxCZKEM1.EnableDevice(1, True)
+                End Try
             Else
                 AxCZKEM1.GetLastError(idwErrorCode)
                 iRegreso = 0
@@ -108,6 +113,8 @@ Friend Class modSincronizaChecador
 
     Private Sub CrearDt()
         On Error GoTo L0
+        ' The columns are added once per instance; a second sync reuses them.
+        If dtRegistroCheckInOut.Columns.Count > 0 Then Exit Sub
         ' This column order must match the values passed to Rows.Add.
         dtRegistroCheckInOut.Columns.Add("Id_Empleado", GetType(System.Int32))
         dtRegistroCheckInOut.Columns.Add("EnrollNumber", GetType(System.Int32))

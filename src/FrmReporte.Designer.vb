@@ -1,0 +1,48 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmReporte
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Visor = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
+        Me.SuspendLayout()
+        '
+        'Visor
+        '
+        Me.Visor.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Visor.Location = New System.Drawing.Point(0, 0)
+        Me.Visor.Name = "Visor"
+        Me.Visor.Size = New System.Drawing.Size(784, 562)
+        Me.Visor.TabIndex = 0
+        '
+        'FrmReporte
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(784, 562)
+        Me.Controls.Add(Me.Visor)
+        Me.Name = "FrmReporte"
+        Me.Text = "Reporte"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Public WithEvents Visor As CrystalDecisions.Windows.Forms.CrystalReportViewer
+End Class

@@ -1,0 +1,141 @@
+Imports System.Configuration
+Imports System.Data.SqlClient
+
+''' <summary>
+''' The shared dialogs and helpers, driven through the screens that call them: the client picker
+''' (from the machinery movements screen), the supervisor approval (deleting a machinery type) and
+''' the operation folios of a workshop order.
+''' </summary>
+Public Class ComunTests
+    Private Shared Sub Ejecuta(ByVal sql As String, ParamArray parametros() As Object)
+        Using cnn As New SqlConnection(ConfigurationManager.ConnectionStrings("dalneZa").ConnectionString)
+            cnn.Open()
+            Dim cmd As New SqlCommand(sql, cnn)
+            For i = 0 To parametros.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Function Control(Of T As System.Windows.Forms.Control)(ByVal f As Form, ByVal nombre As String) As T
+        Return CType(f.Controls.Find(nombre, True)(0), T)
+    End Function
+
+    ''' <summary>In the supervisor dialog, types the user and password and accepts.</summary>
+    Private Shared Function Confirma(ByVal usuario As String, ByVal password As String) As Action(Of Form)
+        Return Sub(d)
+                   Control(Of TextBox)(d, "txtUsuario").Text = usuario
+                   Control(Of TextBox)(d, "txtPassword").Text = password
+                   Control(Of Button)(d, "cmdAceptar").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Opens the machinery types screen on a type of the test's own, ready to delete it.</summary>
+    Private Shared Function PantallaEliminandoTipo(ByVal tipo As String) As Form
+        Dim f = Abrir(Of dalneZa.FrmTipoMaquinaria)("FrmTipoMaquinaria")
+        Control(Of TextBox)(f, "TxtFiltro").Text = tipo
+        Control(Of Button)(f, "CmdRefrescar").PerformClick()
+        Dim grid = Control(Of DataGridView)(f, "Grid")
+        grid.CurrentCell = grid.Rows(0).Cells(0)
+        Control(Of Button)(f, "CmdEliminar").PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub ElClienteElegidoEnElSelectorLlegaALaPantalla()
+        Dim clave = Unico("C")
+        Ejecuta("Insert Into Clientes (Id_Cliente, Nombre, Estatus) Values (@p0, @p1, 'NORMAL')", clave, "CLIENTE DE PRUEBA " & clave)
+        Dim resultado = EnPantalla(Function()
+                                       Mensajes.Clear()
+                                       Dim f = Abrir(Of dalneZa.FrmMovimientosMaquinaria)("FrmMovimientosMaquinaria")
+                                       Dialogos.Enqueue(Sub(d)
+                                                            Control(Of TextBox)(d, "txtFiltro").Text = clave
+                                                            Control(Of Button)(d, "cmdRefrescar").PerformClick()
+                                                            Dim grid = Control(Of DataGridView)(d, "Grid")
+                                                            grid.CurrentCell = grid.Rows(0).Cells(0)
+                                                            Control(Of Button)(d, "cmdAceptar").PerformClick()
+                                                        End Sub)
+                                       Control(Of Button)(f, "cmdBuscaClienteFiltro").PerformClick()
+                                       Return {Control(Of TextBox)(f, "txtId_ClienteFiltro").Text, Control(Of TextBox)(f, "txtClienteFiltro").Text}
+                                   End Function)
+        Assert.Empty(Mensajes)
+        Assert.Equal(clave, resultado(0))
+        Assert.Equal("CLIENTE DE PRUEBA " & clave, resultado(1).Trim)
+    End Sub
+
+    <Fact>
+    Public Sub CancelarElSelectorDeClientesNoDejaCliente()
+        Dim resultado = EnPantalla(Function()
+                                       Dim f = Abrir(Of dalneZa.FrmMovimientosMaquinaria)("FrmMovimientosMaquinaria")
+                                       Dialogos.Enqueue(Sub(d) Control(Of Button)(d, "cmdCancelar").PerformClick())
+                                       Control(Of Button)(f, "cmdBuscaClienteFiltro").PerformClick()
+                                       Return Control(Of TextBox)(f, "txtId_ClienteFiltro").Text
+                                   End Function)
+        Assert.Equal("", resultado)
+    End Sub
+
+    <Fact>
+    Public Sub ElSupervisorRechazaAUnUsuarioQueNoEsSupervisor()
+        Dim tipo = Unico("TS")
+        Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria, Id_usuario, Fum) Values (@p0, 1, getdate())", tipo)
+        Dim aprobado = EnPantalla(Function()
+                                      Mensajes.Clear()
+                                      Dim f = PantallaEliminandoTipo(tipo)
+                                      ' ADMIN is a user of the program, but no supervisor.
+                                      Dialogos.Enqueue(Confirma("ADMIN", "admin"))
+                                      Control(Of Button)(f, "CmdAceptar").PerformClick()
+                                      Return dalneZa.NetVariables.Supervisor
+                                  End Function)
+        Assert.Equal("NO", aprobado)
+        Assert.Contains(Mensajes, Function(m) m.Contains("no es Supervisor"))
+        Assert.Contains(Mensajes, Function(m) m.Contains("No Tienes Permiso"))
+        Assert.Equal(1, Consulta("Select Count(*) From TipoMaquinaria Where TipoMaquinaria = @p0", tipo).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ElSupervisorApruebaYElTipoSeElimina()
+        Dim tipo = Unico("TA")
+        Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria, Id_usuario, Fum) Values (@p0, 1, getdate())", tipo)
+        EnPantalla(Sub()
+                       Mensajes.Clear()
+                       Dim f = PantallaEliminandoTipo(tipo)
+                       Dialogos.Enqueue(Confirma("SUPERVISOR", "super"))
+                       Control(Of Button)(f, "CmdAceptar").PerformClick()
+                   End Sub)
+        Assert.DoesNotContain(Mensajes, Function(m) m.Contains("No Tienes Permiso"))
+        Assert.Equal(0, Consulta("Select Count(*) From TipoMaquinaria Where TipoMaquinaria = @p0", tipo).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub UnSupervisorSinElPermisoPedidoEsRechazado()
+        Dim usuario = Unico("S")
+        Ejecuta("Insert Into Gob_Usuarios (Usuario, Nombre, Password, Autoriza) Values (@p0, @p0, 'clave', 'SI')", usuario)
+        Ejecuta("Insert Into Gob_PermisosUsuario (Usuario, Permiso) Values (@p0, 'OTRO_PERMISO')", usuario)
+        Dim aprobado = EnPantalla(Function()
+                                      Mensajes.Clear()
+                                      Dialogos.Enqueue(Confirma(usuario, "clave"))
+                                      Dim dialogo = dalneZa.My.MyProject.Forms.frmSupervisor
+                                      Control(Of TextBox)(dialogo, "txtPermisoAutorizacion").Text = "ELIMINAR_SERVICIO"
+                                      dialogo.ShowDialog()
+                                      Return dalneZa.NetVariables.Supervisor
+                                  End Function)
+        Assert.Equal("NO", aprobado)
+        Assert.Contains(Mensajes, Function(m) m.Contains("ELIMINAR_SERVICIO"))
+    End Sub
+
+    <Fact>
+    Public Sub LaOperacionDaFoliosSucesivos()
+        ' As FrmServicioTaller.InsertaPedido asks for the folio of a new workshop order.
+        Dim empresa = Unico("E")
+        Dim folios = EnPantalla(Function()
+                                    Dim primero = CInt(dalneZa.VOficina.sp_IncOperacion("PEDIDO_TALLER", empresa, "TODAS"))
+                                    Dim segundo = CInt(dalneZa.VOficina.sp_IncOperacion("PEDIDO_TALLER", empresa, "TODAS"))
+                                    Dim otraSucursal = CInt(dalneZa.VOficina.sp_IncOperacion("PEDIDO_TALLER", empresa, "01"))
+                                    Return {primero, segundo, otraSucursal}
+                                End Function)
+        Assert.Equal(1, folios(0))
+        Assert.Equal(2, folios(1))
+        Assert.Equal(1, folios(2))
+    End Sub
+End Class

@@ -1,0 +1,248 @@
+Imports System.Configuration
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports Xunit
+
+''' <summary>
+''' Workshop services (FrmServicioTaller and FrmPedidoArticulosTaller): each job through the
+''' screen's own handlers, then the rules they rest on.
+''' </summary>
+Public Class TallerTests
+
+#Region "Ayudas"
+    Private Shared Sub Ejecuta(ByVal sql As String, ParamArray parametros() As Object)
+        Using cnn As New SqlConnection(ConfigurationManager.ConnectionStrings("dalneZa").ConnectionString)
+            cnn.Open()
+            Dim cmd As New SqlCommand(sql, cnn)
+            For i = 0 To parametros.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Function Valor(ByVal sql As String, ParamArray parametros() As Object) As Object
+        Dim dt = Consulta(sql, parametros)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>Calls a handler of the screen, as its button or grid does.</summary>
+    Private Shared Sub Llama(ByVal frm As Object, ByVal metodo As String, Optional ByVal e As EventArgs = Nothing)
+        frm.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(frm, New Object() {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>A client of the test's own with a machine and a free checklist.</summary>
+    Private Shared Function MaquinaConCheckList() As Object()
+        Dim clave = Unico("")
+        Dim cliente = "T" & clave.Substring(clave.Length - 5)
+        Ejecuta("Insert Into Clientes (Id_Cliente, Nombre, Rfc, Direccion, EntreCalles, Colonia, CPostal, Ciudad, Edo, Pais, Estatus) Values (@p0, @p1, 'XAXX010101000', 'CALLE 1', '', 'CENTRO', '80000', 'CULIACAN', 'SINALOA', 'MEXICO', 'NORMAL')", cliente, "CLIENTE TALLER " & clave)
+        Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria) Values (@p0)", "TRACTOR " & clave)
+        Dim tipo = CInt(Valor("Select Id_TipoMaquinaria From TipoMaquinaria Where TipoMaquinaria = @p0", "TRACTOR " & clave))
+        Ejecuta("Insert Into Marcas (Marca) Values (@p0)", "MARCA " & clave)
+        Dim marca = CInt(Valor("Select Id_Marca From Marcas Where Marca = @p0", "MARCA " & clave))
+        Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipo, marca, "MOD " & clave)
+        Dim modelo = CInt(Valor("Select Id_Modelo From ModeloMaquinaria Where Modelo = @p0", "MOD " & clave))
+        Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo) Values (@p0, @p1, @p2, @p3)", cliente, "S" & clave, marca, modelo)
+        Dim maquina = CInt(Valor("Select Id_Maquinaria From Maquinaria Where Serie = @p0", "S" & clave))
+        Dim folio = CInt(clave.Substring(clave.Length - 7))
+        Ejecuta("Insert Into Folios_InspeccionMAQ (Id_Empresa, Id_Empleado, Serie, Folio, Usado) Values ('01', 0, 'TT', @p0, 1)", folio)
+        Ejecuta("Insert Into InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Tipo, Fecha) Values ('TT', @p0, @p1, '', 'SERVICIO', @p2)", folio, maquina, Date.Now)
+        Return New Object() {cliente, maquina, "S" & clave, folio}
+    End Function
+
+    ''' <summary>Registers a reception through the screen and returns its movement.</summary>
+    Private Shared Function RecibeMaquina(ByVal frm As dalneZa.FrmServicioTaller, ByVal datos As Object()) As String
+        Dim tecnico = CInt(Valor("Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T001'"))
+        Llama(frm, "CmdNuevo_Click")
+        frm.TxtId_Cliente.Text = CStr(datos(0))
+        frm.TxtId_Maquinaria_R.Text = CStr(datos(1))
+        frm.TxtSerie_R.Text = CStr(datos(2))
+        frm.TxtConcepto_R.Text = "SERVICIO DE 500 HORAS"
+        frm.CboTaller.SelectedValue = CInt(Valor("Select Id From Gob_Sucursales Where Id_Sucursal = '02'"))
+        frm.CboSucursalProveedor.SelectedValue = CInt(Valor("Select Id From Gob_Sucursales Where Id_Sucursal = '03'"))
+        frm.CboMecanico_R.SelectedValue = tecnico
+        frm.CboRecibio.SelectedValue = tecnico
+        frm.CboTipoServicio.Text = "FACTURABLE"
+        frm.CboClasificacionServ.Text = "PREVENTIVO"
+        frm.txtHorasServicio.Text = "500"
+        frm.txtSerieInspeccionMaq.Text = "TT"
+        frm.txtFolioInspeccionMaq.Text = CStr(datos(3))
+        Llama(frm, "CmdAceptar_Click")
+        Return CStr(Valor("Select Movimiento From RecepcionMaquinaria Where Id_Maquinaria = @p0", datos(1)))
+    End Function
+
+    ''' <summary>Lists the service and opens its orders, as a click on its folio does.</summary>
+    Private Shared Sub AbreServicio(ByVal frm As dalneZa.FrmServicioTaller, ByVal movimiento As String)
+        frm.txtMovFiltro.Text = movimiento
+        frm.CboEstatus.SelectedIndex = 0
+        Llama(frm, "CmdRefrescar_Click")
+        Dim col = frm.GridServicios.Columns("ColFolioServicio").Index
+        frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
+        Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
+    End Sub
+
+    ''' <summary>Answers the line dialog: adds the article with the quantity and closes it.</summary>
+    Private Shared Sub AgregaRenglon(ByVal articulo As String, ByVal cantidad As Decimal)
+        Dialogos.Enqueue(Sub(f)
+                             Dim d = CType(f, dalneZa.FrmPedidoArticulosTaller)
+                             d.TxtArticulo.Text = articulo
+                             Llama(d, "TxtArticulo_LostFocus")
+                             d.TxtCantidad.Text = CStr(cantidad)
+                             Llama(d, "TxtCantidad_LostFocus")
+                             Llama(d, "CmdAceptar_Click")
+                             d.Close()
+                         End Sub)
+    End Sub
+
+    ''' <summary>Creates a parts order on the open service (the folio series is created on the way).</summary>
+    Private Shared Function NuevoPedido(ByVal frm As dalneZa.FrmServicioTaller, ByVal articulo As String, ByVal cantidad As Decimal) As String
+        AgregaRenglon(articulo, cantidad)
+        Llama(frm, "CmdNuevoPedido_Click")
+        Return CStr(Valor("Select Max(Pedido) From PedidosTaller Where Movimiento = @p0", frm.TxtMovimiento.Text.Trim))
+    End Function
+#End Region
+
+    <Fact>
+    Public Sub RecibeUnaMaquinaParaServicio()
+        Dim datos = MaquinaConCheckList()
+        Dim mov = EnPantalla(Function()
+                                 Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                 Dim m = RecibeMaquina(frm, datos)
+                                 frm.Dispose()
+                                 Return m
+                             End Function)
+        Assert.False(String.IsNullOrEmpty(mov))
+        Assert.Equal("SERVICIO", CStr(Valor("Select Estatus From RecepcionMaquinaria Where Movimiento = @p0", mov)))
+        Assert.Equal(mov, CStr(Valor("Select Movimiento From InspeccionMaq Where Serie = 'TT' And Folio = @p0", datos(3))))
+        Assert.Equal("ACTIVO", CStr(Valor("Select C.EstatusCaso From Casos C inner join RecepcionMaquinaria R on R.Caso = C.Caso Where R.Movimiento = @p0", mov)))
+    End Sub
+
+    <Fact>
+    Public Sub UnaRecepcionSinMaquinaDaSuMensaje()
+        EnPantalla(Sub()
+                       Mensajes.Clear()
+                       Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                       Llama(frm, "CmdNuevo_Click")
+                       frm.TxtId_Cliente.Text = "X00001"
+                       Llama(frm, "CmdAceptar_Click")
+                       frm.Dispose()
+                   End Sub)
+        Assert.Contains(Mensajes, Function(m) m.Contains("Serie de la Maquina es obligatorio"))
+    End Sub
+
+    <Fact>
+    Public Sub UnPedidoDeRefaccionesSeAutorizaYSeActualiza()
+        Dim datos = MaquinaConCheckList()
+        Dim pedido = EnPantalla(Function()
+                                    Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                    Dim mov = RecibeMaquina(frm, datos)
+                                    AbreServicio(frm, mov)
+                                    Dim p = NuevoPedido(frm, "REF-FILTRO-01", 2)
+                                    Llama(frm, "CmdRegresar_Click")
+                                    Llama(frm, "CmdRefrescar_Click")
+                                    ' authorise: click on the order's authorisation cell
+                                    Dim col = frm.GridPedidos.Columns("Autorizacion").Index
+                                    frm.GridPedidos.CurrentCell = frm.GridPedidos.Rows(0).Cells(col)
+                                    Llama(frm, "GridPedidos_CellContentClick", New DataGridViewCellEventArgs(col, 0))
+                                    frm.GridPedidos.CurrentCell = frm.GridPedidos.Rows(0).Cells(frm.GridPedidos.Columns("ColPedido").Index)
+                                    Llama(frm, "CmdActualizar_Click")
+                                    frm.Dispose()
+                                    Return p
+                                End Function)
+        Assert.Equal(1, CInt(Valor("Select Count(*) From PedidosTallerDet Where Pedido = @p0 And Articulo = 'REF-FILTRO-01'", pedido)))
+        Assert.Equal("SI", CStr(Valor("Select Confirmo From PedidosTaller Where Pedido = @p0", pedido)))
+        Assert.Equal("ACTUALIZAD", CStr(Valor("Select Estatus From PedidosTaller Where Pedido = @p0", pedido)))
+    End Sub
+
+    <Fact>
+    Public Sub LaManoDeObraSeAgregaYElServicioSePrefactura()
+        Dim datos = MaquinaConCheckList()
+        Dim mov = EnPantalla(Function()
+                                 Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                 Dim m = RecibeMaquina(frm, datos)
+                                 AbreServicio(frm, m)
+                                 ' the labour order of the service (frmOrdenServicio makes it)
+                                 Dim pedidoMO = "MO" & Unico("").Substring(0, 8)
+                                 Ejecuta("Insert Into PedidosTaller (Pedido, Id_Empresa, Id_Sucursal, Movimiento, Tipo, Folio, Fecha, Estatus, Confirmo) Values (@p0, '01', '03', @p1, 'MO', 0, @p2, 'ACTUALIZAD', 'SI')", pedidoMO, m, Date.Now)
+                                 frm.txtPedidoMO.Text = pedidoMO
+                                 frm.TxtId_Empleado.Text = CStr(Valor("Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T002'"))
+                                 frm.CboClasificacion.SelectedIndex = 0
+                                 frm.CboTipoMO.SelectedIndex = 0
+                                 frm.dtpHrInicio.Value = Date.Today.AddHours(8)
+                                 frm.dtpHrFin.Value = Date.Today.AddHours(10.5)
+                                 frm.txtPrecioVta.Text = "300"
+                                 frm.TxtDescripcion.Text = "CAMBIO DE FILTROS"
+                                 Llama(frm, "BtnAgregarMO_Click")
+                                 Llama(frm, "CmdRegresar_Click")
+                                 ' pre-invoice from the services grid
+                                 frm.txtMovFiltro.Text = m
+                                 Llama(frm, "CmdRefrescar_Click")
+                                 Dim col = frm.GridServicios.Columns("ColFacturar").Index
+                                 frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
+                                 Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
+                                 frm.Dispose()
+                                 Return m
+                             End Function)
+        Assert.Equal(2.5, CDbl(Valor("Select M.Horas From PedidosTallerMO M inner join PedidosTaller P on P.Pedido = M.Pedido Where P.Movimiento = @p0", mov)))
+        Assert.Equal(1, CInt(Valor("Select AutorizaFactura From RecepcionMaquinaria Where Movimiento = @p0", mov)))
+        Assert.Equal("FINALIZAR", CStr(Valor("Select Accion From RecepcionMaquinaria Where Movimiento = @p0", mov)))
+    End Sub
+
+    <Fact>
+    Public Sub SoloSeModificaUnServicioEnServicio()
+        Dim datos = MaquinaConCheckList()
+        EnPantalla(Sub()
+                       Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                       Dim mov = RecibeMaquina(frm, datos)
+                       Ejecuta("Update RecepcionMaquinaria Set Estatus = 'TERMINADO' Where Movimiento = @p0", mov)
+                       frm.txtMovFiltro.Text = mov
+                       frm.CboEstatus.SelectedIndex = 0
+                       Llama(frm, "CmdRefrescar_Click")
+                       frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(frm.GridServicios.Columns("ColFolioServicio").Index)
+                       Mensajes.Clear()
+                       Dialogos.Enqueue(Sub(f)
+                                            Dim s = CType(f, dalneZa.frmSupervisor)
+                                            s.txtUsuario.Text = "SUPERVISOR"
+                                            s.txtPassword.Text = "super"
+                                            Llama(s, "cmdAceptar_Click")
+                                        End Sub)
+                       Llama(frm, "CmdModificar_Click")
+                       frm.Dispose()
+                   End Sub)
+        Assert.Contains(Mensajes, Function(m) m.Contains("no cuenta con un estatus de Servicio"))
+    End Sub
+
+    <Fact>
+    Public Sub LosTotalesDelPedidoSiguenASusRenglones()
+        Dim datos = MaquinaConCheckList()
+        Dim pedido = EnPantalla(Function()
+                                    Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                    AbreServicio(frm, RecibeMaquina(frm, datos))
+                                    Dim p = NuevoPedido(frm, "REF-FILTRO-01", 2)
+                                    AgregaRenglon("REF-BANDA-02", 1)
+                                    Llama(frm, "CmdAgregaArticulos_Click")
+                                    frm.Dispose()
+                                    Return p
+                                End Function)
+        ' 2 x 350 + 1 x 480 = 1180 plus 16% IVA
+        Assert.Equal(2, CInt(Valor("Select Renglones From PedidosTaller Where Pedido = @p0", pedido)))
+        Assert.Equal(1180D, CDec(Valor("Select SubtotalPrecioVenta From PedidosTaller Where Pedido = @p0", pedido)))
+        Assert.Equal(1368.8D, CDec(Valor("Select TotalPrecioVenta From PedidosTaller Where Pedido = @p0", pedido)))
+    End Sub
+
+    <Fact>
+    Public Sub LosPedidosTomanFoliosSeguidos()
+        Dim datos = MaquinaConCheckList()
+        Dim pedidos = EnPantalla(Function()
+                                     Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                     AbreServicio(frm, RecibeMaquina(frm, datos))
+                                     Dim p1 = NuevoPedido(frm, "REF-FILTRO-01", 1)
+                                     Llama(frm, "CmdRegresar_Click")
+                                     Dim p2 = NuevoPedido(frm, "REF-BANDA-02", 1)
+                                     frm.Dispose()
+                                     Return New String() {p1, p2}
+                                 End Function)
+        Assert.StartsWith("PR01", pedidos(0))
+        Assert.Equal(CLng(pedidos(0).Substring(4)) + 1, CLng(pedidos(1).Substring(4)))
+    End Sub
+End Class
