@@ -422,6 +422,7 @@ CREATE TABLE PedidosTallerMO (
   SubtotalPrecioVenta decimal(18,2) NOT NULL DEFAULT 0,
   Estatus varchar(10) NOT NULL DEFAULT 'Activo',
   Id_Empleado int NOT NULL,
+  Os varchar(15) NULL,
   Id_Usuario varchar(30) NULL,
   Fum datetime NULL,
   PRIMARY KEY (Pedido, Renglon)
@@ -576,7 +577,42 @@ CREATE TABLE Facturas (
   TipoDocto varchar(20) NOT NULL DEFAULT 'FACTURA',
   Estatus varchar(20) NOT NULL DEFAULT 'NORMAL',
   Fecha datetime NULL,
-  Moneda varchar(10) NULL
+  Moneda varchar(10) NULL,
+  Cve_Documento varchar(20) NULL,
+  Serie varchar(10) NULL,
+  Folio int NULL,
+  Id_Sucursal varchar(10) NULL,
+  Id_Cliente varchar(20) NULL,
+  Cliente varchar(20) NULL,
+  GpoCredito varchar(20) NULL,
+  NomFac varchar(150) NULL,
+  DireccionFac varchar(150) NULL,
+  EntreCallesFac varchar(150) NULL,
+  ColoniaFac varchar(80) NULL,
+  CiudadFac varchar(60) NULL,
+  EdoFac varchar(60) NULL,
+  PaisFac varchar(60) NULL,
+  CPostalFac varchar(10) NULL,
+  Rfc varchar(15) NULL,
+  NoCtaPago varchar(30) NULL,
+  MetodoPago varchar(10) NULL,
+  FormaPago int NULL,
+  TipoCredito varchar(10) NULL,
+  Concepto varchar(250) NULL,
+  Plazo int NULL,
+  TCambio decimal(18,4) NULL,
+  FechaVence datetime NULL,
+  Renglones int NULL,
+  Articulos decimal(18,4) NULL,
+  Subtotal decimal(18,2) NULL,
+  ImpuestoArt decimal(18,2) NULL,
+  DescuentoArt decimal(18,2) NULL,
+  Neto decimal(18,2) NULL,
+  Id_Vendedor int NULL,
+  OC varchar(30) NULL,
+  Observaciones varchar(250) NULL,
+  Fum datetime NULL,
+  Id_Usuario varchar(30) NULL
 );
 
 CREATE TABLE FacturasDet (
@@ -588,7 +624,22 @@ CREATE TABLE FacturasDet (
   Precio decimal(18,4) NOT NULL DEFAULT 0,
   Importe decimal(18,4) NOT NULL DEFAULT 0,
   Total decimal(18,4) NOT NULL DEFAULT 0,
-  Id_Empleado_Comision int NULL
+  Id_Empleado_Comision int NULL,
+  Id_Empresa varchar(10) NULL,
+  Id_Sucursal varchar(10) NULL,
+  Concepto varchar(150) NULL,
+  UnidadVta varchar(10) NULL,
+  PrecioVenta decimal(18,4) NULL,
+  Iva decimal(18,2) NULL,
+  Impuesto decimal(18,2) NULL,
+  PorcDscto decimal(18,2) NULL,
+  Descuento decimal(18,2) NULL,
+  Subtotal decimal(18,2) NULL,
+  PrecioNormal decimal(18,4) NULL,
+  Id_Precio int NULL,
+  PedidoTaller varchar(15) NULL,
+  SobrePedido int NULL,
+  Porc_Sobre_Pedido decimal(18,2) NULL
 );
 
 -- == Inventarios ==
@@ -606,7 +657,8 @@ CREATE TABLE Articulos (
   Descripcion varchar(150) NOT NULL,
   Division varchar(2) NULL,
   Depto varchar(4) NULL,
-  Familia varchar(6) NULL
+  Familia varchar(6) NULL,
+  Inventariable int NULL
 );
 
 -- Physical counts: Estatus 0 open, 1 closed; Periodo '01'..'12'.
@@ -682,6 +734,10 @@ CREATE TABLE Clientes (
   Tipo varchar(20) NULL,
   CtaCtb1 varchar(30) NULL,
   CtaCtb2 varchar(30) NULL,
+  Plazo int NULL,
+  LimiteCredito decimal(18,2) NULL,
+  Id_Precio int NULL,
+  Id_Vendedor int NULL,
   Estatus varchar(20) NOT NULL DEFAULT 'NORMAL'
 );
 
@@ -701,4 +757,169 @@ CREATE TABLE Contactos (
   Puesto varchar(60) NULL,
   Telefono varchar(30) NULL,
   Email varchar(100) NULL
+);
+
+-- == Casos ==
+-- Cases of the clients (frmAbcCasos, frmAltaCasos); a workshop service opens one of TipoCaso
+-- 'SERVICIO TALLER' (ServicioTaller = RecepcionMaquinaria.Movimiento, id_FolioServicio its Folio).
+-- Genera and AsignadoA are Gob_Usuarios.Id; Id_Usuario is the login that wrote it last.
+CREATE TABLE Casos (
+  Caso int NOT NULL PRIMARY KEY,
+  FechaCreacion datetime NULL,
+  Id_Empresa varchar(10) NULL,
+  Id_Sucursal varchar(10) NULL,
+  Id_Cliente varchar(20) NOT NULL,
+  ServicioTaller varchar(10) NOT NULL DEFAULT '',
+  id_FolioServicio int NOT NULL DEFAULT 0,
+  TipoCaso varchar(20) NOT NULL DEFAULT '',
+  EstatusCaso varchar(15) NOT NULL DEFAULT 'ACTIVO',
+  Origen varchar(15) NOT NULL DEFAULT '',
+  Prioridad varchar(10) NOT NULL DEFAULT 'NORMAL',
+  ChecaVence varchar(2) NOT NULL DEFAULT 'NO',
+  FechaVence datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  Descripcion varchar(500) NOT NULL DEFAULT '',
+  AsignadoA int NOT NULL DEFAULT 0,
+  Id_MecanicoResponsable int NOT NULL DEFAULT 0,
+  Genera int NOT NULL DEFAULT 0,
+  Fum datetime NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  Id_Usuario varchar(30) NOT NULL DEFAULT ''
+);
+
+-- Companies under the older name the case reports (and FrmServiciosContrato) join: Id is
+-- Gob_Empresas.Id, the key RecepcionMaquinaria.Id_Empresa holds.
+CREATE VIEW Empresas AS SELECT Id, Id_Empresa, Clave, Nombre FROM Gob_Empresas;
+
+-- Calls logged on a case (frmRegistrarLlamadaCaso); Id_Contacto = Contactos.Id_Contacto or 0
+CREATE TABLE Casos_Llamadas (
+  Id int NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Caso int NOT NULL,
+  Fecha datetime NOT NULL,
+  Tipo varchar(20) NOT NULL DEFAULT '',
+  Id_Contacto int NOT NULL DEFAULT 0,
+  Observaciones varchar(500) NOT NULL DEFAULT '',
+  Id_Usuario varchar(30) NOT NULL DEFAULT '',
+  Fum datetime NOT NULL
+);
+
+-- Comments on a case (frmRegistrarComentarioCaso)
+CREATE TABLE Casos_Observaciones (
+  Id int NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Caso int NOT NULL,
+  Fecha datetime NOT NULL,
+  Observacion varchar(500) NOT NULL DEFAULT '',
+  Id_Usuario varchar(30) NOT NULL DEFAULT '',
+  Fum datetime NOT NULL
+);
+
+-- == OrdenServicio ==
+-- Service orders (frmOrdenServicio): Orden = 'OS' + Folio; TempAccion is the action the order
+-- offers next (EJECUTAR, COMPROBAR, FINALIZAR); PedidoTaller is the 'MO' order of its labour lines
+-- (PedidosTallerMO.Os = Orden).
+CREATE TABLE OrdenesServicio (
+  Folio int NOT NULL PRIMARY KEY,
+  Orden varchar(15) NOT NULL,
+  Id_Empresa varchar(10) NOT NULL,
+  Tipo varchar(20) NOT NULL DEFAULT '',
+  Fecha datetime NOT NULL,
+  Id_Empleado int NOT NULL,
+  FolioCaso int NOT NULL DEFAULT 0,
+  Evidencia longblob NULL,
+  MovimientoTaller varchar(10) NOT NULL DEFAULT '',
+  Estatus varchar(15) NOT NULL DEFAULT 'CAPTURA',
+  TempAccion varchar(15) NOT NULL DEFAULT '',
+  Concepto varchar(250) NOT NULL DEFAULT '',
+  Renglones int NOT NULL DEFAULT 0,
+  Horas decimal(18,4) NOT NULL DEFAULT 0,
+  PedidoTaller varchar(15) NOT NULL DEFAULT '',
+  Fum datetime NULL,
+  Id_Usuario varchar(30) NULL,
+  UNIQUE (Orden)
+);
+
+-- Maintenance services (Tipo PREVENTIVO/CORRECTIVO every Periodicidad Unidad) and the machine
+-- models they apply to (frmServicioMttoTaller) with the articles each relation takes.
+CREATE TABLE ServicioMttoTaller (
+  Id_ServicioMttoTaller varchar(10) NOT NULL PRIMARY KEY,
+  Tipo varchar(15) NOT NULL,
+  Descripcion varchar(150) NOT NULL,
+  Periodicidad int NOT NULL DEFAULT 0,
+  Unidad varchar(10) NOT NULL
+);
+
+CREATE TABLE Rel_SeMttoTaller (
+  Id_RelSeMttoTaller int NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Id_ServicioMttoTaller varchar(10) NOT NULL,
+  Id_ModeloMaquinaria int NOT NULL,
+  Id_Maquinaria int NOT NULL DEFAULT 0,
+  Fum datetime NULL,
+  Id_Usuario varchar(30) NOT NULL DEFAULT '',
+  Equipo varchar(60) NULL,
+  Ip varchar(40) NULL,
+  MAC varchar(40) NULL
+);
+
+CREATE TABLE Rel_SeMttoTallerDet (
+  Id int NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Id_RelSeMttoTaller int NOT NULL,
+  Articulo varchar(21) NOT NULL,
+  Descripcion varchar(150) NOT NULL DEFAULT '',
+  Cantidad decimal(18,4) NOT NULL DEFAULT 0,
+  Fum datetime NULL,
+  Id_Usuario varchar(30) NULL,
+  Equipo varchar(60) NULL,
+  IP varchar(40) NULL,
+  MAC varchar(40) NULL
+);
+
+-- Documents of the clients' accounts (frmSelVistaCliedocta shows the notes NCA/NCR; the invoices
+-- viewer reads the balances through cli_edocta), their document types and the salespeople.
+CREATE TABLE Cliedocta (
+  Id int NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Id_Empresa varchar(10) NOT NULL,
+  Id_Sucursal varchar(10) NOT NULL,
+  Cve_Documento varchar(20) NOT NULL,
+  Serie varchar(10) NOT NULL,
+  Numero int NOT NULL,
+  Fecha datetime NOT NULL,
+  FechaVence datetime NULL,
+  sEstatus varchar(10) NOT NULL DEFAULT 'ACTUALIZAD',
+  Referencia varchar(30) NOT NULL DEFAULT '',
+  Id_Cliente varchar(20) NOT NULL,
+  Id_Vendedor int NOT NULL DEFAULT 0,
+  Concepto varchar(250) NOT NULL DEFAULT '',
+  Moneda varchar(10) NOT NULL DEFAULT 'Pesos',
+  TCambio decimal(18,4) NOT NULL DEFAULT 1,
+  Importe decimal(18,2) NOT NULL DEFAULT 0,
+  Iva decimal(18,2) NOT NULL DEFAULT 0,
+  Total decimal(18,2) NOT NULL DEFAULT 0,
+  SaldoDocto decimal(18,2) NOT NULL DEFAULT 0,
+  Cfdi_Uuid varchar(40) NULL,
+  Cfdi_Canc_Acuse varchar(40) NULL,
+  Poliza varchar(20) NULL,
+  PolizaCancelacion varchar(20) NULL,
+  TempAccion varchar(15) NULL,
+  TempAutorizado varchar(15) NULL,
+  Fum datetime NULL,
+  Id_Usuario varchar(30) NULL
+);
+
+CREATE VIEW cli_edocta AS SELECT * FROM Cliedocta;
+
+CREATE TABLE TipoDoctos (
+  Serie varchar(10) NOT NULL,
+  Tipo varchar(30) NOT NULL,
+  Id_Empresa varchar(10) NOT NULL,
+  Id_Sucursal varchar(10) NOT NULL
+);
+
+CREATE TABLE Vendedores (
+  Id_Vendedor int NOT NULL PRIMARY KEY,
+  Nombre varchar(100) NOT NULL,
+  Email varchar(100) NULL
+);
+
+-- Payment methods of a sales document (Facturas.MetodoPago)
+CREATE TABLE MetodosPago (
+  MetodoPago varchar(10) NOT NULL PRIMARY KEY,
+  Descripcion varchar(60) NOT NULL
 );

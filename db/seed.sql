@@ -137,3 +137,38 @@ INSERT INTO Gob_PermisosUsuario (Usuario, Permiso) VALUES
  ('SUPERVISOR', 'ELIMINAR_SERVICIOxCONTRATO'), ('SUPERVISOR', 'MODIFICAR_CASO'),
  ('SUPERVISOR', 'AGREGA_MAQ_EN_SERVICIO'), ('SUPERVISOR', 'ELIMINA_ASIGHERAMIENTA'),
  ('SUPERVISOR', 'ELIMINA_REG_BITACORA');
+
+-- == Casos ==
+-- (cases, calls and comments are entered through the screens)
+
+-- == OrdenServicio ==
+-- Maintenance services of the catalogue (frmServicioMttoTaller relates them to machine models)
+INSERT INTO ServicioMttoTaller (Id_ServicioMttoTaller, Tipo, Descripcion, Periodicidad, Unidad) VALUES
+ ('PM250', 'PREVENTIVO', 'SERVICIO PREVENTIVO 250 HORAS', 250, 'HORAS'),
+ ('PM500', 'PREVENTIVO', 'SERVICIO PREVENTIVO 500 HORAS', 500, 'HORAS'),
+ ('PM06M', 'PREVENTIVO', 'REVISION GENERAL SEMESTRAL', 6, 'MESES'),
+ ('CO001', 'CORRECTIVO', 'CAMBIO DE SELLOS HIDRAULICOS', 0, 'DIAS');
+
+INSERT INTO Vendedores (Id_Vendedor, Nombre, Email) VALUES
+ (1, 'CARLOS MENDOZA ARCE', 'cmendoza@dalneza.local'),
+ (2, 'SOFIA LUGO VEGA', 'slugo@dalneza.local');
+
+INSERT INTO TipoDoctos (Serie, Tipo, Id_Empresa, Id_Sucursal) VALUES
+ ('NCR', 'NOTA DE CREDITO', '01', '01'),
+ ('NCA', 'NOTA DE CARGO', '01', '01');
+
+INSERT INTO MetodosPago (MetodoPago, Descripcion) VALUES
+ ('01', 'EFECTIVO'), ('02', 'CHEQUE NOMINATIVO'), ('03', 'TRANSFERENCIA ELECTRONICA'),
+ ('04', 'TARJETA DE CREDITO'), ('99', 'OTROS');
+
+-- One credit note and one earlier invoice, for the two document viewers (the larger program
+-- writes them; dalneZa only shows them)
+INSERT INTO Cliedocta (Id_Empresa, Id_Sucursal, Cve_Documento, Serie, Numero, Fecha, FechaVence, sEstatus, Referencia, Id_Cliente, Id_Vendedor, Concepto, Moneda, TCambio, Importe, Iva, Total, SaldoDocto, Fum, Id_Usuario) VALUES
+ ('01', '01', 'NCR0000001', 'NCR', 1, '2026-11-20', '2026-11-20', 'ACTUALIZAD', 'FA0000000001', 'C00001', 2, 'DESCUENTO POR PRONTO PAGO', 'Pesos', 1, 1000, 160, 1160, 1160, '2026-11-20 10:00:00', 'ADMIN');
+
+INSERT INTO Facturas (Id_Empresa, Movimiento, TipoDocto, Estatus, Fecha, Moneda, Cve_Documento, Serie, Folio, Id_Sucursal, Id_Cliente, Cliente, GpoCredito, NomFac, DireccionFac, EntreCallesFac, ColoniaFac, CiudadFac, EdoFac, PaisFac, CPostalFac, Rfc, NoCtaPago, MetodoPago, FormaPago, TipoCredito, Concepto, Plazo, TCambio, FechaVence, Renglones, Articulos, Subtotal, ImpuestoArt, DescuentoArt, Neto, Id_Vendedor, OC, Observaciones, Fum, Id_Usuario) VALUES
+ ('01', 'FA0000000001', 'FACTURA', 'ACTUALIZAD', '2026-11-15', 'Pesos', 'FA0000000001', 'FA', 1, '01', 'C00001', 'C00001', 'GENERAL', 'AGRICOLA EL PORVENIR SA DE CV', 'CARRETERA A NAVOLATO KM 7', 'ENTRE CAMINO VIEJO Y CANAL', 'CAMPO EL DIEZ', 'CULIACAN', 'SINALOA', 'MEXICO', '80300', 'APO010101AA1', '1234', '03', 1, 'CREDITO', 'REFACCIONES PARA TRACTOR', 30, 1, '2026-12-15', 2, 3, 2500, 400, 0, 2900, 1, 'OC-7781', 'ENTREGA EN RANCHO', '2026-11-15 12:00:00', 'ADMIN');
+
+INSERT INTO FacturasDet (Movimiento, Articulo, Descripcion, Cantidad, Precio, Importe, Total, Id_Empleado_Comision, Id_Empresa, Id_Sucursal, Concepto, UnidadVta, PrecioVenta, Iva, Impuesto, PorcDscto, Descuento, Subtotal, PrecioNormal, Id_Precio, PedidoTaller, SobrePedido, Porc_Sobre_Pedido) VALUES
+ ('FA0000000001', 'FIL-ACE-01', 'FILTRO DE ACEITE', 2, 500, 1000, 1160, 0, '01', '01', 'FILTRO DE ACEITE', 'PZA', 500, 16, 160, 0, 0, 1160, 500, 1, '', 0, 0),
+ ('FA0000000001', 'BAN-VEN-02', 'BANDA DE VENTILADOR', 1, 1500, 1500, 1740, 0, '01', '01', 'BANDA DE VENTILADOR', 'PZA', 1500, 16, 240, 0, 0, 1740, 1500, 1, '', 0, 0);

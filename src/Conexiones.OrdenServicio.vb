@@ -214,7 +214,7 @@ L0:
             End If
             If sPedido = "" Then
                 sPedido = "MO" & Trim(v(0))
-                Cmd = New SqlCommand("Insert Into PedidosTaller (Id_Empresa, Movimiento, Pedido, Tipo, Fecha, Estatus, Fum, Id_Usuario) Values (@Id_Empresa, @Movimiento, @Pedido, 'MO', @Fecha, 'ACTUALIZAD', @Fum, @Id_Usuario)", Glb_cnnServer, Trans)
+                Cmd = New SqlCommand("Insert Into PedidosTaller (Id_Empresa, Id_Sucursal, Movimiento, Pedido, Tipo, Folio, Fecha, Estatus, Confirmo, Fum, Id_Usuario) Values (@Id_Empresa, '', @Movimiento, @Pedido, 'MO', 0, @Fecha, 'ACTUALIZAD', 'SI', @Fum, @Id_Usuario)", Glb_cnnServer, Trans)
                 Cmd.Parameters.AddWithValue("@Id_Empresa", sEmpresa)
                 Cmd.Parameters.AddWithValue("@Movimiento", sMovimiento)
                 Cmd.Parameters.AddWithValue("@Pedido", sPedido)
@@ -228,7 +228,7 @@ L0:
             Cmd.Parameters.AddWithValue("@Pedido", sPedido)
             Dim iRenglon As Integer = CInt(Cmd.ExecuteScalar)
 
-            Dim dImporte As Decimal = CDec(v(7))
+            Dim dImporte As Decimal = Decimal.Parse(v(7), Globalization.NumberStyles.Currency)
             Dim dIva As Decimal = IIf(Glb_Iva > 0, CDec(Glb_Iva), 16D)
             Dim dImpIva As Decimal = Math.Round(dImporte * dIva / 100, 2)
             Cmd = New SqlCommand("Insert Into PedidosTallerMO (Pedido, Renglon, Clasificacion, Tipo, Id_TipoMO, Descripcion, Fecha, HrInicio, HrFin, Horas, HorasFacturables, PrecioVenta, ImportePrecioVenta, Iva, ImpIvaPrecioVenta, SubtotalPrecioVenta, Estatus, Id_Empleado, Os, Id_Usuario, Fum) " &
@@ -290,8 +290,8 @@ L0:
             Dim Cmd As New SqlCommand("Update PedidosTallerMO Set HrInicio = @HrInicio, HrFin = @HrFin, Horas = @Horas, HorasFacturables = @HorasFacturables, " &
                                       "PrecioVenta = @PrecioVenta, ImportePrecioVenta = @Importe, ImpIvaPrecioVenta = @ImpIva, SubtotalPrecioVenta = @Subtotal, Fum = @Fum, Id_Usuario = @Id_Usuario " &
                                       "Where Pedido = @Pedido And Renglon = @Renglon And Os = @Os", Glb_cnnServer)
-            Cmd.Parameters.AddWithValue("@HrInicio", Trim(v(3)))
-            Cmd.Parameters.AddWithValue("@HrFin", Trim(v(4)))
+            Cmd.Parameters.AddWithValue("@HrInicio", Left(Trim(v(3)), 5))
+            Cmd.Parameters.AddWithValue("@HrFin", Left(Trim(v(4)), 5))
             Cmd.Parameters.AddWithValue("@Horas", CDec(v(5)))
             Cmd.Parameters.AddWithValue("@HorasFacturables", CDec(v(6)))
             Cmd.Parameters.AddWithValue("@PrecioVenta", CDec(v(7)))

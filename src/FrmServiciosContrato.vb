@@ -922,8 +922,8 @@ L0:
 
         Insertar = False
         ' The movement of a new contract is its folio, the next after the last one.
-        Cmd = New SqlCommand("Select Coalesce(Max(Folio),0) + 1 From ServiciosContrato", Glb_cnnServer)
-        iFolio = Cmd.ExecuteScalar
+        Cmd = New SqlCommand("Select Coalesce(Max(Folio),0) From ServiciosContrato", Glb_cnnServer)
+        iFolio = Cmd.ExecuteScalar + 1
         sMovimiento = CStr(iFolio)
 
         Sel = " Insert Into ServiciosContrato (Movimiento, Id_Empresa, Folio, Id_Cliente, Contrato, FechaContrato, Concepto, Estatus, Id_Usuario, Fum)"

@@ -2,6 +2,7 @@
 ' (MS-TDS) and runs the work on MariaDB.
 ' This file: the MariaDB side: one MariaDB connection per client connection, running rewritten
 ' statements, buffering each result set whole, stored procedures, transactions.
+Imports System.Data
 Imports MySqlConnector
 
 Public Class ResultSet
@@ -48,6 +49,7 @@ Public Class MariaBackend
     End Sub
 
     Public Sub Exec(sql As String)
+        If Not sql.StartsWith("SET SESSION sql_mode") Then EnsureOpen()
         Using cmd As New MySqlCommand(sql, Conn)
             cmd.ExecuteNonQuery()
         End Using
@@ -62,6 +64,7 @@ Public Class MariaBackend
     ' ---- what the rewriter needs to know about the database -----------------------------
 
     Public Function Context() As RewriteContext
+        EnsureOpen()
         If ctxCache Is Nothing Then
             Dim c As New RewriteContext()
             Using cmd As New MySqlCommand("SELECT LOWER(TABLE_NAME) FROM information_schema.TABLES WHERE TABLE_SCHEMA = DATABASE() " &
@@ -123,7 +126,19 @@ Public Class MariaBackend
     End Function
 
     ''' <summary>Runs one statement; result sets are read whole so the connection is free afterwards.</summary>
+    ''' <summary>Opens the MariaDB connection again if it broke (MariaDB restarted, connection killed).</summary>
+    Private Sub EnsureOpen()
+        If Conn.State = ConnectionState.Open Then Return
+        Program.Log("MariaDB connection was " & Conn.State.ToString() & ": opening it again")
+        Try : Conn.Close() : Catch : End Try
+        Conn.Open()
+        Exec("SET SESSION sql_mode = '" & Program.SqlMode & "'")
+        InTransaction = False
+        ForgetSchema()
+    End Sub
+
     Public Function Execute(sql As String, params As IEnumerable(Of RpcParam), keepResults As Boolean) As StmtOutcome
+        EnsureOpen()
         Dim o As New StmtOutcome()
         Using cmd As New MySqlCommand(sql, Conn)
             cmd.CommandTimeout = 600

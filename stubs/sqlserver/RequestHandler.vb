@@ -216,6 +216,13 @@ Public Module RequestHandler
                 Throw New ProcedureNotFound(rawName)
             End If
             Dim used As New HashSet(Of RpcParam)
+            ' table-valued parameters become a temporary table named like the parameter (without @),
+            ' with the TVP's columns (c1, c2, ... when the client sends no names); the MariaDB
+            ' procedure reads that table and has no parameter for it
+            For Each p In params.Where(Function(x) x.Tvp IsNot Nothing)
+                used.Add(p)
+                LoadTvp(b, p)
+            Next
             Dim positional = 0
             For Each d In defs
                 Dim match = params.FirstOrDefault(Function(p) Not used.Contains(p) AndAlso p.Name.TrimStart("@"c).Equals(d.Name, StringComparison.OrdinalIgnoreCase))
@@ -261,6 +268,24 @@ Public Module RequestHandler
             WriteError(w, ex, rawName)
             w.Done(TdsWriter.TOKEN_DONEPROC, TdsWriter.DONE_ERROR Or TdsWriter.DONE_MORE, 0, 0)
         End Try
+    End Sub
+
+    Private Sub LoadTvp(b As MariaBackend, p As RpcParam)
+        Dim tname = "`" & p.Name.TrimStart("@"c).Replace("`", "``") & "`"
+        Dim cols As New List(Of String)
+        For k = 0 To p.Tvp.Columns.Count - 1
+            Dim c = p.Tvp.Columns(k)
+            Dim cname = If(String.IsNullOrEmpty(c.Name), "c" & (k + 1), c.Name)
+            cols.Add("`" & cname.Replace("`", "``") & "` " & TvpValue.MariaType(c) & " NULL")
+        Next
+        b.Exec("DROP TEMPORARY TABLE IF EXISTS " & tname)
+        b.Exec("CREATE TEMPORARY TABLE " & tname & " (" & String.Join(", ", cols) & ")")
+        If p.Tvp.Columns.Count = 0 Then Return
+        Dim ph = String.Join(", ", Enumerable.Range(0, p.Tvp.Columns.Count).Select(Function(k) "@__t" & k))
+        For Each row In p.Tvp.Rows
+            Dim ps = Enumerable.Range(0, row.Length).Select(Function(k) New RpcParam With {.Name = "@__t" & k, .Value = row(k)}).ToList()
+            b.Execute("INSERT INTO " & tname & " VALUES (" & ph & ")", ps, False)
+        Next
     End Sub
 
     Private Class ProcedureNotFound

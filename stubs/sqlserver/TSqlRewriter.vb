@@ -318,12 +318,18 @@ Public Module TSqlRewriter
         Dim first = cur(fi).Up
         Dim pi = PrevSig(cur, cur.Count)
         Dim prev = If(pi >= 0, cur(pi), Nothing)
-        If first = "CREATE" OrElse first = "ALTER" OrElse first = "IF" OrElse first = "WHILE" Then Return False
+        If first = "IF" OrElse first = "WHILE" Then Return False
+        If first = "CREATE" OrElse first = "ALTER" Then
+            ' the body of a procedure, function or trigger is one statement; CREATE TABLE ... is not
+            Dim si2 = NextSig(cur, fi)
+            If si2 >= 0 AndAlso cur(si2).IsWord("OR") Then si2 = NextSig(cur, NextSig(cur, si2))
+            If si2 < 0 OrElse cur(si2).IsWord("PROCEDURE", "PROC", "FUNCTION", "TRIGGER", "EVENT") Then Return False
+        End If
         If first = "BEGIN" Then
             Dim si = NextSig(cur, fi)
             If si < 0 OrElse Not cur(si).IsWord("TRAN", "TRANSACTION") Then Return False
         End If
-        If prev IsNot Nothing AndAlso prev.IsWord("UNION", "ALL", "EXCEPT", "INTERSECT", "EXISTS", "FOR", "ON", "AS", "THEN", "ELSE", "INTO", "DISTINCT") Then Return False
+        If prev IsNot Nothing AndAlso prev.IsWord("UNION", "ALL", "EXCEPT", "INTERSECT", "EXISTS", "FOR", "ON", "AS", "THEN", "ELSE", "INTO", "DISTINCT", "KEY", "DUPLICATE") Then Return False
         Select Case t.Up
             Case "SELECT"
                 If first = "INSERT" AndAlso Not cur.Any(Function(x) x.IsWord("VALUES", "SELECT")) Then Return False
@@ -395,11 +401,11 @@ Public Module TSqlRewriter
                 If second IsNot Nothing AndAlso second.IsWord("TRAN", "TRANSACTION") Then
                     st.Kind = StmtKind.Other : st.Sql = "START TRANSACTION" : Return st
                 End If
-                Throw New NotSupportedException("T-SQL control flow (BEGIN ... END) is not supported by the SQL Server stand-in")
+                st.Kind = StmtKind.Query : st.Sql = ConvertCompound(toks, ctx) : Return st
             Case "COMMIT", "ROLLBACK"
                 st.Kind = StmtKind.Other : st.Sql = first : Return st
             Case "IF", "WHILE"
-                Throw New NotSupportedException("T-SQL control flow (" & first & ") is not supported by the SQL Server stand-in")
+                st.Kind = StmtKind.Query : st.Sql = ConvertCompound(toks, ctx) : Return st
             Case "EXEC", "EXECUTE"
                 st.Kind = StmtKind.Query
                 st.Sql = RewriteExec(toks, fi, ctx)
@@ -417,9 +423,154 @@ Public Module TSqlRewriter
                 st.Kind = StmtKind.Other
         End Select
         Dim outToks = RewriteSeq(toks, ctx)
+        If first = "DELETE" OrElse first = "UPDATE" Then outToks = FixDeleteUpdate(outToks)
         If first = "SELECT" AndAlso MakeAssignments(outToks) Then st.Kind = StmtKind.Assign
         st.Sql = Join(outToks)
         Return st
+    End Function
+
+    ' ======================================================================================
+    ' Control flow: IF / ELSE / BEGIN ... END / WHILE / RETURN / RAISERROR -> a MariaDB
+    ' anonymous compound statement (BEGIN NOT ATOMIC ... END). Variables stay user variables.
+    ' ======================================================================================
+
+    Private Function ConvertCompound(toks As List(Of Tok), ctx As RewriteContext) As String
+        Dim sb As New StringBuilder("BEGIN NOT ATOMIC __blk: BEGIN ")
+        Dim i = 0
+        While True
+            i = SkipFiller(toks, i)
+            If i >= toks.Count Then Exit While
+            Dim r = CompoundOne(toks, i, ctx)
+            sb.Append(r.Item1)
+            i = r.Item2
+        End While
+        sb.Append(" END; END")
+        Return sb.ToString()
+    End Function
+
+    Private Function SkipFiller(toks As List(Of Tok), i As Integer) As Integer
+        While i < toks.Count AndAlso (Not toks(i).Sig OrElse toks(i).Kind = TokKind.Semi)
+            i += 1
+        End While
+        Return i
+    End Function
+
+    ''' <summary>Converts one statement starting at i; returns the MariaDB text and the index after it.</summary>
+    Private Function CompoundOne(toks As List(Of Tok), i As Integer, ctx As RewriteContext) As Tuple(Of String, Integer)
+        Dim t = toks(i)
+        If t.IsWord("IF", "WHILE") Then
+            ' the condition runs up to the first statement keyword at depth 0
+            Dim depth = 0, j = i + 1
+            While j < toks.Count
+                If toks(j).IsOp("(") Then depth += 1
+                If toks(j).IsOp(")") Then depth -= 1
+                If depth = 0 AndAlso toks(j).Kind = TokKind.Word AndAlso StatementStarts.Contains(toks(j).Up) Then Exit While
+                j += 1
+            End While
+            Dim cond = Join(RewriteSeq(Slice(toks, i + 1, j), ctx)).Trim()
+            Dim body = CompoundOne(toks, SkipFiller(toks, j), ctx)
+            If t.IsWord("WHILE") Then
+                Return Tuple.Create(" WHILE " & cond & " DO " & body.Item1 & " END WHILE;", body.Item2)
+            End If
+            Dim k = SkipFiller(toks, body.Item2)
+            If k < toks.Count AndAlso toks(k).IsWord("ELSE") Then
+                Dim elseBody = CompoundOne(toks, SkipFiller(toks, k + 1), ctx)
+                Return Tuple.Create(" IF " & cond & " THEN " & body.Item1 & " ELSE " & elseBody.Item1 & " END IF;", elseBody.Item2)
+            End If
+            Return Tuple.Create(" IF " & cond & " THEN " & body.Item1 & " END IF;", body.Item2)
+        End If
+        If t.IsWord("BEGIN") Then
+            Dim nx = NextSig(toks, i)
+            If nx < 0 OrElse Not toks(nx).IsWord("TRAN", "TRANSACTION") Then
+                ' block: up to the matching END (CASE ... END counts too)
+                Dim depth = 0, j = i
+                While j < toks.Count
+                    If toks(j).IsWord("BEGIN", "CASE") Then depth += 1
+                    If toks(j).IsWord("END") Then
+                        depth -= 1
+                        If depth = 0 Then Exit While
+                    End If
+                    j += 1
+                End While
+                Dim sb As New StringBuilder(" BEGIN ")
+                Dim k = i + 1
+                While True
+                    k = SkipFiller(toks, k)
+                    If k >= j Then Exit While
+                    Dim r = CompoundOne(Slice(toks, 0, j), k, ctx)
+                    sb.Append(r.Item1)
+                    k = r.Item2
+                End While
+                sb.Append(" END;")
+                Return Tuple.Create(sb.ToString(), Math.Min(toks.Count, j + 1))
+            End If
+        End If
+        ' a simple statement: up to ";", ELSE/END of the enclosing IF/block, or the next statement
+        Dim cur As New List(Of Tok)
+        Dim d = 0, caseDepth = 0, e = i
+        While e < toks.Count
+            Dim x = toks(e)
+            If d = 0 AndAlso x.Kind = TokKind.Semi Then Exit While
+            If x.IsOp("(") Then d += 1
+            If x.IsOp(")") Then d -= 1
+            If d = 0 Then
+                If x.IsWord("CASE") Then caseDepth += 1
+                If x.IsWord("END") Then
+                    If caseDepth = 0 Then Exit While
+                    caseDepth -= 1
+                End If
+                If caseDepth = 0 AndAlso x.IsWord("ELSE") Then Exit While
+                If e > i AndAlso x.Kind = TokKind.Word AndAlso StatementStarts.Contains(x.Up) AndAlso StartsNewStatement(x, cur) Then Exit While
+            End If
+            cur.Add(x)
+            e += 1
+        End While
+        Dim fw = cur(FirstSig(cur)).Up
+        If fw = "RETURN" Then Return Tuple.Create(" LEAVE __blk;", e)
+        If fw = "RAISERROR" Then
+            Dim pi = cur.FindIndex(Function(x) x.IsOp("("))
+            Dim msg = "'Error'"
+            If pi >= 0 Then
+                Dim args = SplitArgs(Slice(cur, pi + 1, MatchParen(cur, pi)))
+                If args.Count > 0 Then msg = Join(RewriteSeq(args(0), ctx)).Trim()
+            End If
+            Return Tuple.Create(" SET @__msg = " & msg & "; SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = @__msg;", e)
+        End If
+        Dim st = RewriteStatement(cur, ctx)
+        If st Is Nothing OrElse st.Kind = StmtKind.Skip OrElse String.IsNullOrWhiteSpace(st.Sql) Then Return Tuple.Create("", e)
+        Dim sql = st.Sql
+        If st.Kind = StmtKind.Assign AndAlso fw = "SELECT" Then sql = AssignSelectToInto(Tokenize(sql))
+        Return Tuple.Create(" " & sql & ";", e)
+    End Function
+
+    ''' <summary>SELECT @a := x, @b := y FROM ... -> SELECT x, y INTO @a, @b FROM ... LIMIT 1 (no result set inside a compound).</summary>
+    Private Function AssignSelectToInto(toks As List(Of Tok)) As String
+        Dim si = FirstSig(toks)
+        Dim depth = 0, j = si + 1, start = si + 1
+        Dim vars As New List(Of String), exprs As New List(Of String)
+        Dim AddItem = Sub(a As Integer, b As Integer)
+                          Dim it = Trimmed(Slice(toks, a, b))
+                          Dim eq = it.FindIndex(Function(x) x.IsOp(":="))
+                          If eq > 0 Then
+                              vars.Add(Join(Slice(it, 0, eq)).Trim()) : exprs.Add(Join(Slice(it, eq + 1, it.Count)).Trim())
+                          Else
+                              vars.Add("@__ignored") : exprs.Add(Join(it).Trim())
+                          End If
+                      End Sub
+        While j < toks.Count
+            If toks(j).IsOp("(") Then depth += 1
+            If toks(j).IsOp(")") Then depth -= 1
+            If depth = 0 AndAlso toks(j).IsWord("FROM", "WHERE", "GROUP", "ORDER", "HAVING", "LIMIT") Then Exit While
+            If depth = 0 AndAlso toks(j).IsOp(",") Then AddItem(start, j) : start = j + 1
+            j += 1
+        End While
+        AddItem(start, j)
+        Dim rest = Join(Slice(toks, j, toks.Count)).Trim()
+        If rest = "" Then
+            Return "SET " & String.Join(", ", Enumerable.Range(0, vars.Count).Select(Function(k) vars(k) & " = " & exprs(k)))
+        End If
+        Dim hasLimit = Tokenize(rest).Any(Function(x) x.IsWord("LIMIT"))
+        Return "SELECT " & String.Join(", ", exprs) & " INTO " & String.Join(", ", vars) & " " & rest & If(hasLimit, "", " LIMIT 1")
     End Function
 
     ''' <summary>SELECT @v = expr, ... -> SELECT @v := expr, ... ; True when it was such a SELECT.</summary>
@@ -712,6 +863,7 @@ Public Module TSqlRewriter
             i += 1
         End While
 
+        ConvertSelectAliases(out)
         ConvertConcatenation(out, ctx)
 
         If limit IsNot Nothing Then
@@ -719,6 +871,98 @@ Public Module TSqlRewriter
             out.Insert(last + 1, New Tok(TokKind.Word, " LIMIT " & limit))
         End If
         Return out
+    End Function
+
+    ''' <summary>SELECT Alias = expr, ... -> SELECT expr AS Alias, ... (at this parenthesis level).</summary>
+    Private Sub ConvertSelectAliases(toks As List(Of Tok))
+        Dim si = toks.FindIndex(Function(t) t.IsWord("SELECT"))
+        While si >= 0
+            ' collect the items of this select list
+            Dim items As New List(Of Tuple(Of Integer, Integer))
+            Dim depth = 0, start = si + 1, j = si + 1
+            While j < toks.Count
+                Dim t = toks(j)
+                If t.IsOp("(") Then depth += 1
+                If t.IsOp(")") Then depth -= 1
+                If depth = 0 AndAlso (t.IsWord("FROM", "WHERE", "GROUP", "ORDER", "HAVING", "UNION", "INTO", "LIMIT", "SELECT") OrElse t.Kind = TokKind.Semi) Then Exit While
+                If depth = 0 AndAlso t.IsOp(",") Then items.Add(Tuple.Create(start, j)) : start = j + 1
+                j += 1
+            End While
+            items.Add(Tuple.Create(start, j))
+            For k = items.Count - 1 To 0 Step -1
+                Dim a = NextSig(toks, items(k).Item1 - 1)
+                If a < 0 OrElse a >= items(k).Item2 Then Continue For
+                If toks(a).IsWord("DISTINCT", "ALL") Then a = NextSig(toks, a)
+                If a < 0 OrElse a >= items(k).Item2 Then Continue For
+                If Not (toks(a).Kind = TokKind.Word OrElse toks(a).Kind = TokKind.QIdent) OrElse (toks(a).Kind = TokKind.Word AndAlso NotOperandWords.Contains(toks(a).Up)) Then Continue For
+                Dim eq = NextSig(toks, a)
+                If eq < 0 OrElse eq >= items(k).Item2 OrElse Not toks(eq).IsOp("=") Then Continue For
+                Dim aliasTok = toks(a)
+                Dim expr = Slice(toks, eq + 1, items(k).Item2)
+                Dim e = items(k).Item2
+                ' keep the spacing after the item
+                Dim repl As New List(Of Tok)
+                repl.Add(New Tok(TokKind.Space, " "))
+                repl.AddRange(Trimmed(expr))
+                repl.Add(New Tok(TokKind.Word, " AS "))
+                repl.Add(aliasTok)
+                repl.Add(New Tok(TokKind.Space, " "))
+                toks.RemoveRange(a, e - a)
+                toks.InsertRange(a, repl)
+            Next
+            ' next SELECT at this level
+            Dim nextSel = -1
+            depth = 0
+            For q = si + 1 To toks.Count - 1
+                If toks(q).IsOp("(") Then depth += 1
+                If toks(q).IsOp(")") Then depth -= 1
+                If depth = 0 AndAlso toks(q).IsWord("SELECT") Then nextSel = q : Exit For
+            Next
+            si = nextSel
+        End While
+    End Sub
+
+    ''' <summary>T-SQL forms of DELETE and UPDATE: DELETE t -> DELETE FROM t; UPDATE a SET .. FROM t a JOIN .. -> UPDATE t a JOIN .. SET ..</summary>
+    Private Function FixDeleteUpdate(toks As List(Of Tok)) As List(Of Tok)
+        Dim fi = FirstSig(toks)
+        If fi < 0 Then Return toks
+        If toks(fi).IsWord("DELETE") Then
+            Dim n1 = NextSig(toks, fi)
+            If n1 >= 0 AndAlso Not toks(n1).IsWord("FROM") Then
+                ' DELETE alias FROM ... is fine for MariaDB; DELETE table [WHERE ...] needs FROM
+                Dim n2 = n1
+                While n2 + 2 < toks.Count AndAlso toks(n2 + 1).IsOp(".") : n2 += 2 : End While
+                Dim n3 = NextSig(toks, n2)
+                If n3 < 0 OrElse Not toks(n3).IsWord("FROM") Then
+                    toks.Insert(n1, New Tok(TokKind.Word, "FROM "))
+                End If
+            End If
+            Return toks
+        End If
+        If toks(fi).IsWord("UPDATE") Then
+            Dim depth = 0, setAt = -1, fromAt = -1, whereAt = -1
+            For j = fi + 1 To toks.Count - 1
+                If toks(j).IsOp("(") Then depth += 1
+                If toks(j).IsOp(")") Then depth -= 1
+                If depth <> 0 Then Continue For
+                If setAt < 0 AndAlso toks(j).IsWord("SET") Then setAt = j
+                If setAt >= 0 AndAlso fromAt < 0 AndAlso toks(j).IsWord("FROM") Then fromAt = j
+                If fromAt >= 0 AndAlso whereAt < 0 AndAlso toks(j).IsWord("WHERE") Then whereAt = j
+            Next
+            If setAt < 0 OrElse fromAt < 0 Then Return toks
+            If whereAt < 0 Then whereAt = toks.Count
+            Dim target = Trimmed(Slice(toks, fi + 1, setAt))
+            Dim fromPart = Trimmed(Slice(toks, fromAt + 1, whereAt))
+            Dim targetName = If(target.Count > 0, target(target.Count - 1).Name, "")
+            Dim mentioned = fromPart.Any(Function(t) (t.Kind = TokKind.Word OrElse t.Kind = TokKind.QIdent) AndAlso t.Name.Equals(targetName, StringComparison.OrdinalIgnoreCase))
+            Dim sb As New StringBuilder("UPDATE ")
+            If Not mentioned Then sb.Append(Join(target)).Append(", ")
+            sb.Append(Join(fromPart)).Append(" ")
+            sb.Append(Join(Slice(toks, setAt, fromAt))).Append(" ")
+            sb.Append(Join(Slice(toks, whereAt, toks.Count)))
+            Return Tokenize(sb.ToString())
+        End If
+        Return toks
     End Function
 
     Private Function IsPlainName(s As String) As Boolean
@@ -835,8 +1079,6 @@ Public Module TSqlRewriter
                     Case "YEAR" : Return "(YEAR(" & b1 & ") - YEAR(" & a1 & "))"
                     Case "QUARTER" : Return "((YEAR(" & b1 & ") * 4 + QUARTER(" & b1 & ")) - (YEAR(" & a1 & ") * 4 + QUARTER(" & a1 & ")))"
                     Case "WEEK" : Return "FLOOR((DATEDIFF(" & b1 & ", " & a1 & ") + DAYOFWEEK(" & a1 & ") - 1) / 7)"
-                    Case "HOUR" : Return "TIMESTAMPDIFF(HOUR, DATE_FORMAT(" & a1 & ", '%Y-%m-%d %H:00:00'), DATE_FORMAT(" & b1 & ", '%Y-%m-%d %H:00:00'))"
-                    Case "MINUTE" : Return "TIMESTAMPDIFF(MINUTE, DATE_FORMAT(" & a1 & ", '%Y-%m-%d %H:%i:00'), DATE_FORMAT(" & b1 & ", '%Y-%m-%d %H:%i:00'))"
                     Case "MILLISECOND" : Return "(TIMESTAMPDIFF(MICROSECOND, " & a1 & ", " & b1 & ") DIV 1000)"
                     Case Else : Return "TIMESTAMPDIFF(" & unit & ", " & a1 & ", " & b1 & ")"
                 End Select

@@ -423,6 +423,7 @@ Public Class RpcParam
     Public Precision As Byte
     Public Scale As Byte
     Public Value As Object = DBNull.Value
+    Public Tvp As TvpValue          ' table-valued parameter: its columns and rows
 
     ''' <summary>True for character types (used by the rewriter to spot string concatenation).</summary>
     Public ReadOnly Property IsString As Boolean
@@ -461,6 +462,33 @@ Public Class RpcParam
                 Return ColType.VarBinary(8000, True)
             Case Else
                 Return ColType.NVarChar(8000, True)
+        End Select
+    End Function
+End Class
+
+''' <summary>The columns and rows of a table-valued parameter.</summary>
+Public Class TvpValue
+    Public TypeName As String = ""
+    Public Columns As New List(Of RpcParam)
+    Public Rows As New List(Of Object())
+
+    ''' <summary>The MariaDB column type for a TVP column.</summary>
+    Public Shared Function MariaType(c As RpcParam) As String
+        Select Case c.WireType
+            Case TdsType.INT1, TdsType.INT2, TdsType.INT4 : Return "INT"
+            Case TdsType.INT8 : Return "BIGINT"
+            Case TdsType.INTN : Return If(c.MaxLen = 8, "BIGINT", "INT")
+            Case TdsType.BIT, TdsType.BITN : Return "TINYINT(1)"
+            Case TdsType.FLT4, TdsType.FLT8, TdsType.FLTN : Return "DOUBLE"
+            Case TdsType.MONEY, TdsType.MONEY4, TdsType.MONEYN : Return "DECIMAL(19,4)"
+            Case TdsType.DECIMALN, TdsType.NUMERICN, TdsType.DECIMALTYPE, TdsType.NUMERICTYPE
+                Return "DECIMAL(" & Math.Max(1, CInt(c.Precision)) & "," & CInt(c.Scale) & ")"
+            Case TdsType.DATETIME, TdsType.DATETIM4, TdsType.DATETIMN, TdsType.DATETIME2N, TdsType.DATETIMEOFFSETN : Return "DATETIME(3)"
+            Case TdsType.DATEN : Return "DATE"
+            Case TdsType.TIMEN : Return "TIME(3)"
+            Case TdsType.GUIDTYPE : Return "CHAR(36)"
+            Case TdsType.BIGVARBINARY, TdsType.BIGBINARY, TdsType.IMAGE, TdsType.VARBINARYTYPE, TdsType.BINARYTYPE : Return "LONGBLOB"
+            Case Else : Return "LONGTEXT"
         End Select
     End Function
 End Class
@@ -551,6 +579,27 @@ Public Class TdsReader
                 p.MaxLen = &HFFFF
             Case TdsType.SSVARIANT
                 p.MaxLen = Int()
+            Case TdsType.TVP
+                ' TVP_TYPE_INFO: names, TVP_COLMETADATA, optional ordering tokens, TVP_END_TOKEN
+                Dim tv As New TvpValue()
+                BVarChar() : BVarChar() : tv.TypeName = BVarChar()
+                Dim count = U16()
+                If count <> &HFFFF Then
+                    For k = 1 To count
+                        UInt() : U16()
+                        Dim col As New RpcParam()
+                        TypeInfo(col)
+                        col.Name = BVarChar()
+                        tv.Columns.Add(col)
+                    Next
+                End If
+                Do
+                    Dim tok = [Byte]()
+                    If tok = 0 Then Exit Do
+                    Dim n = U16()
+                    Pos += n * If(tok = &H10, 3, 2)
+                Loop
+                p.Tvp = tv
             Case Else
                 Throw New NotSupportedException("parameter type 0x" & p.WireType.ToString("X2") & " is not supported by the SQL Server stand-in")
         End Select
@@ -628,6 +677,18 @@ Public Class TdsReader
             Case TdsType.TEXTTYPE, TdsType.NTEXT, TdsType.IMAGE
                 Dim n = Int()
                 p.Value = Decode(t, If(n = -1, Nothing, Bytes(n)))
+            Case TdsType.TVP
+                Do
+                    Dim tok = [Byte]()
+                    If tok <> 1 Then Exit Do
+                    Dim row(p.Tvp.Columns.Count - 1) As Object
+                    For k = 0 To p.Tvp.Columns.Count - 1
+                        Value(p.Tvp.Columns(k))
+                        row(k) = p.Tvp.Columns(k).Value
+                    Next
+                    p.Tvp.Rows.Add(row)
+                Loop
+                p.Value = DBNull.Value
             Case TdsType.SSVARIANT
                 Dim n = Int()
                 If n > 0 Then Pos += n

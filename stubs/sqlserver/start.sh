@@ -9,6 +9,10 @@
 #        DALNEZA_TDS_PORT (default 14330)            SQL Server stand-in port (127.0.0.1)
 #        DALNEZA_DB_FRESH=1                          drop and reload the database
 #        DALNEZA_SQL_DIR (default <repo>/db)         where schema.sql and seed.sql are
+#        DALNEZA_TDS_VERBOSE=1                       log every statement sent to MariaDB
+# The database is loaded anew from db/schema.sql and db/seed.sql when MariaDB's data directory
+# is new, when DALNEZA_DB_FRESH=1, or when either file changed since the last load.
+# Logs: $DALNEZA_DB_DIR/standin.log (the listener), mariadbd.log, build.log.
 set -euo pipefail
 
 HERE="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
@@ -79,25 +83,46 @@ INSERT INTO Gob_Empresas (Id_Empresa, Nombre) VALUES (1, 'Empresa Demo');
 INSERT INTO Gob_Usuarios (Id_Empresa, Usuario, Password, Nombre) VALUES (1, 'admin', 'admin', 'Administrador');
 SQL
 fi
-if [ "$fresh" = 1 ] || [ "${DALNEZA_DB_FRESH:-0}" = 1 ] || \
+STAMP="$DB_DIR/loaded.stamp"
+reload=0
+if [ "$fresh" = 1 ] || [ "${DALNEZA_DB_FRESH:-0}" = 1 ] || [ ! -f "$STAMP" ] || \
    [ -z "$(mdb -N -e "SHOW DATABASES LIKE 'dalneza'" 2>/dev/null)" ]; then
-  echo "start.sh: loading db/schema.sql and db/seed.sql into database dalneza"
+  reload=1
+elif [ "$SQL_DIR/schema.sql" -nt "$STAMP" ] || [ "$SQL_DIR/seed.sql" -nt "$STAMP" ]; then
+  echo "start.sh: db/schema.sql or db/seed.sql changed since the last load"
+  reload=1
+fi
+if [ "$reload" = 1 ]; then
+  echo "start.sh: loading db/schema.sql and db/seed.sql into database dalneza (anew)"
+  rm -f "$STAMP"
   mdb -e "DROP DATABASE IF EXISTS dalneza; CREATE DATABASE dalneza CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;"
-  mdb --default-character-set=utf8mb4 dalneza <"$SQL_DIR/schema.sql"
-  mdb --default-character-set=utf8mb4 dalneza <"$SQL_DIR/seed.sql"
+  if ! mdb --default-character-set=utf8mb4 dalneza <"$SQL_DIR/schema.sql" || \
+     ! mdb --default-character-set=utf8mb4 dalneza <"$SQL_DIR/seed.sql"; then
+    echo "start.sh: loading the database failed (see the message above); it will be loaded again next time" >&2
+    exit 1
+  fi
+  touch "$STAMP"
 fi
 
 # ---- the TDS listener ------------------------------------------------------------
 EXE="$HERE/bin/Release/net48/SqlServerStandIn.exe"
+newer_src() { [ ! -f "$EXE" ] || [ -n "$(find "$HERE" -maxdepth 1 \( -name '*.vb' -o -name '*.vbproj' -o -name '*.config' \) -newer "$EXE" 2>/dev/null | head -1)" ]; }
+# a listener started by this script from older sources is restarted
+if port_open "$TDS_PORT" && newer_src && [ -f "$DB_DIR/standin.pid" ] && kill -0 "$(cat "$DB_DIR/standin.pid")" 2>/dev/null; then
+  echo "start.sh: the stand-in's sources changed: restarting it"
+  kill "$(cat "$DB_DIR/standin.pid")"
+  for i in $(seq 1 40); do port_open "$TDS_PORT" || break; sleep 0.25; done
+fi
 if ! port_open "$TDS_PORT"; then
-  newest_src="$(find "$HERE" -maxdepth 1 \( -name '*.vb' -o -name '*.vbproj' -o -name '*.config' \) -newer "$EXE" 2>/dev/null | head -1 || true)"
-  if [ ! -f "$EXE" ] || [ -n "$newest_src" ]; then
+  if newer_src; then
     echo "start.sh: building the SQL Server stand-in"
     (cd "$HERE" && dotnet build -c Release -nologo -v q SqlServerStandIn.vbproj) >"$DB_DIR/build.log" 2>&1 \
       || { cat "$DB_DIR/build.log" >&2; exit 1; }
+    touch "$EXE"
   fi
   echo "start.sh: starting the SQL Server stand-in on 127.0.0.1:$TDS_PORT"
-  nohup mono "$EXE" --port "$TDS_PORT" --mariadb "Server=127.0.0.1;Port=$DB_PORT;User ID=root;Password=;Database=dalneza" \
+  VERBOSE=""; [ "${DALNEZA_TDS_VERBOSE:-0}" = 1 ] && VERBOSE="--verbose"
+  nohup mono "$EXE" --port "$TDS_PORT" $VERBOSE --mariadb "Server=127.0.0.1;Port=$DB_PORT;User ID=root;Password=;Database=dalneza" \
     >"$DB_DIR/standin.log" 2>&1 &
   echo $! >"$DB_DIR/standin.pid"
   for i in $(seq 1 120); do

@@ -46,7 +46,7 @@ Public Class InspeccionesTests
     ''' <summary>An active employee; returns his id.</summary>
     Friend Shared Function EmpleadoNuevo() As Integer
         Dim nombre = Harness.Unico("EMPLEADO ")
-        Ejecuta("Insert Into Nom_Empleados (Nombre, Estatus) Values (@p0, 'ACTIVO')", nombre)
+        Ejecuta("Insert Into Nom_Empleados (Cve_Empleado, Nombre, Estatus) Values (@p0, @p1, 'ACTIVO')", Harness.Unico("E"), nombre)
         Return CInt(Ejecuta("Select Max(Id_Empleado) From Nom_Empleados Where Nombre = @p0", nombre))
     End Function
 
@@ -201,7 +201,7 @@ Public Class InspeccionesTests
     ''' <summary>A contract of the client with the machine, as the contracts screen leaves it.</summary>
     Friend Shared Function ContratoNuevo(ByVal idCliente As String, ByVal idMaquina As Integer) As String
         Dim contrato = Harness.Unico("CTO-")
-        Dim folio = CInt(Ejecuta("Select Coalesce(Max(Folio),0) + 1 From ServiciosContrato"))
+        Dim folio = CInt(Ejecuta("Select Coalesce(Max(Folio),0) From ServiciosContrato")) + 1
         Ejecuta("Insert Into ServiciosContrato (Movimiento, Id_Empresa, Folio, Id_Cliente, Contrato, FechaContrato, Concepto, Estatus, Id_Usuario, Fum) Values (@p0, '01', @p1, @p2, @p3, @p4, 'PRUEBA', 'ACTIVO', 'ADMIN', @p4)", CStr(folio), folio, idCliente, contrato, Date.Today)
         Ejecuta("Insert Into ServiciosContratoMaq (Movimiento, Id_Maquinaria, Estatus, Id_Usuario, Fum) Values (@p0, @p1, 'Activo', 'ADMIN', @p2)", CStr(folio), idMaquina, Date.Today)
         Return contrato
