@@ -608,7 +608,7 @@ CREATE TABLE Facturas (
   ImpuestoArt decimal(18,2) NULL,
   DescuentoArt decimal(18,2) NULL,
   Neto decimal(18,2) NULL,
-  Id_Vendedor int NULL,
+  Id_Vendedor varchar(10) NULL,
   OC varchar(30) NULL,
   Observaciones varchar(250) NULL,
   Fum datetime NULL,
@@ -737,7 +737,7 @@ CREATE TABLE Clientes (
   Plazo int NULL,
   LimiteCredito decimal(18,2) NULL,
   Id_Precio int NULL,
-  Id_Vendedor int NULL,
+  Id_Vendedor varchar(10) NULL,
   Estatus varchar(20) NOT NULL DEFAULT 'NORMAL'
 );
 
@@ -885,7 +885,7 @@ CREATE TABLE Cliedocta (
   sEstatus varchar(10) NOT NULL DEFAULT 'ACTUALIZAD',
   Referencia varchar(30) NOT NULL DEFAULT '',
   Id_Cliente varchar(20) NOT NULL,
-  Id_Vendedor int NOT NULL DEFAULT 0,
+  Id_Vendedor varchar(10) NOT NULL DEFAULT '',
   Concepto varchar(250) NOT NULL DEFAULT '',
   Moneda varchar(10) NOT NULL DEFAULT 'Pesos',
   TCambio decimal(18,4) NOT NULL DEFAULT 1,
@@ -913,7 +913,7 @@ CREATE TABLE TipoDoctos (
 );
 
 CREATE TABLE Vendedores (
-  Id_Vendedor int NOT NULL PRIMARY KEY,
+  Id_Vendedor varchar(10) NOT NULL PRIMARY KEY,
   Nombre varchar(100) NOT NULL,
   Email varchar(100) NULL
 );

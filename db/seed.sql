@@ -150,8 +150,8 @@ INSERT INTO ServicioMttoTaller (Id_ServicioMttoTaller, Tipo, Descripcion, Period
  ('CO001', 'CORRECTIVO', 'CAMBIO DE SELLOS HIDRAULICOS', 0, 'DIAS');
 
 INSERT INTO Vendedores (Id_Vendedor, Nombre, Email) VALUES
- (1, 'CARLOS MENDOZA ARCE', 'cmendoza@dalneza.local'),
- (2, 'SOFIA LUGO VEGA', 'slugo@dalneza.local');
+ ('1', 'CARLOS MENDOZA ARCE', 'cmendoza@dalneza.local'),
+ ('2', 'SOFIA LUGO VEGA', 'slugo@dalneza.local');
 
 INSERT INTO TipoDoctos (Serie, Tipo, Id_Empresa, Id_Sucursal) VALUES
  ('NCR', 'NOTA DE CREDITO', '01', '01'),

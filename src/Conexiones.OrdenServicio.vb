@@ -389,10 +389,10 @@ L0:
     ''' </summary>
     Public Function TraeDatosCliente(ByVal Id_Cliente As String, ByVal Moneda As String, ByVal Serie As String,
                                      ByVal iOpcion As Integer, ByVal Dato1 As String, ByVal Dato2 As String) As String()
-        Dim sDatos() As String = {"0", "", "", "", "0", "0", "0", "0", "0"}
+        Dim sDatos() As String = {"0", "", "", "", "", "0", "0", "0", "0"}
         On Error GoTo L0
         Dim Sql As String = ""
-        Sql = Sql & " Select C.Nombre, Coalesce(C.Rfc,'') As Rfc, Coalesce(C.Estatus,'') As Estatus, Coalesce(C.Id_Vendedor,0) As Id_Vendedor,"
+        Sql = Sql & " Select C.Nombre, Coalesce(C.Rfc,'') As Rfc, Coalesce(C.Estatus,'') As Estatus, Coalesce(C.Id_Vendedor,'') As Id_Vendedor,"
         Sql = Sql & " (Select Coalesce(Sum(D.SaldoDocto),0) From Cliedocta D Where D.Id_Cliente = C.Id_Cliente And D.Moneda = @Moneda And D.sEstatus = 'ACTUALIZAD' And D.Serie Not In ('NCA','NCR')) As Saldo,"
         Sql = Sql & " (Select Coalesce(Sum(D.SaldoDocto),0) From Cliedocta D Where D.Id_Cliente = C.Id_Cliente And D.Moneda = @Moneda And D.sEstatus = 'ACTUALIZAD' And D.Serie Not In ('NCA','NCR') And D.FechaVence < @Hoy) As Vencido,"
         Sql = Sql & " (Select Coalesce(Sum(D.SaldoDocto),0) From Cliedocta D Where D.Id_Cliente = C.Id_Cliente And D.Moneda = @Moneda And D.sEstatus = 'ACTUALIZAD' And D.Serie = 'NCR') As PorAplicar"
