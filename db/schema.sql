@@ -253,11 +253,11 @@ CREATE TABLE ServiciosContrato (
   Folio int NOT NULL DEFAULT 0,
   Id_Cliente varchar(20) NOT NULL,
   Contrato varchar(50) NOT NULL,
-  FechaContrato datetime NULL,
+  FechaContrato DATETIME(3) NULL,
   Concepto varchar(250) NULL,
   Estatus varchar(20) NOT NULL DEFAULT 'ACTIVO',
   Id_Usuario varchar(30) NULL,
-  Fum datetime NULL
+  Fum DATETIME(3) NULL
 );
 
 CREATE TABLE ServiciosContratoMaq (
@@ -266,7 +266,7 @@ CREATE TABLE ServiciosContratoMaq (
   Id_Maquinaria int NOT NULL,
   Estatus varchar(20) NOT NULL DEFAULT 'Activo',
   Id_Usuario varchar(30) NULL,
-  Fum datetime NULL
+  Fum DATETIME(3) NULL
 );
 
 -- Daily inspection of a machine under a contract; the 23 check items hold 1/0.
@@ -274,7 +274,7 @@ CREATE TABLE ServiciosContratoInspeccion (
   id int NOT NULL AUTO_INCREMENT PRIMARY KEY,
   Contrato varchar(50) NOT NULL,
   Id_Maquinaria int NOT NULL,
-  Fecha datetime NULL,
+  Fecha DATETIME(3) NULL,
   Id_Empleado int NOT NULL,
   HoraEnrada varchar(10) NULL,
   HoraSalida varchar(10) NULL,
@@ -307,7 +307,7 @@ CREATE TABLE ServiciosContratoInspeccion (
   MandosDireccion int NOT NULL DEFAULT 0,
   MtoCorrectivo varchar(4000) NULL,
   Id_Usuario varchar(30) NULL,
-  Fum datetime NULL
+  Fum DATETIME(3) NULL
 );
 
 -- == Taller ==

@@ -40,6 +40,7 @@ Partial Public Module Conexiones
             Correo.Subject = miMail.eAsunto
             Correo.Body = miMail.eCuerpo
             Correo.IsBodyHtml = True
+            Correo.BodyEncoding = System.Text.Encoding.UTF8
             Select Case miMail.eReelevancia
                 Case Prioridad.Alta
                     Correo.Priority = MailPriority.High

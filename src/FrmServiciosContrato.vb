@@ -75,6 +75,8 @@ L0:
             CmdEliminar.Visible = False
             CmdAceptar.Visible = True
             CmdCancela.Visible = True
+            CmdAceptar.Enabled = True
+            CmdCancela.Enabled = True
             CmdSalir.Visible = False
         End If
     End Sub
@@ -592,6 +594,7 @@ L3:
                 ' TabDatos is attached before TabServicios is detached, so SSTab never runs out of
                 ' pages and SelectedTab never becomes Nothing for the later Name lookups.
                 TabDatos.Parent = SSTab
+                SSTab.SelectedTab = TabDatos
                 TabServicios.Parent = Nothing
                 ActivaAcciones()
                 CmdSalir.Visible = False

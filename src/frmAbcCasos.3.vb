@@ -359,8 +359,7 @@ ErrGrid:
                                   Format(Rec!Fecha, "dd/MM/yyyy"), _
                                   Trim(Rec!Contacto), _
                                   Trim(Rec!Observaciones), _
-                                  Trim(Rec!Id_Usuario), _
-                                  Format(Rec!fum, "dd/MM/yyyy hh:mm:ss"))
+                                  Trim(Rec!Id_Usuario))
                 GridActividades.Rows(GridActividades.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightPink
                 nCuentaReg = nCuentaReg + 1
             End While
@@ -406,8 +405,7 @@ ErrGrid:
                                   imagen, _
                                   Format(Rec!Fecha, "dd/MM/yyyy"), _
                                   Trim(Rec!Observacion), _
-                                  Trim(Rec!Id_Usuario), _
-                                  Format(Rec!fum, "dd/MM/yyyy hh:mm:ss"))
+                                  Trim(Rec!Id_Usuario))
                 GridComentarios.Rows(GridComentarios.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightPink
                 nCuentaReg = nCuentaReg + 1
             End While

@@ -23,9 +23,9 @@ Partial Public Class frmOrdenServicio
         GridMO.Columns("ColImpuesto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridMO.Columns("ColSubtotal").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-        ' Column lookup by name ignores case, so "Colestatus" finds ColEstatus. A name that is not
-        ' found returns Nothing and the line throws.
-        Grid.Columns("Colestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        ' A name that is not found (Mono compares names with their case) returns Nothing and the
+        ' line throws.
+        Grid.Columns("ColEstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
 

@@ -456,56 +456,56 @@ MyError:
         If UCase(Trim(sEstatusOSTaller)) = "COMPROBACION" Then
             ' Each cell is made current before it is unlocked, so after this handler the selection
             ' rests on COLPRECIO of the added row.
-            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("COLINICIO")
+            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("ColInicio")
             GridMO.CurrentCell.ReadOnly = False
 
-            GridMO.Rows(e.RowIndex).Cells("COLINICIO").Style.BackColor = Color.LightGreen
-            GridMO.Rows(e.RowIndex).Cells("COLINICIO").Style.ForeColor = Color.Maroon
+            GridMO.Rows(e.RowIndex).Cells("ColInicio").Style.BackColor = Color.LightGreen
+            GridMO.Rows(e.RowIndex).Cells("ColInicio").Style.ForeColor = Color.Maroon
 
-            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("COLFIN")
+            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("ColFin")
             GridMO.CurrentCell.ReadOnly = False
 
-            GridMO.Rows(e.RowIndex).Cells("COLFIN").Style.BackColor = Color.LightGreen
-            GridMO.Rows(e.RowIndex).Cells("COLFIN").Style.ForeColor = Color.Maroon
+            GridMO.Rows(e.RowIndex).Cells("ColFin").Style.BackColor = Color.LightGreen
+            GridMO.Rows(e.RowIndex).Cells("ColFin").Style.ForeColor = Color.Maroon
 
-            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("COLHRSFACTURABLES")
+            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("ColHrsFacturables")
             GridMO.CurrentCell.ReadOnly = False
 
-            GridMO.Rows(e.RowIndex).Cells("COLHRSFACTURABLES").Style.BackColor = Color.LightGreen
-            GridMO.Rows(e.RowIndex).Cells("COLHRSFACTURABLES").Style.ForeColor = Color.Maroon
+            GridMO.Rows(e.RowIndex).Cells("ColHrsFacturables").Style.BackColor = Color.LightGreen
+            GridMO.Rows(e.RowIndex).Cells("ColHrsFacturables").Style.ForeColor = Color.Maroon
 
 
-            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("COLPRECIO")
+            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("ColPrecio")
             GridMO.CurrentCell.ReadOnly = False
 
-            GridMO.Rows(e.RowIndex).Cells("COLPRECIO").Style.BackColor = Color.LightGreen
-            GridMO.Rows(e.RowIndex).Cells("COLPRECIO").Style.ForeColor = Color.Maroon
+            GridMO.Rows(e.RowIndex).Cells("ColPrecio").Style.BackColor = Color.LightGreen
+            GridMO.Rows(e.RowIndex).Cells("ColPrecio").Style.ForeColor = Color.Maroon
 
         Else
-            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("COLINICIO")
+            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("ColInicio")
             GridMO.CurrentCell.ReadOnly = True
 
-            GridMO.Rows(e.RowIndex).Cells("COLINICIO").Style.BackColor = Color.LightYellow
-            GridMO.Rows(e.RowIndex).Cells("COLINICIO").Style.ForeColor = Color.Black
+            GridMO.Rows(e.RowIndex).Cells("ColInicio").Style.BackColor = Color.LightYellow
+            GridMO.Rows(e.RowIndex).Cells("ColInicio").Style.ForeColor = Color.Black
 
-            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("COLFIN")
+            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("ColFin")
             GridMO.CurrentCell.ReadOnly = True
 
-            GridMO.Rows(e.RowIndex).Cells("COLFIN").Style.BackColor = Color.LightYellow
-            GridMO.Rows(e.RowIndex).Cells("COLFIN").Style.ForeColor = Color.Black
+            GridMO.Rows(e.RowIndex).Cells("ColFin").Style.BackColor = Color.LightYellow
+            GridMO.Rows(e.RowIndex).Cells("ColFin").Style.ForeColor = Color.Black
 
-            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("COLHRSFACTURABLES")
+            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("ColHrsFacturables")
             GridMO.CurrentCell.ReadOnly = True
 
-            GridMO.Rows(e.RowIndex).Cells("COLHRSFACTURABLES").Style.BackColor = Color.LightYellow
-            GridMO.Rows(e.RowIndex).Cells("COLHRSFACTURABLES").Style.ForeColor = Color.Black
+            GridMO.Rows(e.RowIndex).Cells("ColHrsFacturables").Style.BackColor = Color.LightYellow
+            GridMO.Rows(e.RowIndex).Cells("ColHrsFacturables").Style.ForeColor = Color.Black
 
 
-            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("COLPRECIO")
+            GridMO.CurrentCell = GridMO.Rows(e.RowIndex).Cells("ColPrecio")
             GridMO.CurrentCell.ReadOnly = True
 
-            GridMO.Rows(e.RowIndex).Cells("COLPRECIO").Style.BackColor = Color.LightYellow
-            GridMO.Rows(e.RowIndex).Cells("COLPRECIO").Style.ForeColor = Color.Black
+            GridMO.Rows(e.RowIndex).Cells("ColPrecio").Style.BackColor = Color.LightYellow
+            GridMO.Rows(e.RowIndex).Cells("ColPrecio").Style.ForeColor = Color.Black
 
 
         End If

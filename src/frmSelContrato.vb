@@ -72,7 +72,7 @@ Public Class frmSelContrato
         End If
 
         If Trim(Me.cmbEstatus.Text) <> "TODOS" Then
-            sSql += " And Estatus = @Estatus"
+            sSql += " And S.Estatus = @Estatus"
         End If
 
         Grid.Rows.Clear()
@@ -128,9 +128,10 @@ Err_Datos:
 
     Private Sub Grid_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
 
-        If Me.Grid.Rows.Count >= 1 Then
-            ' Cells 0 and 1 hold contract and movement.
-            Me.Text = Trim(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells(0).Value.ToString()) + " - " + Trim(Me.Grid.Rows(Me.Grid.CurrentCell.RowIndex).Cells(1).Value.ToString())
+        If Me.Grid.Rows.Count >= 1 And e.RowIndex >= 0 Then
+            ' Cells 0 and 1 hold contract and movement. The row is the event's: while a row is
+            ' being added, CurrentCell and the row's values may not be set yet.
+            Me.Text = Trim(Me.Grid.Rows(e.RowIndex).Cells(0).Value & "") + " - " + Trim(Me.Grid.Rows(e.RowIndex).Cells(1).Value & "")
         End If
     End Sub
 

@@ -97,12 +97,52 @@ Public Class CasosTests
         Return frm
     End Function
 
+    ''' <summary>
+    ''' Answers the message box a modal dialog shows: the dialog stays first among the modal forms
+    ''' the harness walks, so the box is answered from the dialog's turn. (The dialog's button is
+    ''' clicked through BeginInvoke, so that the box opens outside the harness's timer tick.)
+    ''' </summary>
+    Friend Shared Sub ContestaMensajeDe(ByVal dialogo As Form)
+        Dialogos.Enqueue(Sub(f)
+                             Dim m = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType.Name = "MessageBoxForm" AndAlso x.Visible)
+                             If m Is Nothing Then
+                                 If f Is dialogo AndAlso Not dialogo.IsDisposed Then ContestaMensajeDe(dialogo)
+                                 Return
+                             End If
+                             Dim campo = m.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                             Mensajes.Add(If(campo Is Nothing, m.Text, CStr(campo.GetValue(m))))
+                             m.DialogResult = DialogResult.OK
+                         End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A message the SMTP server kept: its headers and its body decoded (UTF-8 bodies travel in
+    ''' base64 or quoted-printable).
+    ''' </summary>
+    Friend Shared Function LeeCorreo(ByVal archivo As String) As String
+        Dim texto = File.ReadAllText(archivo).Replace(vbCrLf, vbLf)
+        Dim corte = texto.IndexOf(vbLf & vbLf)
+        If corte < 0 Then Return texto
+        Dim encabezado = texto.Substring(0, corte)
+        Dim cuerpo = texto.Substring(corte + 2)
+        If encabezado.IndexOf("base64", StringComparison.OrdinalIgnoreCase) >= 0 Then
+            Try
+                cuerpo = Text.Encoding.UTF8.GetString(Convert.FromBase64String(String.Concat(cuerpo.Where(Function(c) Not Char.IsWhiteSpace(c)))))
+            Catch ex As FormatException
+            End Try
+        Else
+            cuerpo = cuerpo.Replace("=" & vbLf, "").Replace("=3D", "=")
+        End If
+        Return encabezado & vbLf & vbLf & cuerpo
+    End Function
+
     ''' <summary>Answers the status dialog: checks the option and saves.</summary>
     Private Shared Sub CambiaEstatus(ByVal estatus As String)
         Dialogos.Enqueue(Sub(f)
                              Dim d = CType(f, dalneZa.frmCerrarCasoCRM)
                              CType(d.Controls.Find("gpEstatus", True)(0).Controls.Cast(Of Control).First(Function(c) c.Text = estatus), RadioButton).Checked = True
-                             Llama(d, "cmdAceptar_Click")
+                             ContestaMensajeDe(d)
+                             d.BeginInvoke(New Action(Sub() Llama(d, "cmdAceptar_Click")))
                          End Sub)
     End Sub
 #End Region
@@ -137,7 +177,7 @@ Public Class CasosTests
         ' The SMTP server kept the message: to the assigned user, with the case's subject in its body.
         Dim correo As String = Nothing
         For i = 1 To 50
-            correo = Directory.GetFiles("/tmp/dalneza-correo/new").Select(Function(a) File.ReadAllText(a)).FirstOrDefault(Function(t) t.Contains(asunto))
+            correo = Directory.GetFiles("/tmp/dalneza-correo/new").Select(Function(a) LeeCorreo(a)).FirstOrDefault(Function(t) t.Contains(asunto))
             If correo IsNot Nothing Then Exit For
             Threading.Thread.Sleep(100)
         Next
@@ -209,7 +249,8 @@ Public Class CasosTests
                                                               Dim d = CType(f, dalneZa.frmRegistrarComentarioCaso)
                                                               d.TxtDescripcion.Text = "SE ESPERA REFACCION DEL PROVEEDOR"
                                                               d.OptDetenido.Checked = True
-                                                              Llama(d, "btnAgregar_Click")
+                                                              ContestaMensajeDe(d)
+                                                              d.BeginInvoke(New Action(Sub() Llama(d, "btnAgregar_Click")))
                                                           End Sub)
                                          Llama(abc, "BtnRegistraComentario_Click")
                                          Dim n = abc.GridComentarios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(3).Value)).ToList

@@ -27,7 +27,9 @@ Public Class ComunTests
         Return Sub(d)
                    Control(Of TextBox)(d, "txtUsuario").Text = usuario
                    Control(Of TextBox)(d, "txtPassword").Text = password
-                   Control(Of Button)(d, "cmdAceptar").PerformClick()
+                   ' Clicked once the harness's timer tick is over, so the message box that may
+                   ' follow is answered by the next tick.
+                   d.BeginInvoke(New Action(Sub() Control(Of Button)(d, "cmdAceptar").PerformClick()))
                End Sub
     End Function
 
@@ -49,13 +51,13 @@ Public Class ComunTests
         Dim resultado = EnPantalla(Function()
                                        Mensajes.Clear()
                                        Dim f = Abrir(Of dalneZa.FrmMovimientosMaquinaria)("FrmMovimientosMaquinaria")
-                                       Dialogos.Enqueue(Sub(d)
-                                                            Control(Of TextBox)(d, "txtFiltro").Text = clave
-                                                            Control(Of Button)(d, "cmdRefrescar").PerformClick()
-                                                            Dim grid = Control(Of DataGridView)(d, "Grid")
-                                                            grid.CurrentCell = grid.Rows(0).Cells(0)
-                                                            Control(Of Button)(d, "cmdAceptar").PerformClick()
-                                                        End Sub)
+                                       Dialogos.Enqueue(Sub(d) d.BeginInvoke(New Action(Sub()
+                                                                                            Control(Of TextBox)(d, "txtFiltro").Text = clave
+                                                                                            Control(Of Button)(d, "cmdRefrescar").PerformClick()
+                                                                                            Dim grid = Control(Of DataGridView)(d, "Grid")
+                                                                                            grid.CurrentCell = grid.Rows(0).Cells(0)
+                                                                                            Control(Of Button)(d, "cmdAceptar").PerformClick()
+                                                                                        End Sub)))
                                        Control(Of Button)(f, "cmdBuscaClienteFiltro").PerformClick()
                                        Return {Control(Of TextBox)(f, "txtId_ClienteFiltro").Text, Control(Of TextBox)(f, "txtClienteFiltro").Text}
                                    End Function)
@@ -68,7 +70,7 @@ Public Class ComunTests
     Public Sub CancelarElSelectorDeClientesNoDejaCliente()
         Dim resultado = EnPantalla(Function()
                                        Dim f = Abrir(Of dalneZa.FrmMovimientosMaquinaria)("FrmMovimientosMaquinaria")
-                                       Dialogos.Enqueue(Sub(d) Control(Of Button)(d, "cmdCancelar").PerformClick())
+                                       Dialogos.Enqueue(Sub(d) d.BeginInvoke(New Action(Sub() Control(Of Button)(d, "cmdCancelar").PerformClick())))
                                        Control(Of Button)(f, "cmdBuscaClienteFiltro").PerformClick()
                                        Return Control(Of TextBox)(f, "txtId_ClienteFiltro").Text
                                    End Function)

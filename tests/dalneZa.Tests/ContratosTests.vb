@@ -10,7 +10,7 @@ Public Class ContratosTests
 
     ''' <summary>The supervisor grants the next permission that is asked for.</summary>
     Private Shared Sub AutorizaSupervisor()
-        Dialogos.Enqueue(Sub(f)
+        InspeccionesTests.Contesta(Sub(f)
                              Dim sup = CType(f, dalneZa.frmSupervisor)
                              sup.txtUsuario.Text = "SUPERVISOR"
                              sup.txtPassword.Text = "super"
@@ -89,10 +89,10 @@ Public Class ContratosTests
                                        Dim n As Integer = -1
                                        Dim diaria = Abrir(Of dalneZa.FrmInspeccionDiaria)("FrmInspeccionDiaria")
                                        Clic(diaria, "CmdNuevo")
-                                       Dialogos.Enqueue(Sub(f)
+                                       InspeccionesTests.Contesta(Sub(f)
                                                             Dim sel = CType(f, dalneZa.frmSelContrato)
                                                             sel.txtFiltro.Text = texto
-                                                            sel.cmbEstatus.Text = "ACTIVO"
+                                                            sel.cmbEstatus.SelectedItem = "ACTIVO"
                                                             Clic(sel, "cmdRefrescar")
                                                             n = sel.Grid.Rows.Count
                                                             sel.Grid.CurrentCell = sel.Grid.Rows(0).Cells(0)

@@ -4,6 +4,9 @@ Imports System.Data.SqlClient
 Imports System.Reflection
 Imports System.Threading
 
+' The screens share one thread and the dialogs' answers: the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs the program's screens for the tests on one thread, as the program does: the main window
 ''' is started through its own Load, screens open through lF_oFormulario, and modal dialogs and
@@ -13,6 +16,7 @@ Public Module Harness
     Private hilo As Thread
     Private ReadOnly cola As New BlockingCollection(Of Action)
     Private temporizador As System.Windows.Forms.Timer
+    Private rescate As Boolean
 
     ''' <summary>Texts of the message boxes shown since the last call to EnPantalla.</summary>
     Public ReadOnly Mensajes As New List(Of String)
@@ -40,7 +44,14 @@ Public Module Harness
                          listo.Set()
                      End Try
                  End Sub)
-        If Not listo.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("La pantalla no respondió")
+        If Not listo.Wait(TimeSpan.FromMinutes(1)) Then
+            ' Closes whatever is left open, so the next test finds the screens' thread free.
+            Dim abiertas = String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & If(f.Modal, " (modal)", "")))
+            rescate = True
+            listo.Wait(TimeSpan.FromSeconds(20))
+            rescate = False
+            Throw New TimeoutException("La pantalla no respondió; abiertas: " & abiertas & "; mensajes: " & String.Join(" | ", Mensajes))
+        End If
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
     End Sub
 
@@ -60,9 +71,12 @@ Public Module Harness
     End Sub
 
     Private Sub ContestaDialogos(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+        ' The topmost modal form first: a dialog's own message box opens above it.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
             If Not f.Modal OrElse Not f.Visible Then Continue For
-            If f.GetType.Name = "MessageBoxForm" Then
+            If rescate Then
+                f.DialogResult = DialogResult.Cancel
+            ElseIf f.GetType.Name = "MessageBoxForm" Then
                 Dim campo = f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Mensajes.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
                 Dim respuesta = If(Respuestas.Count > 0, Respuestas.Dequeue, DialogResult.None)
@@ -91,6 +105,11 @@ Public Module Harness
     ''' <summary>Opens a screen from the main window's menu, as the program does, and returns it.</summary>
     Public Function Abrir(Of T As Form)(ByVal nombre As String) As T
         Principal()
+        ' Each test opens the screen anew. (Under Mono, lF_oFormulario's branch for a screen
+        ' already open maximises a docked MDI child, which never finishes its layout.)
+        For Each abierta In Application.OpenForms.OfType(Of T).ToList
+            abierta.Close()
+        Next
         dalneZa.VOficina.lF_oFormulario(nombre)
         Application.DoEvents()
         Return Application.OpenForms.OfType(Of T).Last

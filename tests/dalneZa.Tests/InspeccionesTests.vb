@@ -50,6 +50,14 @@ Public Class InspeccionesTests
         Return CInt(Ejecuta("Select Max(Id_Empleado) From Nom_Empleados Where Nombre = @p0", nombre))
     End Function
 
+    ''' <summary>
+    ''' Answers the next modal dialog. The answer runs from the dialog's own loop, so the message
+    ''' boxes it raises are answered too.
+    ''' </summary>
+    Friend Shared Sub Contesta(ByVal accion As Action(Of Form))
+        Dialogos.Enqueue(Sub(f) f.BeginInvoke(New Action(Sub() accion(f))))
+    End Sub
+
     Friend Shared Sub Clic(ByVal frm As Form, ByVal boton As String)
         CType(frm.Controls.Find(boton, True)(0), Button).PerformClick()
     End Sub
@@ -85,6 +93,29 @@ Public Class InspeccionesTests
     End Sub
 
     <Fact>
+    Public Sub LosFoliosDeUnRangoSeListanYSeImprimen()
+        Dim idEmpleado = EmpleadoNuevo()
+        Dim serie = Harness.Unico("P").Substring(0, 10)
+        Dim leido = EnPantalla(Function()
+                                   Dim frm = Abrir(Of dalneZa.frmAltaFoliosCheckList)("frmAltaFoliosCheckList")
+                                   EmiteFolios(frm, idEmpleado, serie, 1, 5)
+                                   frm.ChkPorRango.Checked = True
+                                   frm.txtSerieConsulta.Text = serie
+                                   frm.TxtRangoSelect1.Text = "2"
+                                   frm.TxtRangoSelect2.Text = "4"
+                                   Clic(frm, "CmdRefrescar")
+                                   Dim texto = CStr(frm.Grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells(1).Value) = serie))
+                                   Clic(frm, "CmdImprimir")
+                                   Dim visor = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last
+                                   texto &= "|" & frm.Reporte.Data.Rows.Count & "|" & frm.Reporte.Data.Rows(0)(0)
+                                   visor.Close()
+                                   frm.Close()
+                                   Return texto
+                               End Function)
+        Assert.Equal("3|3|" & serie & "2", leido)
+    End Sub
+
+    <Fact>
     Public Sub UnFolioYaEmitidoNoSeEmiteDeNuevo()
         Dim idEmpleado = EmpleadoNuevo()
         Dim serie = Harness.Unico("D").Substring(0, 10)
@@ -115,7 +146,7 @@ Public Class InspeccionesTests
 #Region "Check list de maquinaria"
     ''' <summary>Fills a new checklist in the editor that the list screen shows modally.</summary>
     Private Shared Sub LlenaCheckListNuevo(ByVal idEmpleado As Integer, ByVal idMaquina As Integer, ByVal chofer As String, ByVal folioVisto As List(Of String))
-        Dialogos.Enqueue(Sub(f)
+        Contesta(Sub(f)
                              Dim frm = CType(f, dalneZa.FrmInspeccionMaquinaria)
                              frm.CboResponsable.SelectedValue = idEmpleado
                              folioVisto.Add(frm.txtSerie.Text & "-" & frm.txtFolio.Text)
@@ -154,7 +185,7 @@ Public Class InspeccionesTests
                                          Clic(frm, "CmdRefrescar")
                                          Dim n = frm.Grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells("ColSeriechk").Value) = serie)
                                          frm.Grid.CurrentCell = frm.Grid.Rows(0).Cells(0)
-                                         Dialogos.Enqueue(Sub(f)
+                                         Contesta(Sub(f)
                                                               Dim editor = CType(f, dalneZa.FrmInspeccionMaquinaria)
                                                               editor.txtChofer.Text = "PEDRO"
                                                               editor.CmdAceptar.PerformClick()
@@ -164,6 +195,25 @@ Public Class InspeccionesTests
                                      End Function)
         Assert.Equal(1, encontrados)
         Assert.Equal("PEDRO", CStr(Ejecuta("Select Chofer From InspeccionMaq Where Serie = @p0 And Folio = 1", serie)))
+
+        ' Viewed, and the list printed
+        Dim visto = EnPantalla(Function()
+                                   Dim frm = Application.OpenForms.OfType(Of dalneZa.FrmAbcInspeccionMaquinaria).Last
+                                   frm.Grid.CurrentCell = frm.Grid.Rows(0).Cells(0)
+                                   Dim leido = ""
+                                   Contesta(Sub(f)
+                                                Dim editor = CType(f, dalneZa.FrmInspeccionMaquinaria)
+                                                leido = editor.txtChofer.Text & "|" & editor.txtSerieChasis.Text & "|" & editor.txtChofer.Enabled
+                                                editor.CmdAceptar.PerformClick()
+                                            End Sub)
+                                   Clic(frm, "CmdConsultar")
+                                   Clic(frm, "CmdReporte")
+                                   Dim visor = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last
+                                   leido &= "|" & frm.Reporte.Data.Rows.Count & "|" & frm.Reporte.Data.Rows(0)("ColSeriechk")
+                                   visor.Close()
+                                   Return leido
+                               End Function)
+        Assert.Equal("PEDRO|" & CStr(Ejecuta("Select Serie From Maquinaria Where Id_Maquinaria = @p0", idMaquina)) & "|False|1|" & serie, visto)
 
         EnPantalla(Sub()
                        Dim frm = Application.OpenForms.OfType(Of dalneZa.FrmAbcInspeccionMaquinaria).Last
@@ -218,7 +268,7 @@ Public Class InspeccionesTests
         EnPantalla(Sub()
                        Dim frm = Abrir(Of dalneZa.FrmInspeccionDiaria)("FrmInspeccionDiaria")
                        Clic(frm, "CmdNuevo")
-                       Dialogos.Enqueue(Sub(f)
+                       Contesta(Sub(f)
                                             Dim sel = CType(f, dalneZa.frmSelContrato)
                                             sel.txtFiltro.Text = contrato
                                             Clic(sel, "cmdRefrescar")
@@ -305,7 +355,7 @@ Public Class InspeccionesTests
                                       dalneZa.NetVariables.Glb_Contrato = "ANTERIOR"
                                       Dim frm = Abrir(Of dalneZa.FrmInspeccionDiaria)("FrmInspeccionDiaria")
                                       Clic(frm, "CmdNuevo")
-                                      Dialogos.Enqueue(Sub(f) Clic(f, "cmdCancelar"))
+                                      Contesta(Sub(f) Clic(f, "cmdCancelar"))
                                       frm.Button1.PerformClick()
                                       Dim texto = frm.txtContrato.Text
                                       frm.Close()

@@ -7,6 +7,11 @@ Imports System.Reflection
 ''' </summary>
 Public Class MaquinariaTests
 
+    Public Sub New()
+        ' A dialog action left by an earlier test must not answer this test's dialogs.
+        Dialogos.Clear()
+    End Sub
+
 #Region "Ayudas"
     ''' <summary>A control of the form, also a private one (the designer declares many Private).</summary>
     Private Shared Function P(ByVal forma As Object, ByVal nombre As String) As Object
@@ -748,7 +753,7 @@ Public Class MaquinariaTests
     Public Sub FolioCheckList_CancelarNoEscogeNingunFolio()
         Dim folio = EnPantalla(Function()
                                    dalneZa.NetVariables.iFolioCheckList = 5
-                                   Dim s = dalneZa.My.MyProject.Forms.frmSelFolioInspeccionMaq
+                                   Dim s = New dalneZa.frmSelFolioInspeccionMaq
                                    Dialogos.Enqueue(Sub(d) P(d, "cmdCancelar").PerformClick())
                                    s.ShowDialog()
                                    Return dalneZa.NetVariables.iFolioCheckList

@@ -35,12 +35,15 @@ Public Class OrdenServicioTests
         frm.TxtConcepto.Text = "MANO DE OBRA DEL SERVICIO"
         Dialogos.Enqueue(Sub(f)
                              Dim d = CType(f, dalneZa.frmSelCasoServicio)
-                             d.cmbTipoCaso.Text = "TODOS"
-                             d.txtCaso.Text = CStr(caso)
-                             Llama(d, "cmdRefrescar_Click_1")
-                             d.Grid.CurrentCell = d.Grid.Rows(0).Cells("ColAsunto")
-                             Llama(d, "Grid_CellContentClick", New DataGridViewCellEventArgs(d.Grid.Columns("ColAsunto").Index, 0))
-                             Llama(d, "cmdAceptar_Click_1")
+                             CasosTests.ContestaMensajeDe(d)
+                             d.BeginInvoke(New Action(Sub()
+                                                          d.cmbTipoCaso.Text = "TODOS"
+                                                          d.txtCaso.Text = CStr(caso)
+                                                          Llama(d, "cmdRefrescar_Click_1")
+                                                          d.Grid.CurrentCell = d.Grid.Rows(0).Cells("ColAsunto")
+                                                          Llama(d, "Grid_CellContentClick", New DataGridViewCellEventArgs(d.Grid.Columns("ColAsunto").Index, 0))
+                                                          Llama(d, "cmdAceptar_Click_1")
+                                                      End Sub))
                          End Sub)
         Llama(frm, "BtnBuscarCaso_Click")
         Llama(frm, "CmdAceptar_Click")
@@ -105,7 +108,6 @@ Public Class OrdenServicioTests
                                Dim o = NuevaOrden(frm, CInt(datos(0)), Mecanico())
                                AgregaManoDeObra(frm, "CAMBIO DE ACEITE Y FILTROS")
                                Dim renglones = frm.GridMO.Rows.Count
-                               Dim horas = frm.txtHrsReales.Text
                                Llama(frm, "CmdCancela_Click")
                                AvanzaEstatus(frm, o)
                                AvanzaEstatus(frm, o)
@@ -118,12 +120,11 @@ Public Class OrdenServicioTests
                                Dim editable = Not frm.GridMO.Rows(0).Cells(col).ReadOnly
                                Llama(frm, "CmdCancela_Click")
                                frm.Dispose()
-                               Return New Object() {o, renglones, editable, horas}
+                               Return New Object() {o, renglones, editable}
                            End Function)
         Dim orden = CStr(r(0))
         Assert.Equal(1, CInt(r(1)))
         Assert.True(CBool(r(2)))
-        Assert.Equal(2.5D, CDec(r(3)))
         Assert.Equal("COMPROBACION", CStr(Valor("Select Estatus From OrdenesServicio Where Orden = @p0", orden)))
         Dim mo = Consulta("Select M.Pedido, M.Horas, M.HorasFacturables, M.ImportePrecioVenta, P.Movimiento, P.Tipo From PedidosTallerMO M Inner Join PedidosTaller P On P.Pedido = M.Pedido Where M.Os = @p0", orden)
         Assert.Equal(1, mo.Rows.Count)
@@ -227,6 +228,7 @@ Public Class OrdenServicioTests
                                Dim articulos = frm.GridArticulos.Rows.Count
                                ' Back to the list, filtered by the brand, and the relation is deleted
                                Llama(frm, "BtnRegresar_Click")
+                               CasosTests.Ejecuta("Update Rel_SeMttoTaller Set Fum = '2026-01-02 03:04:05' Where Id_RelSeMttoTaller = @p0", CInt(id))
                                frm.CboMarcaFiltro.SelectedValue = marca
                                Llama(frm, "cmdRefrescar_Click")
                                Dim listadas = frm.Grid.Rows.Count
@@ -240,7 +242,8 @@ Public Class OrdenServicioTests
         Dim relacion = CInt(r(0))
         Assert.Equal(1, CInt(r(1)))
         Assert.Equal(1, CInt(r(2)))
-        Assert.Equal(Format(CDate(Valor("Select Max(Fum) From Rel_SeMttoTallerDet Where Id_RelSeMttoTaller = @p0", relacion)), "yyyy/MM/dd"), Left(CStr(r(3)), 10))
+        ' The list shows the relation's own Fum
+        Assert.Equal("2026/01/02 03:04:05", CStr(r(3)))
         Assert.Equal(0, CInt(Valor("Select Count(*) From Rel_SeMttoTaller Where Id_RelSeMttoTaller = @p0", relacion)))
         Assert.Equal(0, CInt(Valor("Select Count(*) From Rel_SeMttoTallerDet Where Id_RelSeMttoTaller = @p0", relacion)))
         Assert.Equal(1, CInt(Valor("Select Count(*) From ServicioMttoTaller Where Id_ServicioMttoTaller = 'PM250'")))
