@@ -6,7 +6,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 bash stubs/sqlserver/start.sh
 if ! (exec 3<>/dev/tcp/127.0.0.1/2525) 2>/dev/null; then
-  mkdir -p /tmp/dalneza-correo
+  mkdir -p /tmp/dalneza-correo/cur /tmp/dalneza-correo/new /tmp/dalneza-correo/tmp
   nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mailbox /tmp/dalneza-correo >/tmp/dalneza-smtp.log 2>&1 &
   for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/2525) 2>/dev/null && break; sleep 0.2; done
 fi

@@ -98,24 +98,6 @@ Public Class CasosTests
     End Function
 
     ''' <summary>
-    ''' Answers the message box a modal dialog shows: the dialog stays first among the modal forms
-    ''' the harness walks, so the box is answered from the dialog's turn. (The dialog's button is
-    ''' clicked through BeginInvoke, so that the box opens outside the harness's timer tick.)
-    ''' </summary>
-    Friend Shared Sub ContestaMensajeDe(ByVal dialogo As Form)
-        Dialogos.Enqueue(Sub(f)
-                             Dim m = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType.Name = "MessageBoxForm" AndAlso x.Visible)
-                             If m Is Nothing Then
-                                 If f Is dialogo AndAlso Not dialogo.IsDisposed Then ContestaMensajeDe(dialogo)
-                                 Return
-                             End If
-                             Dim campo = m.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                             Mensajes.Add(If(campo Is Nothing, m.Text, CStr(campo.GetValue(m))))
-                             m.DialogResult = DialogResult.OK
-                         End Sub)
-    End Sub
-
-    ''' <summary>
     ''' A message the SMTP server kept: its headers and its body decoded (UTF-8 bodies travel in
     ''' base64 or quoted-printable).
     ''' </summary>
@@ -141,8 +123,7 @@ Public Class CasosTests
         Dialogos.Enqueue(Sub(f)
                              Dim d = CType(f, dalneZa.frmCerrarCasoCRM)
                              CType(d.Controls.Find("gpEstatus", True)(0).Controls.Cast(Of Control).First(Function(c) c.Text = estatus), RadioButton).Checked = True
-                             ContestaMensajeDe(d)
-                             d.BeginInvoke(New Action(Sub() Llama(d, "cmdAceptar_Click")))
+                             Llama(d, "cmdAceptar_Click")
                          End Sub)
     End Sub
 #End Region
@@ -249,8 +230,7 @@ Public Class CasosTests
                                                               Dim d = CType(f, dalneZa.frmRegistrarComentarioCaso)
                                                               d.TxtDescripcion.Text = "SE ESPERA REFACCION DEL PROVEEDOR"
                                                               d.OptDetenido.Checked = True
-                                                              ContestaMensajeDe(d)
-                                                              d.BeginInvoke(New Action(Sub() Llama(d, "btnAgregar_Click")))
+                                                              Llama(d, "btnAgregar_Click")
                                                           End Sub)
                                          Llama(abc, "BtnRegistraComentario_Click")
                                          Dim n = abc.GridComentarios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(3).Value)).ToList
@@ -296,6 +276,28 @@ Public Class CasosTests
         Assert.Contains(Mensajes, Function(m) m.Contains("no presenta un estatus de ('ACTIVO','DETENIDO')"))
         Assert.Contains(Mensajes, Function(m) m.Contains("No Tienes Permiso"))
         Assert.Equal("FINALIZADO", CStr(Valor("Select EstatusCaso From Casos Where Caso = @p0", caso)))
+    End Sub
+
+    <Fact>
+    Public Sub UnCasoCerradoSeReactivaConLaClaveDeSupervisor()
+        Dim cliente = NuevoCliente()
+        Dim caso = CInt(NuevoCaso(cliente, "PROBLEMA", "CANCELADO", False)(0))
+        Dim enGrid = EnPantalla(Function()
+                                    Dim frm = ListaDelCliente(cliente, caso)
+                                    Dialogos.Enqueue(Sub(f)
+                                                         Dim d = CType(f, dalneZa.frmSupervisor)
+                                                         d.txtUsuario.Text = "SUPERVISOR"
+                                                         d.txtPassword.Text = "super"
+                                                         Llama(d, "cmdAceptar_Click")
+                                                     End Sub)
+                                    CambiaEstatus("ACTIVO")
+                                    Llama(frm, "BtnModificarCaso_Click")
+                                    Dim e = CStr(frm.Grid.CurrentRow.Cells("ColEstatus").Value)
+                                    frm.Dispose()
+                                    Return e
+                                End Function)
+        Assert.Equal("ACTIVO", enGrid)
+        Assert.Equal("ACTIVO", CStr(Valor("Select EstatusCaso From Casos Where Caso = @p0", caso)))
     End Sub
 
     <Fact>

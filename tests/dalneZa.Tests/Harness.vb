@@ -74,6 +74,7 @@ Public Module Harness
         ' The topmost modal form first: a dialog's own message box opens above it.
         For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
             If Not f.Modal OrElse Not f.Visible Then Continue For
+            If atendidos.Contains(f) AndAlso Not rescate Then Continue For
             If rescate Then
                 f.DialogResult = DialogResult.Cancel
             ElseIf f.GetType.Name = "MessageBoxForm" Then
@@ -87,12 +88,23 @@ Public Module Harness
                 End If
                 f.DialogResult = respuesta
             ElseIf Dialogos.Count > 0 Then
-                Dialogos.Dequeue()(f)
+                ' Run after this tick: under Mono the timer doesn't tick again inside its own
+                ' handler, so a message box the answer raises would never be answered.
+                Dim respuesta = Dialogos.Dequeue()
+                Atender(f)
+                f.BeginInvoke(New Action(Sub() respuesta(f)))
             Else
                 f.DialogResult = DialogResult.Cancel
             End If
             Exit For
         Next
+    End Sub
+
+    ' A dialog handed to a test's answer is left to it until it hides.
+    Private ReadOnly atendidos As New HashSet(Of Form)
+
+    Private Sub Atender(ByVal f As Form)
+        If atendidos.Add(f) Then AddHandler f.VisibleChanged, Sub() If Not f.Visible Then atendidos.Remove(f)
     End Sub
 
     ''' <summary>Starts the program's main window once, through its own Load.</summary>

@@ -35,15 +35,12 @@ Public Class OrdenServicioTests
         frm.TxtConcepto.Text = "MANO DE OBRA DEL SERVICIO"
         Dialogos.Enqueue(Sub(f)
                              Dim d = CType(f, dalneZa.frmSelCasoServicio)
-                             CasosTests.ContestaMensajeDe(d)
-                             d.BeginInvoke(New Action(Sub()
-                                                          d.cmbTipoCaso.Text = "TODOS"
-                                                          d.txtCaso.Text = CStr(caso)
-                                                          Llama(d, "cmdRefrescar_Click_1")
-                                                          d.Grid.CurrentCell = d.Grid.Rows(0).Cells("ColAsunto")
-                                                          Llama(d, "Grid_CellContentClick", New DataGridViewCellEventArgs(d.Grid.Columns("ColAsunto").Index, 0))
-                                                          Llama(d, "cmdAceptar_Click_1")
-                                                      End Sub))
+                             d.cmbTipoCaso.Text = "TODOS"
+                             d.txtCaso.Text = CStr(caso)
+                             Llama(d, "cmdRefrescar_Click_1")
+                             d.Grid.CurrentCell = d.Grid.Rows(0).Cells("ColAsunto")
+                             Llama(d, "Grid_CellContentClick", New DataGridViewCellEventArgs(d.Grid.Columns("ColAsunto").Index, 0))
+                             Llama(d, "cmdAceptar_Click_1")
                          End Sub)
         Llama(frm, "BtnBuscarCaso_Click")
         Llama(frm, "CmdAceptar_Click")
