@@ -22,6 +22,16 @@ Public Class ComunTests
         Return CType(f.Controls.Find(nombre, True)(0), T)
     End Function
 
+    ''' <summary>
+    ''' The screen opened from the menu; when an earlier test left it open, that one (opening it
+    ''' again through lF_oFormulario maximizes it, which hangs under Mono).
+    ''' </summary>
+    Private Shared Function Pantalla(Of T As Form)(ByVal nombre As String) As T
+        Dim abierta = Application.OpenForms.OfType(Of T).LastOrDefault
+        If abierta IsNot Nothing Then Return abierta
+        Return Abrir(Of T)(nombre)
+    End Function
+
     ''' <summary>In the supervisor dialog, types the user and password and accepts.</summary>
     Private Shared Function Confirma(ByVal usuario As String, ByVal password As String) As Action(Of Form)
         Return Sub(d)
@@ -35,7 +45,7 @@ Public Class ComunTests
 
     ''' <summary>Opens the machinery types screen on a type of the test's own, ready to delete it.</summary>
     Private Shared Function PantallaEliminandoTipo(ByVal tipo As String) As Form
-        Dim f = Abrir(Of dalneZa.FrmTipoMaquinaria)("FrmTipoMaquinaria")
+        Dim f = Pantalla(Of dalneZa.FrmTipoMaquinaria)("FrmTipoMaquinaria")
         Control(Of TextBox)(f, "TxtFiltro").Text = tipo
         Control(Of Button)(f, "CmdRefrescar").PerformClick()
         Dim grid = Control(Of DataGridView)(f, "Grid")
@@ -50,7 +60,7 @@ Public Class ComunTests
         Ejecuta("Insert Into Clientes (Id_Cliente, Nombre, Estatus) Values (@p0, @p1, 'NORMAL')", clave, "CLIENTE DE PRUEBA " & clave)
         Dim resultado = EnPantalla(Function()
                                        Mensajes.Clear()
-                                       Dim f = Abrir(Of dalneZa.FrmMovimientosMaquinaria)("FrmMovimientosMaquinaria")
+                                       Dim f = Pantalla(Of dalneZa.FrmMovimientosMaquinaria)("FrmMovimientosMaquinaria")
                                        Dialogos.Enqueue(Sub(d) d.BeginInvoke(New Action(Sub()
                                                                                             Control(Of TextBox)(d, "txtFiltro").Text = clave
                                                                                             Control(Of Button)(d, "cmdRefrescar").PerformClick()
@@ -69,7 +79,7 @@ Public Class ComunTests
     <Fact>
     Public Sub CancelarElSelectorDeClientesNoDejaCliente()
         Dim resultado = EnPantalla(Function()
-                                       Dim f = Abrir(Of dalneZa.FrmMovimientosMaquinaria)("FrmMovimientosMaquinaria")
+                                       Dim f = Pantalla(Of dalneZa.FrmMovimientosMaquinaria)("FrmMovimientosMaquinaria")
                                        Dialogos.Enqueue(Sub(d) d.BeginInvoke(New Action(Sub() Control(Of Button)(d, "cmdCancelar").PerformClick())))
                                        Control(Of Button)(f, "cmdBuscaClienteFiltro").PerformClick()
                                        Return Control(Of TextBox)(f, "txtId_ClienteFiltro").Text
