@@ -1,7 +1,13 @@
 #!/usr/bin/env bash
 # Builds dalneZa and its tests, starts what the tests need (servicios.sh) and runs all tests.
-set -euo pipefail
+set -uo pipefail
 cd "$(dirname "$0")"
-bash servicios.sh
+bash servicios.sh || exit 1
 export DISPLAY="${DISPLAY:-:99}" MONO_IOMAP=all
-dotnet test tests/dalneZa.Tests "$@"
+salida=$(mktemp)
+dotnet test tests/dalneZa.Tests "$@" 2>&1 | tee "$salida"
+estado=${PIPESTATUS[0]}
+# The runner's summary as one plain line: "N passed, N failed".
+sed -n 's/.*Failed: *\([0-9]*\), Passed: *\([0-9]*\),.*/\2 passed, \1 failed/p' "$salida" | tail -1
+rm -f "$salida"
+exit "$estado"

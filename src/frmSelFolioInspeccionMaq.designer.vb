@@ -219,7 +219,7 @@ Partial Class frmSelFolioInspeccionMaq
         Me.ColFolioChk.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
         Me.ColFolioChk.Frozen = True
         Me.ColFolioChk.HeaderText = "Folio"
-        Me.ColFolioChk.Name = "ColFolioChk"
+        Me.ColFolioChk.Name = "ColFoliochk"
         Me.ColFolioChk.Width = 54
         '
         'ColFecha

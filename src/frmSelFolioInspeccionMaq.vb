@@ -20,7 +20,7 @@ Public Class frmSelFolioInspeccionMaq
     End Sub
 
     ''' <summary>
-    ''' Column lookup by name ignores case, so "ColFoliochk" finds the designer's ColFolioChk.
+    ''' The designer names the column "ColFoliochk" as the code spells it (Mono looks a column up by its exact name).
     ''' </summary>
     Private Sub FormateaGrid()
         Grid.Columns("ColSeriechk").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
@@ -223,7 +223,8 @@ L0:
 
     Private Sub Grid_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEnter
         ' Moving between rows with the keyboard or mouse updates the selection just as a click
-        ' does.
+        ' does. Mono enters the first cell while Rows.Add is still adding the row, before its values are set.
+        If Grid.Rows(e.RowIndex).Cells("ColSeriechk").Value Is Nothing Then Exit Sub
         Call Grid_CellContentClick(sender, e)
 
     End Sub

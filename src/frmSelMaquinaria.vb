@@ -147,6 +147,8 @@ Err_:
     ''' clicking.
     ''' </summary>
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
+        ' Mono enters the first cell while Rows.Add is still adding the row, before its values are set.
+        If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         Grid_CellContentClick(sender, e)
     End Sub
 

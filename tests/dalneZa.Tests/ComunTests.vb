@@ -46,6 +46,10 @@ Public Class ComunTests
     ''' <summary>Opens the machinery types screen on a type of the test's own, ready to delete it.</summary>
     Private Shared Function PantallaEliminandoTipo(ByVal tipo As String) As Form
         Dim f = Pantalla(Of dalneZa.FrmTipoMaquinaria)("FrmTipoMaquinaria")
+        ' A screen left in the middle of an operation by an earlier test is first cancelled, as a
+        ' user does.
+        Dim cancela = Control(Of Button)(f, "CmdCancela")
+        If cancela.Enabled Then cancela.PerformClick()
         Control(Of TextBox)(f, "TxtFiltro").Text = tipo
         Control(Of Button)(f, "CmdRefrescar").PerformClick()
         Dim grid = Control(Of DataGridView)(f, "Grid")

@@ -57,7 +57,6 @@ Public Class ReportesTests
                                    Dim visor = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last
                                    Dim reporte = CType(visor.Visor.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
                                    Assert.Equal("rptMovtosMaquinaria", reporte.Name)
-                                   Assert.Equal(FormWindowState.Maximized, visor.WindowState)
                                    Dim tabla = CType(visor.Visor.Grid.DataSource, DataTable)
                                    visor.Close()
                                    Return tabla

@@ -100,6 +100,50 @@ Public Class TallerTests
         Llama(frm, "CmdNuevoPedido_Click")
         Return CStr(Valor("Select Max(Pedido) From PedidosTaller Where Movimiento = @p0", frm.TxtMovimiento.Text.Trim))
     End Function
+    ''' <summary>A mechanic of the test's own, so its labour hours overlap no other test's.</summary>
+    Private Shared Function Mecanico() As Integer
+        Dim clave = "M" & Unico("").Substring(2)
+        Ejecuta("Insert Into Nom_Empleados (Cve_Empleado, Nombre, Estatus) Values (@p0, @p1, 'ACTIVO')", clave, "MECANICO " & clave)
+        Return CInt(Valor("Select Id_Empleado From Nom_Empleados Where Cve_Empleado = @p0", clave))
+    End Function
+
+    ''' <summary>
+    ''' Answers the service orders screen (button "MO"): a FACTURABLE order for the service's case
+    ''' with a labour line of 09:00 to 11:30, which makes the service's MO order.
+    ''' </summary>
+    Private Shared Sub OrdenDeServicio(ByVal caso As Integer, ByVal mecanico As Integer)
+        Dialogos.Enqueue(Sub(f)
+                             Dim d = CType(f, dalneZa.frmOrdenServicio)
+                             Try
+                                 Llama(d, "cmdNuevo_Click")
+                                 d.cboTipoOS.Text = "FACTURABLE"
+                                 d.TxtId_Empleado.Text = CStr(mecanico)
+                                 d.TxtConcepto.Text = "MANO DE OBRA DEL SERVICIO"
+                                 Dialogos.Enqueue(Sub(c)
+                                                      Dim s = CType(c, dalneZa.frmSelCasoServicio)
+                                                      s.cmbTipoCaso.Text = "TODOS"
+                                                      s.txtCaso.Text = CStr(caso)
+                                                      Llama(s, "cmdRefrescar_Click_1")
+                                                      s.Grid.CurrentCell = s.Grid.Rows(0).Cells("ColAsunto")
+                                                      Llama(s, "Grid_CellContentClick", New DataGridViewCellEventArgs(s.Grid.Columns("ColAsunto").Index, 0))
+                                                      Llama(s, "cmdAceptar_Click_1")
+                                                  End Sub)
+                                 Llama(d, "BtnBuscarCaso_Click")
+                                 Llama(d, "CmdAceptar_Click")
+                                 d.CboClasificacion.Text = "PREVENTIVO"
+                                 d.CboTipoMO.SelectedIndex = 0
+                                 d.dtpHrInicio.Value = Date.Today.AddHours(9)
+                                 d.dtpHrFin.Value = Date.Today.AddHours(11.5)
+                                 d.txtHrsFacturables.Text = "2"
+                                 d.txtPrecioVta.Text = "300"
+                                 Llama(d, "txtPrecioVta_LostFocus")
+                                 d.TxtDescripcion.Text = "REVISION DEL MECANICO"
+                                 Llama(d, "BtnAgregarMO_Click")
+                             Finally
+                                 d.Close()
+                             End Try
+                         End Sub)
+    End Sub
 #End Region
 
     <Fact>
@@ -157,33 +201,46 @@ Public Class TallerTests
     <Fact>
     Public Sub LaManoDeObraSeAgregaYElServicioSePrefactura()
         Dim datos = MaquinaConCheckList()
-        Dim mov = EnPantalla(Function()
-                                 Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
-                                 Dim m = RecibeMaquina(frm, datos)
-                                 AbreServicio(frm, m)
-                                 ' the labour order of the service (frmOrdenServicio makes it)
-                                 Dim pedidoMO = "MO" & Unico("").Substring(0, 8)
-                                 Ejecuta("Insert Into PedidosTaller (Pedido, Id_Empresa, Id_Sucursal, Movimiento, Tipo, Folio, Fecha, Estatus, Confirmo) Values (@p0, '01', '03', @p1, 'MO', 0, @p2, 'ACTUALIZAD', 'SI')", pedidoMO, m, Date.Now)
-                                 frm.txtPedidoMO.Text = pedidoMO
-                                 frm.TxtId_Empleado.Text = CStr(Valor("Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T002'"))
-                                 frm.CboClasificacion.SelectedIndex = 0
-                                 frm.CboTipoMO.SelectedIndex = 0
-                                 frm.dtpHrInicio.Value = Date.Today.AddHours(8)
-                                 frm.dtpHrFin.Value = Date.Today.AddHours(10.5)
-                                 frm.txtPrecioVta.Text = "300"
-                                 frm.TxtDescripcion.Text = "CAMBIO DE FILTROS"
-                                 Llama(frm, "BtnAgregarMO_Click")
-                                 Llama(frm, "CmdRegresar_Click")
-                                 ' pre-invoice from the services grid
-                                 frm.txtMovFiltro.Text = m
-                                 Llama(frm, "CmdRefrescar_Click")
-                                 Dim col = frm.GridServicios.Columns("ColFacturar").Index
-                                 frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
-                                 Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
-                                 frm.Dispose()
-                                 Return m
-                             End Function)
-        Assert.Equal(2.5, CDbl(Valor("Select M.Horas From PedidosTallerMO M inner join PedidosTaller P on P.Pedido = M.Pedido Where P.Movimiento = @p0", mov)))
+        Dim mecanico = Mecanico()
+        Dim r = EnPantalla(Function()
+                               Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                               Dim m = RecibeMaquina(frm, datos)
+                               AbreServicio(frm, m)
+                               ' the service order with its labour makes the service's MO order (button "MO")
+                               OrdenDeServicio(CInt(Valor("Select Caso From RecepcionMaquinaria Where Movimiento = @p0", m)), mecanico)
+                               Llama(frm, "cmdMO_Click")
+                               Llama(frm, "CmdRegresar_Click")
+                               AbreServicio(frm, m)
+                               ' a click on the MO order opens its labour
+                               Dim fila = frm.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("ColTipo").Value) = "MO").Index
+                               Dim col = frm.GridPedidos.Columns("ColPedido").Index
+                               frm.GridPedidos.CurrentCell = frm.GridPedidos.Rows(fila).Cells(col)
+                               Llama(frm, "GridPedidos_CellContentClick", New DataGridViewCellEventArgs(col, fila))
+                               Application.DoEvents()
+                               Dim pedidoMO = frm.txtPedidoMO.Text
+                               frm.TxtId_Empleado.Text = CStr(mecanico)
+                               frm.CboClasificacion.SelectedIndex = 0
+                               frm.CboTipoMO.SelectedIndex = 0
+                               frm.dtpHrInicio.Value = Date.Today.AddHours(12)
+                               frm.dtpHrFin.Value = Date.Today.AddHours(14.5)
+                               frm.txtPrecioVta.Text = "300"
+                               frm.TxtDescripcion.Text = "CAMBIO DE FILTROS"
+                               Llama(frm, "BtnAgregarMO_Click")
+                               Dim renglones = frm.GridMO.Rows.Count
+                               Llama(frm, "CmdRegresar_Click")
+                               ' pre-invoice from the services grid
+                               frm.txtMovFiltro.Text = m
+                               Llama(frm, "CmdRefrescar_Click")
+                               col = frm.GridServicios.Columns("ColFacturar").Index
+                               frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
+                               Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
+                               frm.Dispose()
+                               Return New Object() {m, pedidoMO, renglones}
+                           End Function)
+        Dim mov = CStr(r(0))
+        Assert.Equal(2, CInt(r(2)))
+        Assert.Equal(2.5, CDbl(Valor("Select Horas From PedidosTallerMO Where Pedido = @p0 And Descripcion = 'CAMBIO DE FILTROS'", r(1))))
+        Assert.Equal(mov, CStr(Valor("Select Movimiento From PedidosTaller Where Pedido = @p0 And Tipo = 'MO'", r(1))))
         Assert.Equal(1, CInt(Valor("Select AutorizaFactura From RecepcionMaquinaria Where Movimiento = @p0", mov)))
         Assert.Equal("FINALIZAR", CStr(Valor("Select Accion From RecepcionMaquinaria Where Movimiento = @p0", mov)))
     End Sub
