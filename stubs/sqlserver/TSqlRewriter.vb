@@ -1094,7 +1094,8 @@ Public Module TSqlRewriter
                 Select Case part
                     Case "weekday", "dw", "w" : expr = "DAYOFWEEK(" & d & ")"
                     Case "dayofyear", "dy", "y" : expr = "DAYOFYEAR(" & d & ")"
-                    Case "week", "wk", "ww" : expr = "(WEEK(" & d & ", 0) + IF(DAYOFWEEK(MAKEDATE(YEAR(" & d & "), 1)) = 1, 0, 1))"
+                    ' Weeks start on Monday, as on a Spanish-language server (DATEFIRST 1).
+                    Case "week", "wk", "ww" : expr = "(WEEK(" & d & ", 5) + IF(WEEKDAY(MAKEDATE(YEAR(" & d & "), 1)) = 0, 0, 1))"
                     Case "millisecond", "ms" : expr = "FLOOR(MICROSECOND(" & d & ") / 1000)"
                     Case Else
                         Dim unit = DatePartUnit(part)

@@ -201,7 +201,7 @@ Public Class TallerTests
     <Fact>
     Public Sub LaManoDeObraSeAgregaYElServicioSePrefactura()
         Dim datos = MaquinaConCheckList()
-        Dim mecanico = Mecanico()
+        Dim mecanico As Integer = TallerTests.Mecanico()
         Dim r = EnPantalla(Function()
                                Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
                                Dim m = RecibeMaquina(frm, datos)
