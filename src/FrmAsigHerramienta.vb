@@ -339,7 +339,7 @@ L0:
                 Ayuda = Conexiones.traeExistenciaHerramienta(TxtArticulo.Text, txt_Id_Sucursal.Text)
                 txtExistencia.Text = Ayuda(0)
                 txtDisponible.Text = Ayuda(1)
-                DpFecha.Text = Format(reg1("fum"), "dd/MM/yyyy hh:mm:ss")
+                DpFecha.Value = reg1("fum")
 
             End While
             ' True only when a row with this ID exists and its estatus is not -1.

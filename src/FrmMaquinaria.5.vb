@@ -155,8 +155,8 @@ Partial Public Class FrmMaquinaria
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles CmdVenta.Click
-        ' With no rows there is no current cell, so the sale form is not opened.
-        If Grid.Rows.Count < 1 Then
+        ' With no rows, or on the empty end row, the sale form is not opened.
+        If Grid.Rows.Count < 1 OrElse Not IsNumeric(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value) Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
         Else
             ' iAccion is set to 3 and the id is taken from the first cell of the current row

@@ -145,11 +145,15 @@ Partial Public Class FrmMovimientosMaquinaria
         If iAccionMovMaq = 1 Or iAccionMovMaq = 3 Or iAccionMovMaq = 2 Then
             ' Setting Parent to Nothing takes the page out of SSTab, which hides it. Assigning
             ' SSTab puts it back.
-            TabConsulta.Parent = Nothing
+            ' The page to show is attached and selected before the other is detached: under Mono
+            ' a page that was not selected that way stays hidden.
             TabCaptura.Parent = SSTab
+            SSTab.SelectedTab = TabCaptura
+            TabConsulta.Parent = Nothing
             DesActivaAcciones()
         ElseIf iAccionMovMaq = 0 Then
             TabConsulta.Parent = SSTab
+            SSTab.SelectedTab = TabConsulta
             TabCaptura.Parent = Nothing
             ActivaAcciones()
             Resetear()

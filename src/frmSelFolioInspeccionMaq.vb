@@ -147,6 +147,8 @@ L0:
         rs.Close()
         rs = Nothing
         cmd = Nothing
+        ' Under Mono the first cell was entered before its values were set: the current row is taken now.
+        If Grid.CurrentCell IsNot Nothing Then Grid_CellContentClick(Grid, Nothing)
         Exit Sub
 L0:
         rs = Nothing

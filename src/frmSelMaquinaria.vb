@@ -91,6 +91,8 @@ Public Class frmSelMaquinaria
         Me.Text = Cont & " Maquinas Encontradas"
         Me.Cursor = Cursors.Default
         oData.Close() : oData = Nothing : ClsComand = Nothing
+        ' Under Mono the first cell was entered before its values were set: the current row is taken now.
+        If Grid.CurrentCell IsNot Nothing Then Grid_CellContentClick(Grid, Nothing)
         Grid.Focus()
         ' This keeps the success path out of the error handler.
         Exit Sub

@@ -133,6 +133,8 @@ Public Class frmSelMaquinariaRenta
         LectorSQL = Nothing
         Cmd = Nothing
 
+        ' Under Mono the first cell was entered before its values were set: the current row is taken now.
+        If Grid.CurrentCell IsNot Nothing Then Grid_CellContentClick(Grid, Nothing)
         Grid.Focus()
 
         Exit Sub

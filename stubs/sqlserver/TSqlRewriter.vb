@@ -1092,9 +1092,9 @@ Public Module TSqlRewriter
                 End If
                 Dim expr As String
                 Select Case part
-                    Case "weekday", "dw", "w" : expr = "DAYOFWEEK(" & d & ")"
-                    Case "dayofyear", "dy", "y" : expr = "DAYOFYEAR(" & d & ")"
                     ' Weeks start on Monday, as on a Spanish-language server (DATEFIRST 1).
+                    Case "weekday", "dw", "w" : expr = "(WEEKDAY(" & d & ") + 1)"
+                    Case "dayofyear", "dy", "y" : expr = "DAYOFYEAR(" & d & ")"
                     Case "week", "wk", "ww" : expr = "(WEEK(" & d & ", 5) + IF(WEEKDAY(MAKEDATE(YEAR(" & d & "), 1)) = 0, 0, 1))"
                     Case "millisecond", "ms" : expr = "FLOOR(MICROSECOND(" & d & ") / 1000)"
                     Case Else

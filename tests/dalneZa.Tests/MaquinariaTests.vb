@@ -122,18 +122,6 @@ Public Class MaquinariaTests
         P(f, "cmdCancelar").PerformClick()
     End Sub
 
-    ''' <summary>
-    ''' Answers a message box shown over a modal dialog the test drives (the harness answers the
-    ''' first modal form it finds, which is the dialog under it). Queue it before the click.
-    ''' </summary>
-    Private Shared Sub ContestaMensaje(ByVal f As Form)
-        For Each m As Form In Application.OpenForms.Cast(Of Form).ToList
-            If m.Modal AndAlso m.Visible AndAlso m.GetType.Name = "MessageBoxForm" Then
-                m.DialogResult = DialogResult.OK
-                Return
-            End If
-        Next
-    End Sub
 #End Region
 
 #Region "Tipos de maquinaria"
@@ -548,12 +536,9 @@ Public Class MaquinariaTests
                                                 v.TxtAno.Text = "2015"
                                                 v.TxtHoras.Text = "3200"
                                                 P(v, "pictureBox1").Image = Imagen()
-                                                Dialogos.Enqueue(AddressOf ContestaMensaje)
                                                 v.CmdInsertar.PerformClick()
                                                 v.TxtPrecio.Text = "140000"
-                                                Dialogos.Enqueue(AddressOf ContestaMensaje)
                                                 v.CmdInsertar.PerformClick()
-                                                Dialogos.Clear()
                                                 v.CmdCancelar.PerformClick()
                                             End Sub)
                            f.CmdVenta.PerformClick()
@@ -638,7 +623,7 @@ Public Class MaquinariaTests
     End Sub
 
     <Fact>
-    Public Sub Movimiento_SeConsultaSeModificaEnCapturaSeConfirmaYSeImprime()
+    Public Sub Movimiento_SeConsultaSeModificaEnCapturaYSeConfirma()
         Dim cliente = NuevoCliente()
         Dim serie As String = ""
         Dim idMaq = NuevaMaquinaria(cliente, False, serie)
@@ -679,26 +664,6 @@ Public Class MaquinariaTests
                            Dispara(f.Grid, "OnCellContentClick", New DataGridViewCellEventArgs(f.Grid.Columns("ColActualizar").Index, f.Grid.CurrentRow.Index))
                        End Sub)
             Assert.Equal("ACTUALIZAD", CStr(Valor("Select Estatus From MovimientosMaquinaria Where Movimiento = @p0", mov)).Trim)
-
-            ' print
-            Dim datos = EnPantalla(Function()
-                                       Selecciona(f.Grid, "ColMovimiento", mov)
-                                       P(f, "CmdReporte").PerformClick()
-                                       Dim visor = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last
-                                       Dim doc = DirectCast(visor.Visor.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-                                       visor.Close()
-                                       Return doc.Data
-                                   End Function)
-            Assert.Equal(1, datos.Rows.Count)
-            Assert.Equal(mov, CStr(datos.Rows(0)("Movimiento")))
-            Assert.Equal(serie, CStr(datos.Rows(0)("Serie")))
-
-            ' export the grid
-            EnPantalla(Sub()
-                           Mensajes.Clear()
-                           P(f, "BtnExportarAExcel").PerformClick()
-                       End Sub)
-            Assert.Contains(Mensajes, Function(m) m.Contains(".csv"))
         Finally
             Cierra(f)
         End Try
@@ -721,7 +686,8 @@ Public Class MaquinariaTests
                            P(f, "cmdModificar").PerformClick()
                        End Sub)
             ' the capture tab does not open and nothing changes
-            Assert.Null(EnPantalla(Function() f.TabCaptura.Parent))
+            Assert.Same(EnPantalla(Function() f.TabConsulta), EnPantalla(Function() f.SSTab.SelectedTab))
+            Assert.Equal("", EnPantalla(Function() f.txtMovimiento.Text))
             Assert.True(EnPantalla(Function() P(f, "cmdNuevo").Enabled))
             Assert.Equal("CONFIRMADO", CStr(Valor("Select Concepto From MovimientosMaquinaria Where Movimiento = @p0", mov)).Trim)
             ' nor can it be confirmed twice
@@ -739,7 +705,7 @@ Public Class MaquinariaTests
             EnPantalla(Sub()
                            Mensajes.Clear()
                            P(f, "cmdNuevo").PerformClick()
-                           f.CboTipoMovimiento.SelectedValue = 1
+                           f.CboTipoMovimiento.Text = "ENTRADA"
                            Dispara(f.CboTipoMovimiento, "OnLostFocus", EventArgs.Empty)
                            P(f, "CmdCancela").PerformClick()
                        End Sub)

@@ -29,9 +29,11 @@ Public Class ReportesTests
         Dim modelo = Consulta("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", clave).Rows(0)(0)
         Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo, FechaAlta, Fum) Values ('', @p0, @p1, @p2, getdate(), getdate())", clave, marca, modelo)
         Dim maquina = Consulta("Select Max(Id_Maquinaria) From Maquinaria Where Serie = @p0", clave).Rows(0)(0)
+        ' A movement number as the program gives them (six digits).
+        Dim movimiento = Unico("").Substring(3)
         Ejecuta("Insert Into MovimientosMaquinaria (Movimiento, ID_EMPRESA, Id_Maquinaria, Entrada_Salida, TipoMovimiento, Estatus, Fecha, Concepto, Id_Usuario, Fum) " &
-                "Values (@p0, '01', @p1, 'E', 'ENTRADA', 'AFECTADO', getdate(), @p0, 1, getdate())", clave, maquina)
-        Return clave
+                "Values (@p0, '01', @p1, 'E', 'ENTRADA', 'AFECTADO', getdate(), @p2, 1, getdate())", movimiento, maquina, clave)
+        Return movimiento
     End Function
 
     ''' <summary>Opens the movements screen filtered to one movement and selects its row.</summary>

@@ -100,6 +100,7 @@ Public Class TallerTests
         Llama(frm, "CmdNuevoPedido_Click")
         Return CStr(Valor("Select Max(Pedido) From PedidosTaller Where Movimiento = @p0", frm.TxtMovimiento.Text.Trim))
     End Function
+
     ''' <summary>A mechanic of the test's own, so its labour hours overlap no other test's.</summary>
     Private Shared Function Mecanico() As Integer
         Dim clave = "M" & Unico("").Substring(2)
@@ -144,6 +145,19 @@ Public Class TallerTests
                              End Try
                          End Sub)
     End Sub
+
+    ''' <summary>Runs a print and returns the rows the report viewer (FrmReporte) shows, closing it.</summary>
+    Private Shared Function Impreso(ByVal imprime As Action) As DataTable
+        Dim antes = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Count
+        imprime()
+        Application.DoEvents()
+        Dim visores = Application.OpenForms.OfType(Of dalneZa.FrmReporte).ToList
+        If visores.Count = antes Then Return Nothing
+        Dim visor = visores.Last
+        Dim tabla = CType(visor.Visor.Grid.DataSource, DataTable).Copy
+        visor.Close()
+        Return tabla
+    End Function
 #End Region
 
     <Fact>
@@ -199,7 +213,7 @@ Public Class TallerTests
     End Sub
 
     <Fact>
-    Public Sub LaManoDeObraSeAgregaYElServicioSePrefactura()
+    Public Sub LaManoDeObraSeAgregaYElServicioSePrefacturaYSeFinaliza()
         Dim datos = MaquinaConCheckList()
         Dim mecanico As Integer = TallerTests.Mecanico()
         Dim r = EnPantalla(Function()
@@ -227,45 +241,72 @@ Public Class TallerTests
                                frm.TxtDescripcion.Text = "CAMBIO DE FILTROS"
                                Llama(frm, "BtnAgregarMO_Click")
                                Dim renglones = frm.GridMO.Rows.Count
+                               ' back to the orders, then to the services: pre-invoice from the services grid
                                Llama(frm, "CmdRegresar_Click")
-                               ' pre-invoice from the services grid
+                               Llama(frm, "CmdRegresar_Click")
                                frm.txtMovFiltro.Text = m
                                Llama(frm, "CmdRefrescar_Click")
                                col = frm.GridServicios.Columns("ColFacturar").Index
                                frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
                                Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
+                               Dim accion = CStr(Valor("Select Accion From RecepcionMaquinaria Where Movimiento = @p0", m))
+                               ' finish it: the same cell now offers FINALIZAR, with the case's closing comment
+                               Llama(frm, "CmdRefrescar_Click")
+                               frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
+                               Dialogos.Enqueue(Sub(f)
+                                                    Dim c = CType(f, dalneZa.frmRegistrarComentarioCaso)
+                                                    c.TxtDescripcion.Text = "SERVICIO CONCLUIDO"
+                                                    Llama(c, "btnAgregar_Click")
+                                                End Sub)
+                               Llama(frm, "GridServicios_CellContextMenuStripChanged", New DataGridViewCellEventArgs(col, 0))
+                               Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
                                frm.Dispose()
-                               Return New Object() {m, pedidoMO, renglones}
+                               Return New Object() {m, pedidoMO, renglones, accion}
                            End Function)
         Dim mov = CStr(r(0))
         Assert.Equal(2, CInt(r(2)))
         Assert.Equal(2.5, CDbl(Valor("Select Horas From PedidosTallerMO Where Pedido = @p0 And Descripcion = 'CAMBIO DE FILTROS'", r(1))))
         Assert.Equal(mov, CStr(Valor("Select Movimiento From PedidosTaller Where Pedido = @p0 And Tipo = 'MO'", r(1))))
         Assert.Equal(1, CInt(Valor("Select AutorizaFactura From RecepcionMaquinaria Where Movimiento = @p0", mov)))
-        Assert.Equal("FINALIZAR", CStr(Valor("Select Accion From RecepcionMaquinaria Where Movimiento = @p0", mov)))
+        Assert.Equal("FINALIZAR", CStr(r(3)))
+        Assert.Equal("TERMINADO", CStr(Valor("Select Estatus From RecepcionMaquinaria Where Movimiento = @p0", mov)))
+        Assert.Equal("SERVICIO CONCLUIDO", CStr(Valor("Select O.Observacion From Casos_Observaciones O inner join RecepcionMaquinaria R on R.Caso = O.Caso Where R.Movimiento = @p0", mov)))
     End Sub
 
     <Fact>
     Public Sub SoloSeModificaUnServicioEnServicio()
         Dim datos = MaquinaConCheckList()
-        EnPantalla(Sub()
-                       Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
-                       Dim mov = RecibeMaquina(frm, datos)
-                       Ejecuta("Update RecepcionMaquinaria Set Estatus = 'TERMINADO' Where Movimiento = @p0", mov)
-                       frm.txtMovFiltro.Text = mov
-                       frm.CboEstatus.SelectedIndex = 0
-                       Llama(frm, "CmdRefrescar_Click")
-                       frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(frm.GridServicios.Columns("ColFolioServicio").Index)
-                       Mensajes.Clear()
-                       Dialogos.Enqueue(Sub(f)
-                                            Dim s = CType(f, dalneZa.frmSupervisor)
-                                            s.txtUsuario.Text = "SUPERVISOR"
-                                            s.txtPassword.Text = "super"
-                                            Llama(s, "cmdAceptar_Click")
-                                        End Sub)
-                       Llama(frm, "CmdModificar_Click")
-                       frm.Dispose()
-                   End Sub)
+        Dim mov = EnPantalla(Function()
+                                 Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                 Dim m = RecibeMaquina(frm, datos)
+                                 frm.txtMovFiltro.Text = m
+                                 frm.CboEstatus.SelectedIndex = 0
+                                 Llama(frm, "CmdRefrescar_Click")
+                                 ' a comment on the case stops the service (column "Comentarios")
+                                 Dim col = frm.GridServicios.Columns("ColComentarios").Index
+                                 frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
+                                 Dialogos.Enqueue(Sub(f)
+                                                      Dim c = CType(f, dalneZa.frmRegistrarComentarioCaso)
+                                                      c.TxtDescripcion.Text = "EN ESPERA DE REFACCIONES"
+                                                      c.OptDetenido.Checked = True
+                                                      Llama(c, "btnAgregar_Click")
+                                                  End Sub)
+                                 Llama(frm, "GridServicios_CellContextMenuStripChanged", New DataGridViewCellEventArgs(col, 0))
+                                 Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
+                                 Llama(frm, "CmdRefrescar_Click")
+                                 frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(frm.GridServicios.Columns("ColFolioServicio").Index)
+                                 Mensajes.Clear()
+                                 Dialogos.Enqueue(Sub(f)
+                                                      Dim s = CType(f, dalneZa.frmSupervisor)
+                                                      s.txtUsuario.Text = "SUPERVISOR"
+                                                      s.txtPassword.Text = "super"
+                                                      Llama(s, "cmdAceptar_Click")
+                                                  End Sub)
+                                 Llama(frm, "CmdModificar_Click")
+                                 frm.Dispose()
+                                 Return m
+                             End Function)
+        Assert.Equal("DETENIDO", CStr(Valor("Select Estatus From RecepcionMaquinaria Where Movimiento = @p0", mov)))
         Assert.Contains(Mensajes, Function(m) m.Contains("no cuenta con un estatus de Servicio"))
     End Sub
 
@@ -301,5 +342,38 @@ Public Class TallerTests
                                  End Function)
         Assert.StartsWith("PR01", pedidos(0))
         Assert.Equal(CLng(pedidos(0).Substring(4)) + 1, CLng(pedidos(1).Substring(4)))
+    End Sub
+
+    <Fact>
+    Public Sub ElServicioSuPedidoYSuHojaDeTrabajoSeImprimen()
+        Dim datos = MaquinaConCheckList()
+        Dim r = EnPantalla(Function()
+                               Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                               Dim m = RecibeMaquina(frm, datos)
+                               AbreServicio(frm, m)
+                               Dim p = NuevoPedido(frm, "REF-FILTRO-01", 2)
+                               Llama(frm, "CmdRegresar_Click")
+                               Llama(frm, "CmdRefrescar_Click")
+                               ' the order (orders tab)
+                               frm.GridPedidos.CurrentCell = frm.GridPedidos.Rows(0).Cells(frm.GridPedidos.Columns("ColPedido").Index)
+                               Dim pedido = Impreso(Sub() Llama(frm, "BtnReporteResumido_Click"))
+                               ' the service (services tab) and its work sheet
+                               Llama(frm, "CmdRegresar_Click")
+                               Dim servicio = Impreso(Sub() Llama(frm, "BtnReporteResumido_Click"))
+                               Dim hoja = Impreso(Sub() Llama(frm, "btnHojaTrabajo_Click"))
+                               frm.Dispose()
+                               Return New Object() {m, p, pedido, servicio, hoja}
+                           End Function)
+        Dim tPedido = CType(r(2), DataTable), tServicio = CType(r(3), DataTable), tHoja = CType(r(4), DataTable)
+        Assert.NotNull(tPedido) : Assert.NotNull(tServicio) : Assert.NotNull(tHoja)
+        Assert.Equal(1, tPedido.Rows.Count)
+        Assert.Equal(CStr(r(1)), CStr(tPedido.Rows(0)("Pedido")))
+        Assert.Equal("REF-FILTRO-01", CStr(tPedido.Rows(0)("Articulo")))
+        Assert.Equal(1, tServicio.Rows.Count)
+        Assert.Equal(CStr(r(0)), CStr(tServicio.Rows(0)("Movimiento")))
+        Assert.Equal(CStr(datos(0)), CStr(tServicio.Rows(0)("Id_Cliente")))
+        Assert.Equal(1, tHoja.Rows.Count)
+        Assert.Equal(CStr(r(0)), CStr(tHoja.Rows(0)("Movimiento")))
+        Assert.Equal(CStr(datos(2)), CStr(tHoja.Rows(0)("Serie")))
     End Sub
 End Class
