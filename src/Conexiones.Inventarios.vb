@@ -65,33 +65,6 @@ Partial Public Module Conexiones
     End Function
 
     ''' <summary>
-    ''' Saves the header of an open count. Parametros as SP_InsertaInvFisico, and (5) the movement.
-    ''' Returns (2) a code: "0" saved, "1" failed.
-    ''' </summary>
-    Public Function SP_ActualizaInvFisico(ByVal Parametros() As String, ByVal FechaApertura As Date) As String()
-        Dim Resultado() As String = New String(3) {"", "", "1", ""}
-        Try
-            Dim Sql As String = ""
-            Sql = Sql & " Update InvFisicos Set Ejercicio = @Ejercicio, Periodo = @Periodo, Responsable = @Responsable, "
-            Sql = Sql & " FechaApertura = @FechaApertura, Fum = @Fum, Id_Usuario = @Id_Usuario "
-            Sql = Sql & " Where Movimiento = @Movimiento And Coalesce(Estatus,0) = 0 "
-            Dim Cmd As New SqlCommand(Sql, Glb_cnnServer)
-            Cmd.Parameters.AddWithValue("@Ejercicio", Trim(Parametros(2)))
-            Cmd.Parameters.AddWithValue("@Periodo", Trim(Parametros(3)))
-            Cmd.Parameters.AddWithValue("@Responsable", Trim(Parametros(4)))
-            Cmd.Parameters.AddWithValue("@FechaApertura", FechaApertura)
-            Cmd.Parameters.AddWithValue("@Fum", Date.Now)
-            Cmd.Parameters.AddWithValue("@Id_Usuario", Glb_Id_Usuario)
-            Cmd.Parameters.AddWithValue("@Movimiento", Trim(Parametros(5)))
-            If Cmd.ExecuteNonQuery > 0 Then Resultado(2) = "0"
-            Cmd = Nothing
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error ( SP_ActualizaInvFisico )")
-        End Try
-        Return Resultado
-    End Function
-
-    ''' <summary>
     ''' Saves the counted quantities, adjustments, physical cost and tariff of every row of the
     ''' detail table; a row the count does not have yet (an article read from the scanner's file)
     ''' is added to it. True when every row was saved.
@@ -165,32 +138,6 @@ Partial Public Module Conexiones
             Cmd = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error ( SP_UpdateInventFisicosDetXArticulo )")
-        End Try
-        Return Resultado
-    End Function
-
-    ''' <summary>
-    ''' Cancels an open count: its detail and its header are deleted. Returns (0) a code: "0"
-    ''' cancelled, "1" failed (closed or not found).
-    ''' </summary>
-    Public Function SP_CancelaInvFisico(ByVal Movimiento As String) As String()
-        Dim Resultado() As String = New String(2) {"1", "", ""}
-        Dim Transaccion As SqlTransaction = Nothing
-        Try
-            Transaccion = Glb_cnnServer.BeginTransaction
-            Dim Cmd As New SqlCommand(" Delete From InvFisicos Where Movimiento = @Movimiento And Coalesce(Estatus,0) = 0", Glb_cnnServer, Transaccion)
-            Cmd.Parameters.AddWithValue("@Movimiento", Trim(Movimiento))
-            If Cmd.ExecuteNonQuery > 0 Then
-                Cmd = New SqlCommand(" Delete From InvFisicosDet Where Movimiento = @Movimiento", Glb_cnnServer, Transaccion)
-                Cmd.Parameters.AddWithValue("@Movimiento", Trim(Movimiento))
-                Cmd.ExecuteNonQuery()
-                Resultado(0) = "0"
-            End If
-            Cmd = Nothing
-            Transaccion.Commit()
-        Catch ex As Exception
-            If Not IsNothing(Transaccion) Then Transaccion.Rollback()
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error ( SP_CancelaInvFisico )")
         End Try
         Return Resultado
     End Function

@@ -61,7 +61,10 @@ Partial Public Class frmInvFisicos
 
         If MsgBox("Deseas Eliminar El Registro de Inventario : " + Trim(InvMovimiento) + " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.Yes Then
 
-            Dim ResultadoSp() As String = SP_CancelaInvFisico(InvMovimiento)
+            Dim ResultadoSp() As String = New String(2) {}
+            Dim OComm As New SqlClient.SqlCommand(" Delete From InvFisicosDet Where Movimiento = @Movimiento; Delete From InvFisicos Where Movimiento = @Movimiento", Glb_cnnServer)
+            OComm.Parameters.AddWithValue("@Movimiento", Trim(InvMovimiento))
+            ResultadoSp(0) = IIf(OComm.ExecuteNonQuery > 0, "0", "1")
             If ResultadoSp(0).ToString.Trim = "0" Then
                 MsgBox("El Registro de Inventarios  " + InvMovimiento.Trim + " se ha eliminado satisfactoriamente ", MsgBoxStyle.Exclamation, "Atencion")
                 RellenaGrid()
@@ -295,15 +298,14 @@ errores:
         End If
 
 
-        ' The parameter order is company, branch, year, period, responsible and, when editing,
-        ' the movement. Year and period come from the combos validated above.
+        ' The parameter order is company, branch, year, period, responsible. Year and period come
+        ' from the combos validated above.
         Dim [ParamArray](5) As String
         [ParamArray](0) = Glb_Id_Empresa.Trim
         [ParamArray](1) = cboSucursal.Text.Trim
         [ParamArray](2) = CboEjercicio.Text
         [ParamArray](3) = CboMes.Text
         [ParamArray](4) = CboResponsable.SelectedValue
-        [ParamArray](5) = txtMovimiento.Text.Trim
 
         Dim ResultadoSp() As String = New String(3) {}
 
@@ -330,7 +332,13 @@ errores:
 
             Case 2
 
-                ResultadoSp = SP_ActualizaInvFisico([ParamArray], DpFechaApertura.Value)
+                Dim OComm As New SqlClient.SqlCommand(" Update InvFisicos Set FechaApertura = @FechaApertura, Ejercicio = @Ejercicio, Periodo = @Periodo, Responsable = @Responsable Where Movimiento = @Movimiento", Glb_cnnServer)
+                OComm.Parameters.AddWithValue("@FechaApertura", DpFechaApertura.Value)
+                OComm.Parameters.AddWithValue("@Ejercicio", [ParamArray](2))
+                OComm.Parameters.AddWithValue("@Periodo", [ParamArray](3))
+                OComm.Parameters.AddWithValue("@Responsable", [ParamArray](4))
+                OComm.Parameters.AddWithValue("@Movimiento", Trim(txtMovimiento.Text))
+                ResultadoSp(2) = IIf(OComm.ExecuteNonQuery > 0, "0", "1")
                 If Val(ResultadoSp(2)) = 0 Then
                     If (SP_UpdateInventFisicosDet(dtDetalleInvFisico)) Then
                         MsgBox("El Inventario Fisico " + Trim(txtMovimiento.Text) + " se ha modificado satisfactoriamente", MsgBoxStyle.Information, "Registro de Inventarios")
