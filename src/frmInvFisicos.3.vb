@@ -256,7 +256,7 @@ Partial Public Class frmInvFisicos
                             lDr("Periodo"), _
                             Trim(lstrEstatus), _
                             Format(lDr("FechaApertura"), "dd/MM/yyyy"), _
-                            IIf(IsDBNull(lDr("FechaCierre")), "", Format(lDr("FechaCierre"), "dd/MM/yyyy")), _
+                            If(IsDBNull(lDr("FechaCierre")), "", Format(lDr("FechaCierre"), "dd/MM/yyyy")), _
                             Trim(lDr("Responsable")), _
                             FormatNumber(lDr("CostoTotalSistema"), 2), _
                             FormatNumber(lDr("CostoTotalFisico"), 2), _

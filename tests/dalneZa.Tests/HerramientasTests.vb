@@ -1,6 +1,5 @@
 Imports System.Configuration
 Imports System.Data.SqlClient
-Imports System.Reflection
 
 ''' <summary>
 ''' The workshop's tool assignment, mechanics' log, labour commissions and weekly summary, driven
@@ -22,10 +21,6 @@ Public Class HerramientasTests
     Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
         Return CType(f.Controls.Find(nombre, True)(0), T)
     End Function
-
-    Private Shared Sub Invoca(ByVal f As Form, ByVal metodo As String, ParamArray argumentos() As Object)
-        f.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, argumentos)
-    End Sub
 
     ''' <summary>A mechanic of the workshop (branch 02); returns (Id_Empleado, Cve_Empleado).</summary>
     Private Shared Function CreaMecanico() As Tuple(Of Integer, String)
@@ -109,16 +104,18 @@ Public Class HerramientasTests
                        Ctl(Of Button)(f, "CmdRefrescar").PerformClick()
                        Dim grid = Ctl(Of DataGridView)(f, "Grid")
                        Assert.Equal(2, grid.Rows.Count)
-                       grid.CurrentCell = grid.Rows(0).Cells(0)
+                       ' The list is sorted by date: the rows are found by their ID.
+                       Dim celda = Function(id As Integer) grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = id).Cells(0)
+                       grid.CurrentCell = celda(ids(0))
                        Ctl(Of Button)(f, "CmdModificar").PerformClick()
                        Ctl(Of TextBox)(f, "txtCantidad").Text = "5"
                        ' The user clicks the other row before accepting: the edited one is saved.
-                       grid.CurrentCell = grid.Rows(1).Cells(0)
+                       grid.CurrentCell = celda(ids(1))
                        Mensajes.Clear()
                        Ctl(Of Button)(f, "CmdAceptar").PerformClick()
                        Assert.Contains("ID: " & ids(0), Mensajes.First)
 
-                       grid.CurrentCell = grid.Rows(1).Cells(0)
+                       grid.CurrentCell = celda(ids(1))
                        Dialogos.Enqueue(Sub(d)
                                             Ctl(Of TextBox)(d, "txtUsuario").Text = "SUPERVISOR"
                                             Ctl(Of TextBox)(d, "txtPassword").Text = "super"

@@ -23,8 +23,9 @@ Public Class InventariosTests
         Return CType(f.Controls.Find(nombre, True)(0), T)
     End Function
 
-    Private Shared Sub Invoca(ByVal f As Form, ByVal metodo As String, ParamArray argumentos() As Object)
-        f.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, argumentos)
+    ''' <summary>The user clicks the content (the button) of a cell of the grid.</summary>
+    Private Shared Sub ClicEnCelda(ByVal grid As DataGridView, ByVal columna As Integer, ByVal fila As Integer)
+        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(columna, fila)})
     End Sub
 
     ''' <summary>A branch with its two articles; returns (branch, article A, article B).</summary>
@@ -33,6 +34,7 @@ Public Class InventariosTests
         Dim a = Unico("A")
         Dim b = Unico("B")
         Ejecuta("Insert Into Sucursales (Id_Empresa, Id_Sucursal, Clave, Nombre) Values ('01', @p0, @p0, 'PRUEBA')", sucursal)
+        Ejecuta("Insert Into Gob_Rel_DirEmpSuc (Id_Empresa, Id_Sucursal, Clave) Values ('01', @p0, @p0)", sucursal)
         Ejecuta("Insert Into Articulos (Articulo, Descripcion, Division, Depto, Familia) Values (@p0, 'ARTICULO A', '02', '0201', '020101')", a)
         Ejecuta("Insert Into Articulos (Articulo, Descripcion, Division, Depto, Familia) Values (@p0, 'ARTICULO B', '02', '0201', '020101')", b)
         Ejecuta("Insert Into Existencias (Id_Empresa, Tienda, Articulo, Existencia, CostoProm) Values ('01', @p0, @p1, 10, 15)", sucursal, a)
@@ -57,10 +59,10 @@ Public Class InventariosTests
     Private Shared Sub CapturaFisico(ByVal f As Form, ByVal articulo As String, ByVal cantidad As Decimal)
         Dim grid = Ctl(Of DataGridView)(f, "GridArti")
         Dim fila = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("Articulo").Value.ToString = articulo)
-        Dim columna = grid.Columns("ExistenciaFisica").Index
-        grid.CurrentCell = fila.Cells(columna)
-        fila.Cells(columna).Value = cantidad
-        Invoca(f, "GridArti_CellEndEdit", grid, New DataGridViewCellEventArgs(columna, fila.Index))
+        grid.CurrentCell = fila.Cells("ExistenciaFisica")
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = cantidad.ToString
+        grid.EndEdit()
     End Sub
 
     Private Shared Function Detalle(ByVal movimiento As String, ByVal articulo As String) As DataRow
@@ -77,14 +79,22 @@ Public Class InventariosTests
                                         Dim mov = AbreConteo(f, datos.Item1)
                                         Assert.Equal(2, Ctl(Of DataGridView)(f, "GridArti").Rows.Count)
                                         Assert.Equal(FormatNumber(550, 2), Ctl(Of TextBox)(f, "TxtCostoTotalSistema").Text)
-                                        ' By hand: 7 of A (3 short).
+                                        ' By hand: 7 of A (3 short), then saved.
                                         CapturaFisico(f, datos.Item2, 7)
                                         Assert.Equal(FormatNumber(105, 2), Ctl(Of TextBox)(f, "txtCostoTotalFisico").Text)
-                                        ' From the scanner: two reads of B and an unknown code.
+                                        Mensajes.Clear()
+                                        Ctl(Of Button)(f, "CmdAceptar").PerformClick()
+                                        Assert.Contains("modificado satisfactoriamente", Mensajes.Last)
+                                        ' Modificar, then from the scanner: two reads of B and an unknown code.
+                                        SeleccionaEnLista(f, datos.Item1, mov)
+                                        Ctl(Of Button)(f, "cmdModificar").PerformClick()
+                                        Assert.Equal(FormatNumber(105, 2), Ctl(Of TextBox)(f, "txtCostoTotalFisico").Text)
                                         Ctl(Of TextBox)(f, "txtRutatxt").Text = archivo
                                         Ctl(Of Button)(f, "BtnCargaTxt").PerformClick()
                                         Assert.Equal(FormatNumber(305, 2), Ctl(Of TextBox)(f, "txtCostoTotalFisico").Text)
                                         Assert.Equal(FormatNumber(245, 2), Ctl(Of TextBox)(f, "txtCostoTotalDiferencia").Text)
+                                        ' The header's period is corrected too.
+                                        Ctl(Of ComboBox)(f, "CboMes").Text = "06"
                                         Mensajes.Clear()
                                         Ctl(Of Button)(f, "CmdAceptar").PerformClick()
                                         Assert.Contains("modificado satisfactoriamente", Mensajes.Last)
@@ -92,7 +102,7 @@ Public Class InventariosTests
                                     End Function)
         Dim cabecera = Consulta("Select Ejercicio, Periodo, Coalesce(Estatus,0) as Estatus From InvFisicos Where Movimiento = @p0", movimiento).Rows(0)
         Assert.Equal(Today.Year, CInt(cabecera("Ejercicio")))
-        Assert.Equal("05", cabecera("Periodo").ToString)
+        Assert.Equal("06", cabecera("Periodo").ToString)
         Dim a = Detalle(movimiento, datos.Item2)
         Assert.Equal(7D, CDec(a("ExistenciaFisica")))
         Assert.Equal(3D, CDec(a("AjusteSalidas")))
@@ -130,7 +140,7 @@ Public Class InventariosTests
                        Dim grid = Ctl(Of DataGridView)(f, "Grid")
                        Assert.Equal("", grid.Rows(fila).Cells("ColFechaCierre").Value.ToString)
                        Mensajes.Clear()
-                       Invoca(f, "Grid_CellContentClick", grid, New DataGridViewCellEventArgs(grid.Columns("ColAccion").Index, fila))
+                       ClicEnCelda(grid, grid.Columns("ColAccion").Index, fila)
                        Assert.Contains("Cerrado", Mensajes.Last)
                        Assert.Equal(1, CInt(Consulta("Select Estatus From InvFisicos Where Movimiento = @p0", mov).Rows(0)(0)))
 
