@@ -211,6 +211,7 @@ Errores:
     End Sub
 
     Private Sub Grid_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEnter
+
         ' Mono enters the first cell while Rows.Add is still adding the row, before its values are set.
         If Grid.Rows(e.RowIndex).Cells(1).Value Is Nothing Then Exit Sub
         Grid_CellContentClick(sender, e)
