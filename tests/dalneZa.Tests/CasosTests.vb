@@ -63,10 +63,9 @@ Public Class CasosTests
             Dim modelo = CInt(Valor("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", "MOD " & clave))
             Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo) Values (@p0, @p1, @p2, @p3)", cliente, "S" & clave, marca, modelo)
             Dim maquina = CInt(Valor("Select Max(Id_Maquinaria) From Maquinaria Where Serie = @p0", "S" & clave))
-            SyncLock Azar
-                folio = -Azar.Next(1, 999999999)
-            End SyncLock
-            movimiento = "Z" & Math.Abs(folio).ToString("000000000")
+            ' Numbered as the workshop numbers its receptions.
+            folio = CInt(Valor("Select Coalesce(Max(Folio),0) + 1 From RecepcionMaquinaria"))
+            movimiento = "ST" & folio.ToString("00000000")
             Dim mecanico = CInt(Valor("Select Min(Id_Empleado) From Nom_Empleados"))
             Ejecuta("Insert Into RecepcionMaquinaria (Folio, Movimiento, Estatus, TipoServicio, FechaRecepcion, Id_Maquinaria, Concepto, Id_Empleado, Id_Empresa, Id_Sucursal_Taller, Id_Sucursal_Proveedor, Id_Usuario_Recibio, Fum) " &
                     "Values (@p0, @p1, 'SERVICIO', 'FACTURABLE', @p2, @p3, 'SERVICIO 500 HORAS', @p4, " &
