@@ -7,17 +7,6 @@ Imports System.Data.SqlClient
 ''' the operation folios of a workshop order.
 ''' </summary>
 Public Class ComunTests
-    Private Shared Sub Ejecuta(ByVal sql As String, ParamArray parametros() As Object)
-        Using cnn As New SqlConnection(ConfigurationManager.ConnectionStrings("dalneZa").ConnectionString)
-            cnn.Open()
-            Dim cmd As New SqlCommand(sql, cnn)
-            For i = 0 To parametros.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     Private Shared Function Control(Of T As System.Windows.Forms.Control)(ByVal f As Form, ByVal nombre As String) As T
         Return CType(f.Controls.Find(nombre, True)(0), T)
     End Function

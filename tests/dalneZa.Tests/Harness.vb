@@ -141,6 +141,24 @@ Public Module Harness
         End Using
     End Function
 
+    ''' <summary>The first value a query returns, Nothing when it returns no row.</summary>
+    Public Function Valor(ByVal sql As String, ParamArray parametros() As Object) As Object
+        Dim dt = Consulta(sql, parametros)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>Writes rows a test needs that no screen of the program enters.</summary>
+    Public Sub Ejecuta(ByVal sql As String, ParamArray parametros() As Object)
+        Using cnn As New SqlConnection(ConfigurationManager.ConnectionStrings("dalneZa").ConnectionString)
+            cnn.Open()
+            Dim cmd As New SqlCommand(sql, cnn)
+            For i = 0 To parametros.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
     ''' <summary>A key no other test has used, for rows a test makes.</summary>
     Public Function Unico(ByVal prefijo As String) As String
         Return prefijo & DateTime.Now.ToString("HHmmssfff")

@@ -8,17 +8,6 @@ Imports System.Reflection
 ''' A (10 at 15.00) and B (4 at 100.00).
 ''' </summary>
 Public Class InventariosTests
-    Private Shared Sub Ejecuta(ByVal sql As String, ParamArray parametros() As Object)
-        Using cnn As New SqlConnection(ConfigurationManager.ConnectionStrings("dalneZa").ConnectionString)
-            cnn.Open()
-            Dim cmd As New SqlCommand(sql, cnn)
-            For i = 0 To parametros.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
         Return CType(f.Controls.Find(nombre, True)(0), T)
     End Function

@@ -57,11 +57,6 @@ Public Class MaquinariaTests
         Return grid.Rows.Cast(Of DataGridViewRow).Any(Function(r) Convert.ToString(r.Cells(columna).Value).Trim = valor)
     End Function
 
-    Private Shared Function Valor(ByVal sql As String, ParamArray p() As Object) As Object
-        Dim dt = Consulta(sql, p)
-        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
-    End Function
-
     Private Shared Sub Cierra(ByVal f As Form)
         EnPantalla(Sub()
                        If Not f.IsDisposed Then f.Close()

@@ -8,10 +8,6 @@ Imports Xunit
 Public Class OrdenServicioTests
 
 #Region "Ayudas"
-    Private Shared Function Valor(ByVal sql As String, ParamArray parametros() As Object) As Object
-        Return CasosTests.Valor(sql, parametros)
-    End Function
-
     Private Shared Sub Llama(ByVal frm As Object, ByVal metodo As String, Optional ByVal e As EventArgs = Nothing)
         CasosTests.Llama(frm, metodo, e)
     End Sub
@@ -201,11 +197,11 @@ Public Class OrdenServicioTests
     <Fact>
     Public Sub UnaRelacionDeMantenimientoRecibeArticulosYSeElimina()
         Dim clave = Unico("")
-        CasosTests.Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria) Values (@p0)", "TIPO MTTO " & clave)
+        Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria) Values (@p0)", "TIPO MTTO " & clave)
         Dim tipo = CInt(Valor("Select Max(Id_TipoMaquinaria) From TipoMaquinaria Where TipoMaquinaria = @p0", "TIPO MTTO " & clave))
-        CasosTests.Ejecuta("Insert Into Marcas (Marca) Values (@p0)", "MARCA MTTO " & clave)
+        Ejecuta("Insert Into Marcas (Marca) Values (@p0)", "MARCA MTTO " & clave)
         Dim marca = CInt(Valor("Select Max(Id_Marca) From Marcas Where Marca = @p0", "MARCA MTTO " & clave))
-        CasosTests.Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipo, marca, "MOD MTTO " & clave)
+        Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipo, marca, "MOD MTTO " & clave)
         Dim modelo = CInt(Valor("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", "MOD MTTO " & clave))
         Dim r = EnPantalla(Function()
                                Mensajes.Clear()
@@ -225,7 +221,7 @@ Public Class OrdenServicioTests
                                Dim articulos = frm.GridArticulos.Rows.Count
                                ' Back to the list, filtered by the brand, and the relation is deleted
                                Llama(frm, "BtnRegresar_Click")
-                               CasosTests.Ejecuta("Update Rel_SeMttoTaller Set Fum = '2026-01-02 03:04:05' Where Id_RelSeMttoTaller = @p0", CInt(id))
+                               Ejecuta("Update Rel_SeMttoTaller Set Fum = '2026-01-02 03:04:05' Where Id_RelSeMttoTaller = @p0", CInt(id))
                                frm.CboMarcaFiltro.SelectedValue = marca
                                Llama(frm, "cmdRefrescar_Click")
                                Dim listadas = frm.Grid.Rows.Count

@@ -7,17 +7,6 @@ Imports System.IO
 ''' the test's own is printed (FrmReporte shows its rows) and the screen's grid is exported.
 ''' </summary>
 Public Class ReportesTests
-    Private Shared Sub Ejecuta(ByVal sql As String, ParamArray parametros() As Object)
-        Using cnn As New SqlConnection(ConfigurationManager.ConnectionStrings("dalneZa").ConnectionString)
-            cnn.Open()
-            Dim cmd As New SqlCommand(sql, cnn)
-            For i = 0 To parametros.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>A movement already applied (not in CAPTURA) of a machine of the test's own.</summary>
     Private Shared Function CreaMovimiento() As String
         Dim clave = Unico("R")

@@ -10,22 +10,6 @@ Imports Xunit
 Public Class TallerTests
 
 #Region "Ayudas"
-    Private Shared Sub Ejecuta(ByVal sql As String, ParamArray parametros() As Object)
-        Using cnn As New SqlConnection(ConfigurationManager.ConnectionStrings("dalneZa").ConnectionString)
-            cnn.Open()
-            Dim cmd As New SqlCommand(sql, cnn)
-            For i = 0 To parametros.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, parametros(i))
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Shared Function Valor(ByVal sql As String, ParamArray parametros() As Object) As Object
-        Dim dt = Consulta(sql, parametros)
-        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
-    End Function
-
     ''' <summary>Calls a handler of the screen, as its button or grid does.</summary>
     Private Shared Sub Llama(ByVal frm As Object, ByVal metodo As String, Optional ByVal e As EventArgs = Nothing)
         frm.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(frm, New Object() {Nothing, If(e, EventArgs.Empty)})
