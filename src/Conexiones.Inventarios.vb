@@ -186,7 +186,7 @@ Partial Public Module Conexiones
 
     ''' <summary>
     ''' Fills a combo with the departments of a division ("" or "0": of every division). With
-    ''' ConTodos a first row "0" = "TODOS".
+    ''' ConTodos a first row "0" = "TODAS".
     ''' </summary>
     Public Sub CargaDepartamentos(ByVal Cbo As ComboBox, ByVal Division As String, ByVal ConTodos As Boolean)
         Dim Cmd As New SqlCommand(" Select Depto as Clave, Nombre From Familias Where Depto <> '' And Familia = '' And (@Division In ('','0') Or Division = @Division) Order By Depto", Glb_cnnServer)

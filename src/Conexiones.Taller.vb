@@ -85,15 +85,8 @@ L0:
     ''' Leaves the credit status of the client in Glb_EstatusCliente ("" when not found).
     ''' </summary>
     Public Sub TraerEstatusCliente(ByVal Id_Cliente As String)
-        On Error GoTo L0
         Glb_EstatusCliente = ""
-        Dim Cmd As New SqlCommand("Select Estatus From Clientes Where Id_Cliente = @Id_Cliente", Glb_cnnServer)
-        Cmd.Parameters.AddWithValue("@Id_Cliente", Trim(Id_Cliente))
-        Dim Valor As Object = Cmd.ExecuteScalar
-        If Not IsNothing(Valor) AndAlso Not IsDBNull(Valor) Then Glb_EstatusCliente = Trim(CStr(Valor))
-        Exit Sub
-L0:
-        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( TraerEstatusCliente )")
+        TraeCliente(Id_Cliente)
     End Sub
 #End Region
 

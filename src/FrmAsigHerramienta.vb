@@ -181,7 +181,7 @@ Public Class FrmAsigHerramienta
             cmd1.Parameters.AddWithValue("@id", Id)
             Registro = cmd1.ExecuteNonQuery
             cmd1 = Nothing
-            ' Zero affected rows means the grid ID no longer exists in the table.
+            ' Zero affected rows means the assignment's ID no longer exists in the table.
             If Registro <= 0 Then
                 MsgBox("No Se Pudo Eliminar El Registro ", MsgBoxStyle.Critical, "Error Elimina RegistroBitacora")
                 Eliminar = False

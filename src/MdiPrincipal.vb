@@ -26,12 +26,7 @@ Public Class MdiPrincipal
         Reg.Close()
         LblUsuario.Text = Glb_NombreUsuario
 
-        Dim dtEmpresas As New DataTable
-        Dim Da As New SqlDataAdapter("Select Id, Id_Empresa, Nombre From Gob_Empresas Where Estatus = 'ACTIVO' Order By Id_Empresa", Glb_cnnServer)
-        Da.Fill(dtEmpresas)
-        CboEmpresas.DisplayMember = "Id_Empresa"
-        CboEmpresas.ValueMember = "Id"
-        CboEmpresas.DataSource = dtEmpresas
+        CargaEmpresas(CboEmpresas, False)
         Glb_Id_Empresa = CboEmpresas.Text
     End Sub
 
