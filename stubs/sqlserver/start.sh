@@ -7,6 +7,7 @@
 # Env:   DALNEZA_DB_DIR  (default /tmp/dalneza-db)   MariaDB data, socket, logs
 #        DALNEZA_DB_PORT (default 13306)             MariaDB TCP port (127.0.0.1)
 #        DALNEZA_TDS_PORT (default 14330)            SQL Server stand-in port (127.0.0.1)
+#        DALNEZA_DB_NAME (default dalneza)           the database to load (the tests': dalneza_pruebas)
 #        DALNEZA_DB_FRESH=1                          drop and reload the database
 #        DALNEZA_SQL_DIR (default <repo>/db)         where schema.sql and seed.sql are
 #        DALNEZA_TDS_VERBOSE=1                       log every statement sent to MariaDB
@@ -21,6 +22,7 @@ DB_DIR="${DALNEZA_DB_DIR:-/tmp/dalneza-db}"
 DB_PORT="${DALNEZA_DB_PORT:-13306}"
 TDS_PORT="${DALNEZA_TDS_PORT:-14330}"
 SQL_DIR="${DALNEZA_SQL_DIR:-$ROOT/db}"
+DB_NAME="${DALNEZA_DB_NAME:-dalneza}"
 DATA="$DB_DIR/data"
 SOCK="$DB_DIR/mysqld.sock"
 LOG="$DB_DIR/mariadbd.log"
@@ -83,21 +85,21 @@ INSERT INTO Gob_Empresas (Id_Empresa, Nombre) VALUES (1, 'Empresa Demo');
 INSERT INTO Gob_Usuarios (Id_Empresa, Usuario, Password, Nombre) VALUES (1, 'admin', 'admin', 'Administrador');
 SQL
 fi
-STAMP="$DB_DIR/loaded.stamp"
+STAMP="$DB_DIR/$DB_NAME.stamp"
 reload=0
 if [ "$fresh" = 1 ] || [ "${DALNEZA_DB_FRESH:-0}" = 1 ] || [ ! -f "$STAMP" ] || \
-   [ -z "$(mdb -N -e "SHOW DATABASES LIKE 'dalneza'" 2>/dev/null)" ]; then
+   [ -z "$(mdb -N -e "SHOW DATABASES LIKE '$DB_NAME'" 2>/dev/null)" ]; then
   reload=1
 elif [ "$SQL_DIR/schema.sql" -nt "$STAMP" ] || [ "$SQL_DIR/seed.sql" -nt "$STAMP" ]; then
   echo "start.sh: db/schema.sql or db/seed.sql changed since the last load"
   reload=1
 fi
 if [ "$reload" = 1 ]; then
-  echo "start.sh: loading db/schema.sql and db/seed.sql into database dalneza (anew)"
+  echo "start.sh: loading db/schema.sql and db/seed.sql into database $DB_NAME (anew)"
   rm -f "$STAMP"
-  mdb -e "DROP DATABASE IF EXISTS dalneza; CREATE DATABASE dalneza CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;"
-  if ! mdb --default-character-set=utf8mb4 dalneza <"$SQL_DIR/schema.sql" || \
-     ! mdb --default-character-set=utf8mb4 dalneza <"$SQL_DIR/seed.sql"; then
+  mdb -e "DROP DATABASE IF EXISTS $DB_NAME; CREATE DATABASE $DB_NAME CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;"
+  if ! mdb --default-character-set=utf8mb4 "$DB_NAME" <"$SQL_DIR/schema.sql" || \
+     ! mdb --default-character-set=utf8mb4 "$DB_NAME" <"$SQL_DIR/seed.sql"; then
     echo "start.sh: loading the database failed (see the message above); it will be loaded again next time" >&2
     exit 1
   fi
@@ -131,4 +133,4 @@ if ! port_open "$TDS_PORT"; then
   done
   port_open "$TDS_PORT" || { echo "start.sh: the stand-in did not come up, see $DB_DIR/standin.log" >&2; exit 1; }
 fi
-echo "start.sh: ready: Data Source=127.0.0.1,$TDS_PORT;Initial Catalog=dalneza;User ID=sa;Password=sa;MultipleActiveResultSets=True"
+echo "start.sh: ready: Data Source=127.0.0.1,$TDS_PORT;Initial Catalog=$DB_NAME;User ID=sa;Password=sa;MultipleActiveResultSets=True"
