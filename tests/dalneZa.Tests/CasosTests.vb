@@ -45,16 +45,16 @@ Public Class CasosTests
             Dim marca = CInt(Valor("Select Max(Id_Marca) From Marcas Where Marca = @p0", "MARCA " & clave))
             Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipoMaq, marca, "MOD " & clave)
             Dim modelo = CInt(Valor("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", "MOD " & clave))
-            Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo) Values (@p0, @p1, @p2, @p3)", cliente, "S" & clave, marca, modelo)
+            Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo, FechaAlta, Fum, Id_Usuario) Values (@p0, @p1, @p2, @p3, getdate(), getdate(), 1)", cliente, "S" & clave, marca, modelo)
             Dim maquina = CInt(Valor("Select Max(Id_Maquinaria) From Maquinaria Where Serie = @p0", "S" & clave))
             ' Numbered as the workshop numbers its receptions.
             folio = CInt(Valor("Select Coalesce(Max(Folio),0) + 1 From RecepcionMaquinaria"))
             movimiento = "ST" & folio.ToString("00000000")
             Dim mecanico = CInt(Valor("Select Min(Id_Empleado) From Nom_Empleados"))
-            Ejecuta("Insert Into RecepcionMaquinaria (Folio, Movimiento, Estatus, TipoServicio, FechaRecepcion, Id_Maquinaria, Concepto, Id_Empleado, Id_Empresa, Id_Sucursal_Taller, Id_Sucursal_Proveedor, Id_Usuario_Recibio, Fum) " &
+            Ejecuta("Insert Into RecepcionMaquinaria (Folio, Movimiento, Estatus, TipoServicio, FechaRecepcion, Id_Maquinaria, Concepto, Id_Empleado, Id_Empresa, Id_Sucursal_Taller, Id_Sucursal_Proveedor, Id_Usuario_Recibio, FechaCompromiso, Id_Usuario, Fum) " &
                     "Values (@p0, @p1, 'SERVICIO', 'FACTURABLE', @p2, @p3, 'SERVICIO 500 HORAS', @p4, " &
                     "(Select Id From Gob_Empresas Where Id_Empresa = '01'), (Select Id From Gob_Sucursales Where Id_Sucursal = '02'), (Select Id From Gob_Sucursales Where Id_Sucursal = '03'), " &
-                    "(Select Id From Gob_Usuarios Where Usuario = 'ADMIN'), @p2)", folio, movimiento, Date.Now, maquina, mecanico)
+                    "(Select Id From Gob_Usuarios Where Usuario = 'ADMIN'), @p2, (Select Id From Gob_Usuarios Where Usuario = 'ADMIN'), @p2)", folio, movimiento, Date.Now, maquina, mecanico)
             Dim pedido = "PZ" & Math.Abs(folio).ToString("000000000")
             Ejecuta("Insert Into PedidosTaller (Pedido, Id_Empresa, Id_Sucursal, Movimiento, Tipo, Folio, Fecha, Estatus) Values (@p0, '01', '02', @p1, 'TALLER', 0, @p2, 'ACTUALIZAD')", pedido, movimiento, Date.Now)
             Ejecuta("Insert Into PedidosTallerDet (Id_Empresa, Pedido, Renglon, Articulo, Descripcion, Costo, PrecioVenta, ImporteCosto, ImportePrecioVenta, Iva, Pedida, Estatus, Factura, Cotizacion) " &
@@ -65,6 +65,8 @@ Public Class CasosTests
                 "(Select Id From Gob_Usuarios Where Usuario = 'SUPERVISOR'), (Select Id From Gob_Usuarios Where Usuario = 'ADMIN'), @p0, 'ADMIN' From Casos",
                 Date.Now, cliente, movimiento, folio, tipo, estatus, asunto)
         Dim caso = CInt(Valor("Select Caso From Casos Where Descripcion = @p0", asunto))
+        ' The reception carries its case, as the workshop's insert does.
+        Ejecuta("Update RecepcionMaquinaria Set Caso = @p0 Where Movimiento = @p1", caso, movimiento)
         Return New Object() {caso, movimiento}
     End Function
 

@@ -39,7 +39,7 @@ Public Class InspeccionesTests
         Dim idTipo = CInt(Ejecuta("Select Max(Id_TipoMaquinaria) From TipoMaquinaria Where TipoMaquinaria = @p0", nombre))
         Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", idTipo, idMarca, nombre)
         Dim idModelo = CInt(Ejecuta("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", nombre))
-        Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, SerieMotor, SerieTransmision, Id_Marca, Id_Modelo) Values (@p0, @p1, '', '', @p2, @p3)", idCliente, nombre, idMarca, idModelo)
+        Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, SerieMotor, SerieTransmision, Id_Marca, Id_Modelo, FechaAlta, Fum, Id_Usuario) Values (@p0, @p1, '', '', @p2, @p3, getdate(), getdate(), 1)", idCliente, nombre, idMarca, idModelo)
         Return CInt(Ejecuta("Select Max(Id_Maquinaria) From Maquinaria Where Serie = @p0", nombre))
     End Function
 

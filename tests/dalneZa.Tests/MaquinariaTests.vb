@@ -106,8 +106,8 @@ Public Class MaquinariaTests
         folio = 7
         Dim empleado = CInt(Valor("Select Min(Id_Empleado) From Nom_Empleados"))
         Consulta("Insert Into Folios_InspeccionMAQ (Id_Empresa, Id_Empleado, Serie, Folio, Id_Usuario, Fum) Values ('01', @p2, @p0, @p1, 'ADMIN', GETDATE())", serie, folio, empleado)
-        Consulta("Insert Into InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Fecha, Horas, DeDir, DeCiudad, DeEdo, DePais, ADir, ACiudad, AEdo, APais, Chofer, TipoTransporte, Transporte, Placas)" &
-                 " Values (@p0, @p1, @p2, '', GETDATE(), 120, 'PATIO 1', 'CULIACAN', 'SINALOA', 'MEXICO', 'RANCHO 5', 'NAVOLATO', 'SINALOA', 'MEXICO', 'JUAN', 'PROPIO', 'GONDOLA', 'ABC123')",
+        Consulta("Insert Into InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Fecha, Horas, DeDir, DeCiudad, DeEdo, DePais, ADir, ACiudad, AEdo, APais, Chofer, TipoTransporte, Transporte, Placas, Id_Usuario, Fum)" &
+                 " Values (@p0, @p1, @p2, '', GETDATE(), 120, 'PATIO 1', 'CULIACAN', 'SINALOA', 'MEXICO', 'RANCHO 5', 'NAVOLATO', 'SINALOA', 'MEXICO', 'JUAN', 'PROPIO', 'GONDOLA', 'ABC123', 'ADMIN', GETDATE())",
                  serie, folio, idMaquinaria)
         Return serie
     End Function

@@ -26,11 +26,11 @@ Public Class TallerTests
         Dim marca = CInt(Valor("Select Id_Marca From Marcas Where Marca = @p0", "MARCA " & clave))
         Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipo, marca, "MOD " & clave)
         Dim modelo = CInt(Valor("Select Id_Modelo From ModeloMaquinaria Where Modelo = @p0", "MOD " & clave))
-        Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo) Values (@p0, @p1, @p2, @p3)", cliente, "S" & clave, marca, modelo)
+        Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo, FechaAlta, Fum, Id_Usuario) Values (@p0, @p1, @p2, @p3, getdate(), getdate(), 1)", cliente, "S" & clave, marca, modelo)
         Dim maquina = CInt(Valor("Select Id_Maquinaria From Maquinaria Where Serie = @p0", "S" & clave))
         Dim folio = CInt(clave.Substring(clave.Length - 7))
-        Ejecuta("Insert Into Folios_InspeccionMAQ (Id_Empresa, Id_Empleado, Serie, Folio, Usado) Values ('01', 0, 'TT', @p0, 1)", folio)
-        Ejecuta("Insert Into InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Tipo, Fecha) Values ('TT', @p0, @p1, '', 'SERVICIO', @p2)", folio, maquina, Date.Now)
+        Ejecuta("Insert Into Folios_InspeccionMAQ (Id_Empresa, Id_Empleado, Serie, Folio, Usado, Id_Usuario, Fum) Values ('01', 0, 'TT', @p0, 1, 'ADMIN', getdate())", folio)
+        Ejecuta("Insert Into InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Tipo, Fecha, Id_Usuario, Fum) Values ('TT', @p0, @p1, '', 'SERVICIO', @p2, 'ADMIN', @p2)", folio, maquina, Date.Now)
         Return New Object() {cliente, maquina, "S" & clave, folio}
     End Function
 
