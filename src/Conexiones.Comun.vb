@@ -150,7 +150,7 @@ Err_CargaTipos:
     ''' </summary>
     Public Sub CargaModelosMaquinaria(ByVal Combo As ComboBox, ByVal Id_TipoMaquinaria As Object, ByVal Id_Marca As Object, ByVal Todos As Boolean)
         On Error GoTo Err_CargaModelos
-        Dim Sql As String = "Select Id_Modelo, Modelo From ModeloMaquinaria Where 1 = 1"
+        Dim Sql As String = "Select Id_Modelo, Modelo From ModeloMaquinaria Where Estatus = '1'"
         If ValorCombo(Id_TipoMaquinaria) <> 0 Then
             Sql = Sql & " And Id_TipoMaquinaria = @Id_TipoMaquinaria"
         End If

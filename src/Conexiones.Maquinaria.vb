@@ -119,7 +119,7 @@ Err_:
     ''' <summary>
     ''' Registers a movement from sdatos: 0 Empresa, 1 Cliente, 2 Id_Maquinaria, 3 E/S,
     ''' 4 TipoMovimiento, 5 Solicita, 6 Autoriza, 7 Concepto, 8 Entrego, 9 Fecha,
-    ''' 10 SerieCheckList, 11 FolioCheckList, 12 folio of the checklist it ties, 13 Comentarios.
+    ''' 10 SerieCheckList, 11 FolioCheckList, 12 Referencia, 13 Comentarios.
     ''' The movement starts in CAPTURA.
     ''' </summary>
     Public Function SP_InsertaMovtosMaquinaria(sdatos As Array) As String()
@@ -131,13 +131,14 @@ Err_:
         sMovimiento = DameFolioMaquinaria("MovimientosMaquinaria")
 
         Cmd = New SqlCommand("Insert Into MovimientosMaquinaria (Movimiento, ID_EMPRESA, ID_CLIENTE, Id_Maquinaria, Entrada_Salida, TipoMovimiento, Referencia, Solicita, Autoriza, Concepto, Entrego, Fecha, SerieCheckList, FolioCheckList, Comentarios, Estatus, Id_Usuario, Fum)" &
-                             " Values (@Movimiento, @Empresa, @Cliente, @Id_Maquinaria, @E_S, @TipoMovimiento, '', @Solicita, @Autoriza, @Concepto, @Entrego, @Fecha, @SerieCheckList, @FolioCheckList, @Comentarios, 'CAPTURA', @Id_Usuario, @Fum)", Glb_cnnServer)
+                             " Values (@Movimiento, @Empresa, @Cliente, @Id_Maquinaria, @E_S, @TipoMovimiento, @Referencia, @Solicita, @Autoriza, @Concepto, @Entrego, @Fecha, @SerieCheckList, @FolioCheckList, @Comentarios, 'CAPTURA', @Id_Usuario, @Fum)", Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Movimiento", sMovimiento)
         Cmd.Parameters.AddWithValue("@Empresa", Trim(sdatos(0)))
         Cmd.Parameters.AddWithValue("@Cliente", Trim(sdatos(1)))
         Cmd.Parameters.AddWithValue("@Id_Maquinaria", CInt(Val(sdatos(2))))
         Cmd.Parameters.AddWithValue("@E_S", Trim(sdatos(3)))
         Cmd.Parameters.AddWithValue("@TipoMovimiento", Trim(sdatos(4)))
+        Cmd.Parameters.AddWithValue("@Referencia", Trim(sdatos(12)))
         Cmd.Parameters.AddWithValue("@Solicita", Trim(sdatos(5)))
         Cmd.Parameters.AddWithValue("@Autoriza", Trim(sdatos(6)))
         Cmd.Parameters.AddWithValue("@Concepto", Trim(sdatos(7)))
@@ -154,7 +155,7 @@ Err_:
         Cmd = New SqlCommand("Update InspeccionMaq Set Movimiento = @Movimiento Where Serie = @Serie And Folio = @Folio", Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Movimiento", sMovimiento)
         Cmd.Parameters.AddWithValue("@Serie", Trim(sdatos(10)))
-        Cmd.Parameters.AddWithValue("@Folio", CInt(Val(sdatos(12))))
+        Cmd.Parameters.AddWithValue("@Folio", CInt(Val(sdatos(11))))
         Cmd.ExecuteNonQuery()
 
         sResultado(0) = "0"

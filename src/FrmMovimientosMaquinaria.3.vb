@@ -317,7 +317,7 @@ ErrorDatos:
             Parametros(9) = Pub_FechayHora_Str(DpFecha.Value, 0)
             Parametros(10) = txtSerieInspeccionMaq.Text.Trim
             Parametros(11) = txtFolioInspeccionMaq.Text.Trim
-            Parametros(12) = txtFolioInspeccionMaq.Text.Trim()
+            Parametros(12) = txtMovtoOrigen.Text.Trim()
             Parametros(13) = TxtComentarios.Text
         ElseIf iAccionMovMaq = 2 Then 'Cambio
             ' Twelve positions, 0 to 11. The change carries no inspection fields, and the movement
@@ -348,7 +348,7 @@ ErrorDatos:
         Select Case iAccionMovMaq
             Case 1 'Alta
                 Resultado = SP_InsertaMovtosMaquinaria(Parametros)
-                MsgBox("El Movimiento " & Trim(txtMovimiento.Text) & "   Ha Sido Dado De Alta Correctamente", MsgBoxStyle.Information, "Movimiento Maquinaria")
+                MsgBox("El Movimiento " & Trim(Resultado(1)) & "   Ha Sido Dado De Alta Correctamente", MsgBoxStyle.Information, "Movimiento Maquinaria")
                 Me.Cursor = Cursors.Default
             Case 2 'Modificacion
                 ' Only changes ask for confirmation. Answering No leaves the form and the mode

@@ -402,8 +402,7 @@ L5:
 
     ''' <summary>
     ''' Loads one movement into the capture tab and returns False when no row matches. The client
-    ''' shown is the machine's client from Maquinaria, not a column of the rental. A machine with no
-    ''' matching Clientes row therefore yields no rows.
+    ''' shown is the rental's own. A rental with no matching Clientes row therefore yields no rows.
     ''' </summary>
     Private Function TraerDatos(ByVal sMOV As String) As Boolean
 
@@ -411,7 +410,7 @@ L5:
 
         Dim slSql As String = ""
 
-        slSql = slSql & "  Select Mov.CheckList,Mov.Movimiento,Case When Mov.Entrada_Salida ='E' then 'ENTRADA' ELSE 'SALIDA' END AS E_S,Maq.ID_CLIENTE,"
+        slSql = slSql & "  Select Mov.CheckList,Mov.Movimiento,Case When Mov.Entrada_Salida ='E' then 'ENTRADA' ELSE 'SALIDA' END AS E_S,Mov.ID_CLIENTE,"
         slSql = slSql & "  C.Nombre ,"
         slSql = slSql & "  Mov.TipoMovimiento,Coalesce( Mov.Solicita,'') as Solicita, Coalesce(Mov.Autoriza,'') as Autoriza, Coalesce(Mov.Entrego,'') as Entrego, Mov.concepto,Mov.comentarios,"
         slSql = slSql & "  Coalesce(Mov.Referencia,'') as Referencia, Mov.Estatus, Mov.Fecha,"
@@ -422,7 +421,7 @@ L5:
         slSql = slSql & "  inner join Marcas Mar on Mar.Id_Marca =Maq.Id_Marca  "
         slSql = slSql & "  inner join ModeloMaquinaria Mo on Mo.Id_Modelo=Maq.id_modelo "
         slSql = slSql & "  inner join TipoMaquinaria T on T.Id_TipoMaquinaria =Mo.Id_TipoMaquinaria  "
-        slSql = slSql & "  inner join Clientes C on C.Id_Cliente =Maq.Id_Cliente "
+        slSql = slSql & "  inner join Clientes C on C.Id_Cliente =Mov.ID_CLIENTE "
         slSql = slSql & "  Where   Mov.ID_EMPRESA = @Empresa "
         slSql = slSql & "  and mov.Movimiento =@Mov"
 
@@ -578,7 +577,7 @@ L0:
         Select Case iAccionMovMaq
             Case 1
                 Parms = SP_InsertaRentaMaquinaria(ParamValues)
-                MsgBox("El Movimiento " & Trim(txtMovimiento.Text) & "   Ha Sido Dado De Alta Correctamente", MsgBoxStyle.Information, "Movimiento Maquinaria")
+                MsgBox("El Movimiento " & Trim(Parms(1)) & "   Ha Sido Dado De Alta Correctamente", MsgBoxStyle.Information, "Movimiento Maquinaria")
                 Cursor = Cursors.Default
 
             Case 2

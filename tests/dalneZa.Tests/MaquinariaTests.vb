@@ -28,7 +28,7 @@ Public Class MaquinariaTests
     End Function
 
     ''' <summary>Raises a control's own event (OnLostFocus, OnDoubleClick, OnCellContentClick...).</summary>
-    Private Shared Sub Dispara(ByVal control As Object, ByVal metodo As String, ByVal args As EventArgs)
+    Friend Shared Sub Dispara(ByVal control As Object, ByVal metodo As String, ByVal args As EventArgs)
         control.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(control, {args})
     End Sub
 
@@ -96,7 +96,7 @@ Public Class MaquinariaTests
         Dim idModelo = NuevoModelo(idTipo, idMarca)
         serie = Unico("S")
         Consulta("Insert Into Maquinaria (Id_Cliente, Serie, SerieMotor, SerieTransmision, Id_Marca, Id_Modelo, Comentarios, Es_Propia, Clasificacion, FechaAlta, Fum, Id_Usuario)" &
-                 " Values (@p0, @p1, '', '', @p2, @p3, '', @p4, 1, GETDATE(), GETDATE(), 1)", cliente, serie, idMarca, idModelo, If(propia, 1, 0))
+                 " Values (@p0, @p1, 'MOT2088', 'TRA5511', @p2, @p3, '', @p4, 1, GETDATE(), GETDATE(), 1)", cliente, serie, idMarca, idModelo, If(propia, 1, 0))
         Return CInt(Valor("Select Id_Maquinaria From Maquinaria Where Serie = @p0", serie))
     End Function
 
@@ -398,9 +398,10 @@ Public Class MaquinariaTests
                        End Sub)
             Assert.Equal(serie, EnPantalla(Function() f.TxtSerie.Text))
             Assert.Equal(cliente, EnPantalla(Function() f.TxtId_Cliente.Text))
+            Assert.Equal("MOT2088|TRA5511", EnPantalla(Function() f.txtSerieMotor.Text & "|" & f.txtSerieTransmision.Text))
             EnPantalla(Sub() P(f, "CmdCancela").PerformClick())
 
-            ' modify with the supervisor's approval
+            ' modify with the supervisor's approval: the serials are kept
             EnPantalla(Sub()
                            Selecciona(f.Grid, "ColSerie", serie)
                            Dialogos.Enqueue(Aprueba("SUPERVISOR", "super"))
@@ -409,6 +410,8 @@ Public Class MaquinariaTests
                            P(f, "CmdAceptar").PerformClick()
                        End Sub)
             Assert.Equal("REVISADA", CStr(Valor("Select Comentarios From Maquinaria Where Id_Maquinaria = @p0", id)).Trim)
+            Dim series = Consulta("Select SerieMotor, SerieTransmision From Maquinaria Where Id_Maquinaria = @p0", id).Rows(0)
+            Assert.Equal("MOT2088|TRA5511", CStr(series(0)).Trim & "|" & CStr(series(1)).Trim)
 
             ' delete with the supervisor's approval: estatus 0 and out of the list
             EnPantalla(Sub()
@@ -451,6 +454,8 @@ Public Class MaquinariaTests
         Dim idTipo, idMarca, idTipo2, idMarca2 As Integer
         Dim idModelo = NuevoModelo(idTipo, idMarca)
         Dim idModelo2 = NuevoModelo(idTipo2, idMarca2)
+        ' a model of the same type and brand deleted in Modelos (Estatus '0') is not offered
+        Consulta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo, Estatus, Fum, Id_usuario) Values (@p0, @p1, 'BORRADO', '0', GETDATE(), 1)", idTipo, idMarca)
         Dim f = EnPantalla(Function() Abrir(Of dalneZa.FrmMaquinaria)("FrmMaquinaria"))
         Try
             Dim modelos = EnPantalla(Function()
@@ -562,6 +567,7 @@ Public Class MaquinariaTests
                        f.TxtConcepto.Text = "VENTA DE UNIDAD"
                        f.CboEntrego.Text = "ALMACENISTA"
                        f.TxtComentarios.Text = "SIN DETALLES"
+                       f.txtMovtoOrigen.Text = "PEDIDO 451"
                        Dialogos.Enqueue(Sub(d)
                                             Dim s = DirectCast(d, dalneZa.frmSelMaquinaria)
                                             s.txtFiltro.Text = serie
@@ -580,6 +586,7 @@ Public Class MaquinariaTests
                    End Sub)
         Assert.Equal(serieCheck, EnPantalla(Function() f.txtSerieInspeccionMaq.Text))
         Assert.Equal("RANCHO 5", EnPantalla(Function() f.txtADir.Text))
+        Mensajes.Clear()
         EnPantalla(Sub() P(f, "CmdAceptar").PerformClick())
         Return CStr(Valor("Select Movimiento From MovimientosMaquinaria Where SerieCheckList = @p0", serieCheck))
     End Function
@@ -603,6 +610,8 @@ Public Class MaquinariaTests
             Assert.Equal(cliente, CStr(r("ID_CLIENTE")).Trim)
             Assert.Equal("ALMACENISTA", CStr(r("Entrego")).Trim)
             Assert.Equal(CStr(folio), CStr(r("FolioCheckList")).Trim)
+            Assert.Equal("PEDIDO 451", CStr(r("Referencia")).Trim)
+            Assert.Contains(Mensajes, Function(m) m.StartsWith("El Movimiento " & mov & " "))
             Assert.Equal(1, CInt(r("Id_Usuario")))
             ' the checklist is tied to the movement and no longer offered
             Assert.Equal(mov, CStr(Valor("Select Movimiento From InspeccionMaq Where Serie = @p0 And Folio = @p1", serieCheck, folio)).Trim)
@@ -636,6 +645,7 @@ Public Class MaquinariaTests
                            P(f, "cmdConsultar").PerformClick()
                        End Sub)
             Assert.Equal("ALMACENISTA", EnPantalla(Function() f.CboEntrego.Text))
+            Assert.Equal("PEDIDO 451", EnPantalla(Function() f.txtMovtoOrigen.Text))
             Assert.Equal("RANCHO 5", EnPantalla(Function() f.txtADir.Text))
             EnPantalla(Sub() P(f, "CmdCancela").PerformClick())
 
@@ -743,6 +753,7 @@ Public Class MaquinariaTests
                                             P(s, "cmdAceptar").PerformClick()
                                         End Sub)
                        P(f, "BtnBuscarMaq").PerformClick()
+                       Mensajes.Clear()
                        P(f, "CmdAceptar").PerformClick()
                    End Sub)
         Return CStr(Valor("Select Movimiento From RentaMaquinaria Where Concepto = @p0", concepto))
@@ -772,8 +783,9 @@ Public Class MaquinariaTests
             Assert.Equal("RENTA", CStr(r("TipoMovimiento")).Trim)
             Assert.Equal("CONTRATO 9", CStr(r("Referencia")).Trim)
             Assert.False(IsDBNull(r("CheckList")))
+            Assert.Contains(Mensajes, Function(m) m.StartsWith("El Movimiento " & mov & " "))
 
-            ' view, with its checklist image
+            ' view, with its checklist image and the rental's client (not the owner of the unit)
             EnPantalla(Sub()
                            f.TxtSerieFiltro.Text = serie
                            P(f, "cmdRefrescar").PerformClick()
@@ -781,6 +793,7 @@ Public Class MaquinariaTests
                            P(f, "cmdConsultar").PerformClick()
                        End Sub)
             Assert.Equal(concepto, EnPantalla(Function() f.TxtConcepto.Text))
+            Assert.Equal(cliente, EnPantalla(Function() f.TxtId_Cliente.Text))
             Assert.Equal("ALMACENISTA", EnPantalla(Function() f.CboEntrego.Text))
             Assert.NotNull(EnPantalla(Function() P(f, "pbCheck").Image))
             EnPantalla(Sub() P(f, "CmdCancela").PerformClick())
@@ -793,8 +806,9 @@ Public Class MaquinariaTests
                            f.TxtComentarios.Text = "RENTA QUINCENAL"
                            P(f, "CmdAceptar").PerformClick()
                        End Sub)
-            r = Consulta("Select Comentarios, Entrego, CheckList From RentaMaquinaria Where Movimiento = @p0", mov).Rows(0)
+            r = Consulta("Select Comentarios, Entrego, CheckList, ID_CLIENTE From RentaMaquinaria Where Movimiento = @p0", mov).Rows(0)
             Assert.Equal("RENTA QUINCENAL", CStr(r("Comentarios")).Trim)
+            Assert.Equal(cliente, CStr(r("ID_CLIENTE")).Trim)
             Assert.Equal("ALMACENISTA", CStr(r("Entrego")).Trim)
             Assert.False(IsDBNull(r("CheckList")))
 
