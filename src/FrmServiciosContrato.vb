@@ -567,6 +567,8 @@ L3:
             Exit Sub
 
         End If
+        ' The picked contract is the one the report names.
+        sMovimiento = GridServicios.Rows(Value).Cells("ColMovimiento").Value
 
     End Sub
 

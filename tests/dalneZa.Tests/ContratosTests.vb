@@ -117,6 +117,25 @@ Public Class ContratosTests
     End Sub
 
     <Fact>
+    Public Sub ElReporteNombraElContratoEscogidoEnLaLista()
+        Dim idCliente = InspeccionesTests.ClienteNuevo()
+        Dim maquina = InspeccionesTests.MaquinaNueva(idCliente)
+        Dim primero = InspeccionesTests.ContratoNuevo(idCliente, maquina)
+        Dim segundo = InspeccionesTests.ContratoNuevo(idCliente, maquina)
+        ' The report's address ends in sMT=<sMovimiento>; picking a row in the list sets it.
+        Dim escogido = EnPantalla(Function()
+                                      Dim frm = Abrir(Of dalneZa.FrmServiciosContrato)("FrmServiciosContrato")
+                                      For Each texto In {segundo, primero}
+                                          Busca(frm, texto)
+                                          MaquinariaTests.Dispara(frm.GridServicios, "OnCellContentClick", New DataGridViewCellEventArgs(0, 0))
+                                      Next
+                                      frm.Close()
+                                      Return GetType(dalneZa.FrmServiciosContrato).GetField("sMovimiento", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+                                  End Function)
+        Assert.Equal(CStr(InspeccionesTests.Ejecuta("Select Movimiento From ServiciosContrato Where Contrato = @p0", primero)), CStr(escogido))
+    End Sub
+
+    <Fact>
     Public Sub SinPermisoDelSupervisorElContratoNoSeCancela()
         Dim idCliente = InspeccionesTests.ClienteNuevo()
         Dim maquina = InspeccionesTests.MaquinaNueva(idCliente)
