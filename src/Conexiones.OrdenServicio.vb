@@ -186,7 +186,8 @@ L0:
     ''' Adds a labour line to the order: 0 Orden, 1 Fecha, 2 Clasificacion, 3 MO type, 4 MO type id,
     ''' 5 Descripcion, 6 price per hour, 7 amount, 8 HrInicio, 9 HrFin, 10 Horas,
     ''' 11 HorasFacturables, 12 Id_Empleado. The line goes to the order's MO order, else to the
-    ''' 'MO' order of its workshop service, else to a new 'MO' order "MO" + Orden. Returns
+    ''' 'MO' order of its workshop service, else to a new 'MO' order "MO" + Orden; the MO order's
+    ''' and its service's totals follow (ModificaPedidoTaller). Returns
     ''' (0) "0" on success or "1", (1) the Renglon, (2) the MO order.
     ''' </summary>
     Public Function TAL_SP_InsertaPedidosTallerMO_OS(ByVal v() As String) As String()
@@ -261,6 +262,7 @@ L0:
             Cmd.ExecuteNonQuery()
             TotalesOrdenServicio(v(0), Trans)
             Trans.Commit()
+            ModificaPedidoTaller(sEmpresa, sPedido)
             sResultado(0) = "0"
             sResultado(1) = CStr(iRenglon)
             sResultado(2) = sPedido
@@ -281,7 +283,8 @@ L0:
     ''' <summary>
     ''' Records the checked hours and amounts of a labour line of the order: 0 Orden, 1 Pedido,
     ''' 2 Renglon, 3 HrInicio, 4 HrFin, 5 Horas, 6 HorasFacturables, 7 Precio, 8 Importe, 9 IVA
-    ''' amount, 10 Total. Returns (0) "0" on success or "1".
+    ''' amount, 10 Total; the MO order's and its service's totals follow. Returns (0) "0" on
+    ''' success or "1".
     ''' </summary>
     Public Function TAL_SP_ComprobacionPedidosTallerMO_OS(ByVal v() As String) As String()
         Dim sResultado(4) As String
@@ -305,6 +308,7 @@ L0:
             Cmd.Parameters.AddWithValue("@Os", Trim(v(0)))
             If Cmd.ExecuteNonQuery > 0 Then
                 TotalesOrdenServicio(v(0), Nothing)
+                ModificaPedidoTaller("", v(1))
                 sResultado(0) = "0"
             End If
         Catch ex As Exception

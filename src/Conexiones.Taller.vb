@@ -388,19 +388,94 @@ Error_:
     End Function
 
     ''' <summary>
-    ''' Authorises the service to be invoiced: AutorizaFactura 1 and Accion FINALIZAR. False when
-    ''' the folio is not found or on error.
+    ''' Pre-invoices the service of the folio: writes its quotation (Facturas, TipoDocto
+    ''' COTIZACION, MovimientoTaller = the service's movement, for the machine's client) with a
+    ''' line for each article line and each labour line of the service (FacturasDet; labour as
+    ''' article MO with its billable hours, commissioned to its mechanic), marks the article lines
+    ''' with the quotation and sets AutorizaFactura 1 and Accion FINALIZAR. The quotation's folio
+    ''' is the next of the series COTIZACION of the company and shop (sp_IncOperacion); its
+    ''' movement is C + company key + shop key + folio, as the sales documents are numbered.
+    ''' False when the folio is not found, is already pre-invoiced (no second quotation), or on error.
     ''' </summary>
     Public Function TAL_SP_InsertPrefacturaTallerClientes(ByVal FolioServicio As Integer) As Boolean
+        Dim Trans As SqlTransaction = Nothing
+        Dim Cmd As SqlCommand
+        Dim Rs As SqlDataReader
+        Dim sMov As String, sEmpresa As String, sSucursal As String, sCotizacion As String
+        Dim dFolio As Double, dCveEmpresa As Double, dCveSucursal As Double
         On Error GoTo L0
-        Dim Cmd As New SqlCommand("Update RecepcionMaquinaria Set AutorizaFactura = 1, Accion = 'FINALIZAR', Fum = @Fum Where Folio = @Folio And AutorizaFactura = 0", Glb_cnnServer)
+        TAL_SP_InsertPrefacturaTallerClientes = False
+        Cmd = New SqlCommand("Select R.Movimiento, E.Id_Empresa, E.Clave, S.Id_Sucursal, Coalesce((Select Max(G.Clave) From Gob_Rel_DirEmpSuc G Where G.Id_Empresa = E.Id_Empresa And G.Id_Sucursal = S.Id_Sucursal),'') as CveSucursal " &
+                             "From RecepcionMaquinaria R inner join Gob_Empresas E on E.Id = R.Id_Empresa inner join Gob_Sucursales S on S.Id = R.Id_Sucursal_Taller Where R.Folio = @Folio And R.AutorizaFactura = 0", Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Folio", FolioServicio)
+        Rs = Cmd.ExecuteReader
+        If Not Rs.Read Then
+            Rs.Close()
+            Exit Function
+        End If
+        sMov = Trim(Rs("Movimiento"))
+        sEmpresa = Trim(Rs("Id_Empresa"))
+        dCveEmpresa = Val(Rs("Clave") & "")
+        sSucursal = Trim(Rs("Id_Sucursal"))
+        dCveSucursal = Val(Rs("CveSucursal") & "")
+        Rs.Close()
+
+        dFolio = sp_IncOperacion("COTIZACION", sEmpresa, sSucursal)
+        If dFolio <= 0 Then Exit Function
+        sCotizacion = "C" & Format(dCveEmpresa, "00") & Format(dCveSucursal, "00") & Format(dFolio, "000000")
+
+        Trans = Glb_cnnServer.BeginTransaction
+        Cmd = New SqlCommand("Update RecepcionMaquinaria Set AutorizaFactura = 1, Accion = 'FINALIZAR', Fum = @Fum Where Folio = @Folio And AutorizaFactura = 0", Glb_cnnServer, Trans)
         Cmd.Parameters.AddWithValue("@Fum", Date.Now)
         Cmd.Parameters.AddWithValue("@Folio", FolioServicio)
-        TAL_SP_InsertPrefacturaTallerClientes = Cmd.ExecuteNonQuery > 0
+        If Cmd.ExecuteNonQuery <= 0 Then
+            Trans.Rollback()
+            Exit Function
+        End If
+
+        Cmd = New SqlCommand("Insert Into Facturas (Id_Empresa, Movimiento, MovimientoTaller, TipoDocto, Estatus, Fecha, Moneda, Cve_Documento, Serie, Folio, Id_Sucursal, Id_Cliente, Cliente, NomFac, DireccionFac, EntreCallesFac, ColoniaFac, CiudadFac, EdoFac, PaisFac, CPostalFac, Rfc, Concepto, Plazo, TCambio, Id_Vendedor, Fum, Id_Usuario) " &
+                             "Select @Id_Empresa, @Cotizacion, R.Movimiento, 'COTIZACION', 'NORMAL', @Fecha, 'Pesos', @Cotizacion, 'C', @FolioCot, @Id_Sucursal, C.Id_Cliente, C.Id_Cliente, C.Nombre, Coalesce(C.Direccion,''), Coalesce(C.EntreCalles,''), Coalesce(C.Colonia,''), " &
+                             "Coalesce(C.Ciudad,''), Coalesce(C.Edo,''), Coalesce(C.Pais,''), Coalesce(C.CPostal,''), Coalesce(C.Rfc,''), R.Concepto, Coalesce(C.Plazo,0), 1, Coalesce(C.Id_Vendedor,''), @Fecha, @Id_Usuario " &
+                             "From RecepcionMaquinaria R inner join Maquinaria M on M.Id_Maquinaria = R.Id_Maquinaria inner join Clientes C on C.Id_Cliente = M.Id_Cliente Where R.Folio = @Folio", Glb_cnnServer, Trans)
+        Cmd.Parameters.AddWithValue("@Id_Empresa", sEmpresa)
+        Cmd.Parameters.AddWithValue("@Cotizacion", sCotizacion)
+        Cmd.Parameters.AddWithValue("@Fecha", Date.Now)
+        Cmd.Parameters.AddWithValue("@FolioCot", CInt(dFolio))
+        Cmd.Parameters.AddWithValue("@Id_Sucursal", sSucursal)
+        Cmd.Parameters.AddWithValue("@Id_Usuario", Trim(Glb_Usuario))
+        Cmd.Parameters.AddWithValue("@Folio", FolioServicio)
+        If Cmd.ExecuteNonQuery <= 0 Then
+            Trans.Rollback()
+            Exit Function
+        End If
+
+        Dim Columnas As String = "Insert Into FacturasDet (Movimiento, Articulo, Descripcion, Cantidad, Precio, Importe, Total, Id_Empleado_Comision, Id_Empresa, Id_Sucursal, Concepto, UnidadVta, PrecioVenta, Iva, Impuesto, PorcDscto, Descuento, Subtotal, PrecioNormal, PedidoTaller, SobrePedido, Porc_Sobre_Pedido) "
+        Dim Lineas() As String = {
+            Columnas & "Select @Cotizacion, D.Articulo, Left(Coalesce(D.Descripcion,''),150), D.Pedida, D.PrecioVenta, D.ImportePrecioVenta, D.SubtotalPrecioVenta, 0, @Id_Empresa, @Id_Sucursal, Left(Coalesce(D.Descripcion,''),150), Coalesce(D.UnidadMedida,''), " &
+                       "D.PrecioVenta, D.Iva, D.ImpIvaPrecioVenta, 0, 0, D.SubtotalPrecioVenta, D.PrecioVenta, D.Pedido, 0, 0" & LineasServicioTaller & " Order By D.Pedido, D.Renglon",
+            Columnas & "Select @Cotizacion, 'MO', Left(D.Descripcion,150), D.HorasFacturables, D.PrecioVenta, D.ImportePrecioVenta, D.SubtotalPrecioVenta, D.Id_Empleado, @Id_Empresa, @Id_Sucursal, Left(D.Descripcion,150), 'HR', " &
+                       "D.PrecioVenta, D.Iva, D.ImpIvaPrecioVenta, 0, 0, D.SubtotalPrecioVenta, D.PrecioVenta, D.Pedido, 0, 0" & LineasMOServicioTaller & " Order By D.Pedido, D.Renglon",
+            "Update PedidosTallerDet Set Cotizacion = @Cotizacion Where Estatus <> 'CANCELADO' And Estatus <> 'ELIMINADO' And Pedido In (Select P.Pedido From PedidosTaller P Where P.Movimiento = @Movimiento And P.Estatus <> 'CANCELADO')",
+            "Update Facturas Set Renglones = (Select Count(*) From FacturasDet D Where D.Movimiento = @Cotizacion), Articulos = (Select Coalesce(Sum(D.Cantidad),0) From FacturasDet D Where D.Movimiento = @Cotizacion), " &
+            "Subtotal = (Select Coalesce(Sum(D.Importe),0) From FacturasDet D Where D.Movimiento = @Cotizacion), ImpuestoArt = (Select Coalesce(Sum(D.Impuesto),0) From FacturasDet D Where D.Movimiento = @Cotizacion), " &
+            "DescuentoArt = 0, Neto = (Select Coalesce(Sum(D.Total),0) From FacturasDet D Where D.Movimiento = @Cotizacion) Where Movimiento = @Cotizacion"}
+        For Each Sql As String In Lineas
+            Cmd = New SqlCommand(Sql, Glb_cnnServer, Trans)
+            Cmd.Parameters.AddWithValue("@Cotizacion", sCotizacion)
+            Cmd.Parameters.AddWithValue("@Id_Empresa", sEmpresa)
+            Cmd.Parameters.AddWithValue("@Id_Sucursal", sSucursal)
+            Cmd.Parameters.AddWithValue("@Movimiento", sMov)
+            Cmd.ExecuteNonQuery()
+        Next
+
+        Trans.Commit()
+        TAL_SP_InsertPrefacturaTallerClientes = True
         Exit Function
 L0:
         TAL_SP_InsertPrefacturaTallerClientes = False
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( TAL_SP_InsertPrefacturaTallerClientes )")
+        On Error Resume Next
+        If Not Trans Is Nothing Then Trans.Rollback()
     End Function
 
     ''' <summary>
@@ -434,7 +509,8 @@ L0:
     ''' Adds a labour line to the MO order: 0 Movimiento, 1 order, 2 Fecha, 3 Clasificacion,
     ''' 4 MO type, 5 MO type id, 6 Descripcion, 7 price per hour, 8 amount, 9 HrInicio, 10 HrFin,
     ''' 11 Horas, 12 HorasFacturables, 13 Id_Empleado. The IVA is the session's (Glb_Iva, 16 when
-    ''' unset). Returns (0) "0" on success or "1", (1) the Renglon.
+    ''' unset). The order's and its service's totals follow (ModificaPedidoTaller). Returns
+    ''' (0) "0" on success or "1", (1) the Renglon.
     ''' </summary>
     Public Function SP_InsertaPedidosTallerMO(Campos As Array) As String()
         Dim sResultado(4) As String
@@ -476,6 +552,7 @@ L0:
         If Cmd.ExecuteNonQuery > 0 Then
             sResultado(0) = "0"
             sResultado(1) = CStr(iRenglon)
+            ModificaPedidoTaller("", Campos(1))
         End If
         SP_InsertaPedidosTallerMO = sResultado
         Exit Function
@@ -487,8 +564,8 @@ Error_:
     End Function
 
     ''' <summary>
-    ''' Removes the labour line 2 Renglon of the order 1 (0 Movimiento). Returns (0) "0" on
-    ''' success or "1" when nothing was removed.
+    ''' Removes the labour line 2 Renglon of the order 1 (0 Movimiento); the order's and its
+    ''' service's totals follow. Returns (0) "0" on success or "1" when nothing was removed.
     ''' </summary>
     Public Function SP_EliminaPedidosTallerMO(Campos As Array) As String()
         Dim sResultado(4) As String
@@ -497,7 +574,10 @@ Error_:
         Dim Cmd As New SqlCommand("Delete From PedidosTallerMO Where Pedido = @Pedido And Renglon = @Renglon", Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Pedido", Trim(Campos(1)))
         Cmd.Parameters.AddWithValue("@Renglon", CInt(Val(Campos(2))))
-        If Cmd.ExecuteNonQuery > 0 Then sResultado(0) = "0"
+        If Cmd.ExecuteNonQuery > 0 Then
+            sResultado(0) = "0"
+            ModificaPedidoTaller("", Campos(1))
+        End If
         SP_EliminaPedidosTallerMO = sResultado
         Exit Function
 Error_:
@@ -608,33 +688,78 @@ L0:
     End Function
 
     ''' <summary>
-    ''' Recomputes the order's totals from its lines that are not cancelled or removed. Returns the
-    ''' rows updated (1), 0 when the order is not found, -1 on error.
+    ''' The article lines (D) of the service @Movimiento that count: not cancelled or removed, of
+    ''' its orders that are not cancelled.
+    ''' </summary>
+    Private Const LineasServicioTaller As String = " From PedidosTallerDet D inner join PedidosTaller P on P.Pedido = D.Pedido Where P.Movimiento = @Movimiento And P.Estatus <> 'CANCELADO' And D.Estatus <> 'CANCELADO' And D.Estatus <> 'ELIMINADO'"
+
+    ''' <summary>
+    ''' The labour lines (D) of the service @Movimiento that count: active, of its orders that are
+    ''' not cancelled.
+    ''' </summary>
+    Private Const LineasMOServicioTaller As String = " From PedidosTallerMO D inner join PedidosTaller P on P.Pedido = D.Pedido Where P.Movimiento = @Movimiento And P.Estatus <> 'CANCELADO' And D.Estatus = 'Activo'"
+
+    ''' <summary>
+    ''' Recomputes the order's totals from its article lines that are not cancelled or removed and
+    ''' its active labour lines (a labour line counts as an article, its billable hours as its
+    ''' quantity), then the totals of its service (TotalizaServicioTaller). Returns the rows
+    ''' updated (1), 0 when the order is not found, -1 on error.
     ''' </summary>
     Public Function ModificaPedidoTaller(ByVal Empresa As String, ByVal Pedido As String) As Integer
         On Error GoTo L0
         Dim Lineas As String = " From PedidosTallerDet D Where D.Pedido = @Pedido And D.Estatus <> 'CANCELADO' And D.Estatus <> 'ELIMINADO'"
+        Dim LineasMO As String = " From PedidosTallerMO M Where M.Pedido = @Pedido And M.Estatus = 'Activo'"
         Dim Sql As String = ""
         Sql = Sql & " Update PedidosTaller Set"
-        Sql = Sql & " Renglones = (Select Count(*)" & Lineas & "),"
-        Sql = Sql & " Articulos = (Select Count(Distinct D.Articulo)" & Lineas & "),"
-        Sql = Sql & " Cantidad = Coalesce((Select Sum(D.Pedida)" & Lineas & "),0),"
+        Sql = Sql & " Renglones = (Select Count(*)" & Lineas & ") + (Select Count(*)" & LineasMO & "),"
+        Sql = Sql & " Articulos = (Select Count(Distinct D.Articulo)" & Lineas & ") + (Select Count(*)" & LineasMO & "),"
+        Sql = Sql & " Cantidad = Coalesce((Select Sum(D.Pedida)" & Lineas & "),0) + Coalesce((Select Sum(M.HorasFacturables)" & LineasMO & "),0),"
         Sql = Sql & " SubtotalCosto = Coalesce((Select Sum(D.ImporteCosto)" & Lineas & "),0),"
-        Sql = Sql & " SubtotalPrecioVenta = Coalesce((Select Sum(D.ImportePrecioVenta)" & Lineas & "),0),"
+        Sql = Sql & " SubtotalPrecioVenta = Coalesce((Select Sum(D.ImportePrecioVenta)" & Lineas & "),0) + Coalesce((Select Sum(M.ImportePrecioVenta)" & LineasMO & "),0),"
         Sql = Sql & " ImpuestosCosto = Coalesce((Select Sum(D.ImpIvaCosto)" & Lineas & "),0),"
-        Sql = Sql & " ImpuestosVenta = Coalesce((Select Sum(D.ImpIvaPrecioVenta)" & Lineas & "),0),"
+        Sql = Sql & " ImpuestosVenta = Coalesce((Select Sum(D.ImpIvaPrecioVenta)" & Lineas & "),0) + Coalesce((Select Sum(M.ImpIvaPrecioVenta)" & LineasMO & "),0),"
         Sql = Sql & " TotalCosto = Coalesce((Select Sum(D.SubtotalCosto)" & Lineas & "),0),"
-        Sql = Sql & " TotalPrecioVenta = Coalesce((Select Sum(D.SubtotalPrecioVenta)" & Lineas & "),0),"
+        Sql = Sql & " TotalPrecioVenta = Coalesce((Select Sum(D.SubtotalPrecioVenta)" & Lineas & "),0) + Coalesce((Select Sum(M.SubtotalPrecioVenta)" & LineasMO & "),0),"
         Sql = Sql & " Fum = @Fum"
         Sql = Sql & " Where Pedido = @Pedido"
         Dim Cmd As New SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Pedido", Trim(Pedido))
         Cmd.Parameters.AddWithValue("@Fum", Date.Now)
         ModificaPedidoTaller = Cmd.ExecuteNonQuery
+        Cmd = New SqlCommand("Select Movimiento From PedidosTaller Where Pedido = @Pedido", Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Pedido", Trim(Pedido))
+        If TotalizaServicioTaller(Cmd.ExecuteScalar & "") < 0 Then ModificaPedidoTaller = -1
         Exit Function
 L0:
         ModificaPedidoTaller = -1
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( ModificaPedidoTaller )")
+    End Function
+
+    ''' <summary>
+    ''' Recomputes the totals of the service of the movement from its orders that are not
+    ''' cancelled and their lines that count: NumPedidos (its orders), CantidadArticulos (the
+    ''' quantity of its articles), TotalHorasReales and TotalHorasFacturables (its labour),
+    ''' CostoNeto (the cost of its articles with IVA) and PrecioVentaNeto (the sale of its articles
+    ''' and labour with IVA, what its quotation adds up to). Returns the rows updated, -1 on error.
+    ''' </summary>
+    Public Function TotalizaServicioTaller(ByVal Movimiento As String) As Integer
+        On Error GoTo L0
+        Dim Sql As String = ""
+        Sql = Sql & " Update RecepcionMaquinaria Set"
+        Sql = Sql & " NumPedidos = (Select Count(*) From PedidosTaller P Where P.Movimiento = @Movimiento And P.Estatus <> 'CANCELADO'),"
+        Sql = Sql & " CantidadArticulos = Coalesce((Select Sum(D.Pedida)" & LineasServicioTaller & "),0),"
+        Sql = Sql & " TotalHorasReales = Coalesce((Select Sum(D.Horas)" & LineasMOServicioTaller & "),0),"
+        Sql = Sql & " TotalHorasFacturables = Coalesce((Select Sum(D.HorasFacturables)" & LineasMOServicioTaller & "),0),"
+        Sql = Sql & " CostoNeto = Coalesce((Select Sum(D.SubtotalCosto)" & LineasServicioTaller & "),0),"
+        Sql = Sql & " PrecioVentaNeto = Coalesce((Select Sum(D.SubtotalPrecioVenta)" & LineasServicioTaller & "),0) + Coalesce((Select Sum(D.SubtotalPrecioVenta)" & LineasMOServicioTaller & "),0)"
+        Sql = Sql & " Where Movimiento = @Movimiento"
+        Dim Cmd As New SqlCommand(Sql, Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Movimiento", Trim(Movimiento))
+        TotalizaServicioTaller = Cmd.ExecuteNonQuery
+        Exit Function
+L0:
+        TotalizaServicioTaller = -1
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( TotalizaServicioTaller )")
     End Function
 #End Region
 

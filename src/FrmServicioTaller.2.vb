@@ -594,6 +594,7 @@ Err_RevizarSiHayPedido:
 
 
         TrnIngresos.Commit()
+        TotalizaServicioTaller(TxtMovimiento.Text)
 
         cmGuarda = Nothing
 

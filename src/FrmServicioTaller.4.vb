@@ -115,6 +115,7 @@ Partial Public Class FrmServicioTaller
         CmdAut.Parameters.AddWithValue("@Pedido", sPedido.Trim)
 
         CmdAut.ExecuteNonQuery() : Trans.Commit()   'Si no hubo error, Hacemos permanentes los datos
+        TotalizaServicioTaller(TxtMovimiento.Text)
         Return True
 
 mError:

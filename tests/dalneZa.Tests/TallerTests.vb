@@ -130,6 +130,24 @@ Public Class TallerTests
                          End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Receives the machine and gives its service a parts order of two lines (2 x REF-FILTRO-01,
+    ''' 1 x REF-BANDA-02) and, through a service order (button "MO"), its MO order with a labour
+    ''' line; back on the services tab, returns the movement.
+    ''' </summary>
+    Private Shared Function ServicioConPedidoYManoDeObra(ByVal frm As dalneZa.FrmServicioTaller, ByVal datos As Object(), ByVal mecanico As Integer) As String
+        Dim m = RecibeMaquina(frm, datos)
+        AbreServicio(frm, m)
+        NuevoPedido(frm, "REF-FILTRO-01", 2)
+        AgregaRenglon("REF-BANDA-02", 1)
+        Llama(frm, "CmdAgregaArticulos_Click")
+        Llama(frm, "CmdRegresar_Click")
+        OrdenDeServicio(CInt(Valor("Select Caso From RecepcionMaquinaria Where Movimiento = @p0", m)), mecanico)
+        Llama(frm, "cmdMO_Click")
+        Llama(frm, "CmdRegresar_Click")
+        Return m
+    End Function
+
     ''' <summary>Runs a print and returns the rows the report viewer (FrmReporte) shows, closing it.</summary>
     Private Shared Function Impreso(ByVal imprime As Action) As DataTable
         Dim antes = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Count
@@ -202,12 +220,7 @@ Public Class TallerTests
         Dim mecanico As Integer = TallerTests.Mecanico()
         Dim r = EnPantalla(Function()
                                Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
-                               Dim m = RecibeMaquina(frm, datos)
-                               AbreServicio(frm, m)
-                               ' the service order with its labour makes the service's MO order (button "MO")
-                               OrdenDeServicio(CInt(Valor("Select Caso From RecepcionMaquinaria Where Movimiento = @p0", m)), mecanico)
-                               Llama(frm, "cmdMO_Click")
-                               Llama(frm, "CmdRegresar_Click")
+                               Dim m = ServicioConPedidoYManoDeObra(frm, datos, mecanico)
                                AbreServicio(frm, m)
                                ' a click on the MO order opens its labour
                                Dim fila = frm.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("ColTipo").Value) = "MO").Index
@@ -232,8 +245,10 @@ Public Class TallerTests
                                Llama(frm, "CmdRefrescar_Click")
                                col = frm.GridServicios.Columns("ColFacturar").Index
                                frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
+                               Mensajes.Clear()
                                Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
                                Dim accion = CStr(Valor("Select Accion From RecepcionMaquinaria Where Movimiento = @p0", m))
+                               Dim mensaje = Mensajes.LastOrDefault
                                ' finish it: the same cell now offers FINALIZAR, with the case's closing comment
                                Llama(frm, "CmdRefrescar_Click")
                                frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(col)
@@ -245,9 +260,20 @@ Public Class TallerTests
                                Llama(frm, "GridServicios_CellContextMenuStripChanged", New DataGridViewCellEventArgs(col, 0))
                                Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
                                frm.Dispose()
-                               Return New Object() {m, pedidoMO, renglones, accion}
+                               Return New Object() {m, pedidoMO, renglones, accion, mensaje}
                            End Function)
         Dim mov = CStr(r(0))
+        ' its quotation: the two article lines and the two labour lines (MO, commissioned to the
+        ' mechanic), adding up to the service's sale; the article lines name it
+        Assert.Contains("Se ha generado la cotizacion", CStr(r(4)))
+        Dim cotizacion = Consulta("Select Movimiento, Neto, (Select PrecioVentaNeto From RecepcionMaquinaria Where Movimiento = @p0) As Servicio From Facturas Where MovimientoTaller = @p0 And TipoDocto = 'COTIZACION'", mov)
+        Assert.Equal(1, cotizacion.Rows.Count)
+        Dim cot = CStr(cotizacion.Rows(0)("Movimiento"))
+        Assert.Equal(2934.8D, CDec(cotizacion.Rows(0)("Neto")))
+        Assert.Equal(CDec(cotizacion.Rows(0)("Servicio")), CDec(cotizacion.Rows(0)("Neto")))
+        Assert.Equal(2, CInt(Valor("Select Count(*) From FacturasDet Where Movimiento = @p0 And Articulo = 'MO' And Id_Empleado_Comision = @p1", cot, mecanico)))
+        Assert.Equal(4, CInt(Valor("Select Count(*) From FacturasDet Where Movimiento = @p0", cot)))
+        Assert.Equal(2, CInt(Valor("Select Count(*) From PedidosTallerDet D inner join PedidosTaller P on P.Pedido = D.Pedido Where P.Movimiento = @p0 And D.Cotizacion = @p1", mov, cot)))
         Assert.Equal(2, CInt(r(2)))
         Assert.Equal(2.5, CDbl(Valor("Select Horas From PedidosTallerMO Where Pedido = @p0 And Descripcion = 'CAMBIO DE FILTROS'", r(1))))
         Assert.Equal(mov, CStr(Valor("Select Movimiento From PedidosTaller Where Pedido = @p0 And Tipo = 'MO'", r(1))))
@@ -310,6 +336,39 @@ Public Class TallerTests
         Assert.Equal(2, CInt(Valor("Select Renglones From PedidosTaller Where Pedido = @p0", pedido)))
         Assert.Equal(1180D, CDec(Valor("Select SubtotalPrecioVenta From PedidosTaller Where Pedido = @p0", pedido)))
         Assert.Equal(1368.8D, CDec(Valor("Select TotalPrecioVenta From PedidosTaller Where Pedido = @p0", pedido)))
+    End Sub
+
+    <Fact>
+    Public Sub LosTotalesDelServicioSiguenASusPedidosYSuManoDeObra()
+        Dim datos = MaquinaConCheckList()
+        Dim mecanico As Integer = TallerTests.Mecanico()
+        Dim totales = EnPantalla(Function()
+                                     Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                     frm.txtMovFiltro.Text = ServicioConPedidoYManoDeObra(frm, datos, mecanico)
+                                     Llama(frm, "CmdRefrescar_Click")
+                                     Dim fila = frm.GridServicios.Rows(0)
+                                     Dim t = {"ColNumPedidos", "ColArticulos2", "ColHorasMoR", "ColHorasMoCob", "ColCostoTotal", "colPrecioVtaTotal"}.Select(Function(c) CDec(fila.Cells(c).Value)).ToArray
+                                     frm.Dispose()
+                                     Return t
+                                 End Function)
+        ' the parts order (2 x 200 + 1 x 300 cost, 2 x 350 + 1 x 480 sale) and the MO order
+        ' (2.5 real and 2 billable hours at 300), both with 16% IVA
+        Assert.Equal({2D, 3D, 2.5D, 2D, 812D, 2064.8D}, totales)
+    End Sub
+
+    <Fact>
+    Public Sub UnServicioSePrefacturaUnaSolaVez()
+        Dim datos = MaquinaConCheckList()
+        Dim r = EnPantalla(Function()
+                               Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                               Dim m = RecibeMaquina(frm, datos)
+                               frm.Dispose()
+                               Dim folio = CInt(Valor("Select Folio From RecepcionMaquinaria Where Movimiento = @p0", m))
+                               Return New Object() {m, dalneZa.Conexiones.TAL_SP_InsertPrefacturaTallerClientes(folio), dalneZa.Conexiones.TAL_SP_InsertPrefacturaTallerClientes(folio)}
+                           End Function)
+        Assert.True(CBool(r(1)))
+        Assert.False(CBool(r(2)))
+        Assert.Equal(1, CInt(Valor("Select Count(*) From Facturas Where MovimientoTaller = @p0 And TipoDocto = 'COTIZACION'", r(0))))
     End Sub
 
     <Fact>
