@@ -389,13 +389,14 @@ Error_:
 
     ''' <summary>
     ''' Pre-invoices the service of the folio: writes its quotation (Facturas, TipoDocto
-    ''' COTIZACION, MovimientoTaller = the service's movement, for the machine's client) with a
-    ''' line for each article line and each labour line of the service (FacturasDet; labour as
-    ''' article MO with its billable hours, commissioned to its mechanic), marks the article lines
-    ''' with the quotation and sets AutorizaFactura 1 and Accion FINALIZAR. The quotation's folio
-    ''' is the next of the series COTIZACION of the company and shop (sp_IncOperacion); its
-    ''' movement is C + company key + shop key + folio, as the sales documents are numbered.
-    ''' False when the folio is not found, is already pre-invoiced (no second quotation), or on error.
+    ''' COTIZACION, in CAPTURA as a quotation still to be invoiced, MovimientoTaller = the
+    ''' service's movement, for the machine's client) with a line for each article line and each
+    ''' labour line of the service (FacturasDet; labour as article MO with its billable hours,
+    ''' commissioned to its mechanic), marks the article lines with the quotation and sets
+    ''' AutorizaFactura 1 and Accion FINALIZAR. The quotation's folio is the next of the series
+    ''' COTIZACION of the company and shop (sp_IncOperacion); its movement is C + company key +
+    ''' shop key + folio, as the sales documents are numbered. False when the folio is not found,
+    ''' is already pre-invoiced (no second quotation), or on error.
     ''' </summary>
     Public Function TAL_SP_InsertPrefacturaTallerClientes(ByVal FolioServicio As Integer) As Boolean
         Dim Trans As SqlTransaction = Nothing
@@ -434,7 +435,7 @@ Error_:
         End If
 
         Cmd = New SqlCommand("Insert Into Facturas (Id_Empresa, Movimiento, MovimientoTaller, TipoDocto, Estatus, Fecha, Moneda, Cve_Documento, Serie, Folio, Id_Sucursal, Id_Cliente, Cliente, NomFac, DireccionFac, EntreCallesFac, ColoniaFac, CiudadFac, EdoFac, PaisFac, CPostalFac, Rfc, Concepto, Plazo, TCambio, Id_Vendedor, Fum, Id_Usuario) " &
-                             "Select @Id_Empresa, @Cotizacion, R.Movimiento, 'COTIZACION', 'NORMAL', @Fecha, 'Pesos', @Cotizacion, 'C', @FolioCot, @Id_Sucursal, C.Id_Cliente, C.Id_Cliente, C.Nombre, Coalesce(C.Direccion,''), Coalesce(C.EntreCalles,''), Coalesce(C.Colonia,''), " &
+                             "Select @Id_Empresa, @Cotizacion, R.Movimiento, 'COTIZACION', 'CAPTURA', @Fecha, 'Pesos', @Cotizacion, 'C', @FolioCot, @Id_Sucursal, C.Id_Cliente, C.Id_Cliente, C.Nombre, Coalesce(C.Direccion,''), Coalesce(C.EntreCalles,''), Coalesce(C.Colonia,''), " &
                              "Coalesce(C.Ciudad,''), Coalesce(C.Edo,''), Coalesce(C.Pais,''), Coalesce(C.CPostal,''), Coalesce(C.Rfc,''), R.Concepto, Coalesce(C.Plazo,0), 1, Coalesce(C.Id_Vendedor,''), @Fecha, @Id_Usuario " &
                              "From RecepcionMaquinaria R inner join Maquinaria M on M.Id_Maquinaria = R.Id_Maquinaria inner join Clientes C on C.Id_Cliente = M.Id_Cliente Where R.Folio = @Folio", Glb_cnnServer, Trans)
         Cmd.Parameters.AddWithValue("@Id_Empresa", sEmpresa)

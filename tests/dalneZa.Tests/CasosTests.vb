@@ -69,7 +69,7 @@ Public Class CasosTests
     End Function
 
     ''' <summary>Opens the cases screen from the main window, lists the client's cases and selects the case.</summary>
-    Private Shared Function ListaDelCliente(ByVal cliente As String, ByVal caso As Integer) As dalneZa.frmAbcCasos
+    Friend Shared Function ListaDelCliente(ByVal cliente As String, ByVal caso As Integer) As dalneZa.frmAbcCasos
         Dim frm = Abrir(Of dalneZa.frmAbcCasos)("frmAbcCasos")
         frm.TxtIdClienteConsulta.Text = cliente
         frm.chkEstatusTodos.Checked = True

@@ -222,6 +222,13 @@ Public Class TallerTests
                                Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
                                Dim m = ServicioConPedidoYManoDeObra(frm, datos, mecanico)
                                AbreServicio(frm, m)
+                               ' the parts order is authorised and processed (the case detail lists processed orders)
+                               Dim filaPR = frm.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("ColTipo").Value) = "TALLER").Index
+                               Dim colAut = frm.GridPedidos.Columns("Autorizacion").Index
+                               frm.GridPedidos.CurrentCell = frm.GridPedidos.Rows(filaPR).Cells(colAut)
+                               Llama(frm, "GridPedidos_CellContentClick", New DataGridViewCellEventArgs(colAut, filaPR))
+                               frm.GridPedidos.CurrentCell = frm.GridPedidos.Rows(filaPR).Cells(frm.GridPedidos.Columns("ColPedido").Index)
+                               Llama(frm, "CmdActualizar_Click")
                                ' a click on the MO order opens its labour
                                Dim fila = frm.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("ColTipo").Value) = "MO").Index
                                Dim col = frm.GridPedidos.Columns("ColPedido").Index
@@ -273,7 +280,14 @@ Public Class TallerTests
         Assert.Equal(CDec(cotizacion.Rows(0)("Servicio")), CDec(cotizacion.Rows(0)("Neto")))
         Assert.Equal(2, CInt(Valor("Select Count(*) From FacturasDet Where Movimiento = @p0 And Articulo = 'MO' And Id_Empleado_Comision = @p1", cot, mecanico)))
         Assert.Equal(4, CInt(Valor("Select Count(*) From FacturasDet Where Movimiento = @p0", cot)))
-        Assert.Equal(2, CInt(Valor("Select Count(*) From PedidosTallerDet D inner join PedidosTaller P on P.Pedido = D.Pedido Where P.Movimiento = @p0 And D.Cotizacion = @p1", mov, cot)))
+        Dim enCaso = EnPantalla(Function()
+                                    Dim c = CasosTests.ListaDelCliente(CStr(datos(0)), CInt(Valor("Select Caso From RecepcionMaquinaria Where Movimiento = @p0", mov)))
+                                    c.VerDetalle()
+                                    Dim t = c.GridArti.Rows.Cast(Of DataGridViewRow).Where(Function(x) Not x.IsNewRow).Select(Function(x) CStr(x.Cells("ColCotizacion").Value)).ToArray
+                                    c.Dispose()
+                                    Return t
+                                End Function)
+        Assert.Equal({cot, cot}, enCaso)
         Assert.Equal(2, CInt(r(2)))
         Assert.Equal(2.5, CDbl(Valor("Select Horas From PedidosTallerMO Where Pedido = @p0 And Descripcion = 'CAMBIO DE FILTROS'", r(1))))
         Assert.Equal(mov, CStr(Valor("Select Movimiento From PedidosTaller Where Pedido = @p0 And Tipo = 'MO'", r(1))))
