@@ -121,13 +121,13 @@ INSERT INTO Nom_Checadores (Id_Checador, Id_Empresa, Ip_Checador, Puerto_Checado
 
 -- == Comun ==
 INSERT INTO Clientes (Id_Cliente, Nombre, Rfc, Direccion, Ciudad, Edo, Pais, Telefono, Tipo, Estatus) VALUES
- ('C00001', 'AGRICOLA EL PORVENIR SA DE CV', 'APO010101AA1', 'CARRETERA A NAVOLATO KM 7', 'CULIACAN', 'SINALOA', 'MEXICO', '667-555-0101', 'AGRICOLA', 'NORMAL'),
- ('C00002', 'CONSTRUCTORA DEL PACIFICO SA DE CV', 'CPA020202BB2', 'BLVD. COSTA RICA 500', 'MAZATLAN', 'SINALOA', 'MEXICO', '669-555-0202', 'CONSTRUCCION', 'NORMAL'),
- ('C00003', 'TRANSPORTES RAMIREZ', 'TRA030303CC3', 'AV. OBREGON 1200', 'LOS MOCHIS', 'SINALOA', 'MEXICO', '668-555-0303', 'TRANSPORTE', 'SUSPENDIDO');
+ ('000001', 'AGRICOLA EL PORVENIR SA DE CV', 'APO010101AA1', 'CARRETERA A NAVOLATO KM 7', 'CULIACAN', 'SINALOA', 'MEXICO', '667-555-0101', 'AGRICOLA', 'NORMAL'),
+ ('000002', 'CONSTRUCTORA DEL PACIFICO SA DE CV', 'CPA020202BB2', 'BLVD. COSTA RICA 500', 'MAZATLAN', 'SINALOA', 'MEXICO', '669-555-0202', 'CONSTRUCCION', 'NORMAL'),
+ ('000003', 'TRANSPORTES RAMIREZ', 'TRA030303CC3', 'AV. OBREGON 1200', 'LOS MOCHIS', 'SINALOA', 'MEXICO', '668-555-0303', 'TRANSPORTE', 'SUSPENDIDO');
 
 INSERT INTO Contactos (CliPro, Codigo, Nombre, Puesto, Telefono, Email) VALUES
- ('CLI', 'C00001', 'ROBERTO SANCHEZ', 'GERENTE DE CAMPO', '667-555-0111', 'rsanchez@porvenir.example'),
- ('CLI', 'C00002', 'MARIA LOPEZ', 'COMPRAS', '669-555-0222', 'mlopez@pacifico.example');
+ ('CLI', '000001', 'ROBERTO SANCHEZ', 'GERENTE DE CAMPO', '667-555-0111', 'rsanchez@porvenir.example'),
+ ('CLI', '000002', 'MARIA LOPEZ', 'COMPRAS', '669-555-0222', 'mlopez@pacifico.example');
 
 -- The supervisor may approve every change the screens ask approval for
 INSERT INTO Gob_PermisosUsuario (Usuario, Permiso) VALUES
@@ -164,10 +164,10 @@ INSERT INTO MetodosPago (MetodoPago, Descripcion) VALUES
 -- One credit note and one earlier invoice, for the two document viewers (the larger program
 -- writes them; dalneZa only shows them)
 INSERT INTO Cliedocta (Id_Empresa, Id_Sucursal, Cve_Documento, Serie, Numero, Fecha, FechaVence, sEstatus, Referencia, Id_Cliente, Id_Vendedor, Concepto, Moneda, TCambio, Importe, Iva, Total, SaldoDocto, Fum, Id_Usuario) VALUES
- ('01', '01', 'NCR0000001', 'NCR', 1, '2026-11-20', '2026-11-20', 'ACTUALIZAD', 'FA0000000001', 'C00001', 2, 'DESCUENTO POR PRONTO PAGO', 'Pesos', 1, 1000, 160, 1160, 1160, '2026-11-20 10:00:00', 'ADMIN');
+ ('01', '01', 'NCR0000001', 'NCR', 1, '2026-11-20', '2026-11-20', 'ACTUALIZAD', 'FA0000000001', '000001', 2, 'DESCUENTO POR PRONTO PAGO', 'Pesos', 1, 1000, 160, 1160, 1160, '2026-11-20 10:00:00', 'ADMIN');
 
 INSERT INTO Facturas (Id_Empresa, Movimiento, TipoDocto, Estatus, Fecha, Moneda, Cve_Documento, Serie, Folio, Id_Sucursal, Id_Cliente, Cliente, GpoCredito, NomFac, DireccionFac, EntreCallesFac, ColoniaFac, CiudadFac, EdoFac, PaisFac, CPostalFac, Rfc, NoCtaPago, MetodoPago, FormaPago, TipoCredito, Concepto, Plazo, TCambio, FechaVence, Renglones, Articulos, Subtotal, ImpuestoArt, DescuentoArt, Neto, Id_Vendedor, OC, Observaciones, Fum, Id_Usuario) VALUES
- ('01', 'FA0000000001', 'FACTURA', 'ACTUALIZAD', '2026-11-15', 'Pesos', 'FA0000000001', 'FA', 1, '01', 'C00001', 'C00001', 'GENERAL', 'AGRICOLA EL PORVENIR SA DE CV', 'CARRETERA A NAVOLATO KM 7', 'ENTRE CAMINO VIEJO Y CANAL', 'CAMPO EL DIEZ', 'CULIACAN', 'SINALOA', 'MEXICO', '80300', 'APO010101AA1', '1234', '03', 1, 'CREDITO', 'REFACCIONES PARA TRACTOR', 30, 1, '2026-12-15', 2, 3, 2500, 400, 0, 2900, 1, 'OC-7781', 'ENTREGA EN RANCHO', '2026-11-15 12:00:00', 'ADMIN');
+ ('01', 'FA0000000001', 'FACTURA', 'ACTUALIZAD', '2026-11-15', 'Pesos', 'FA0000000001', 'FA', 1, '01', '000001', '000001', 'GENERAL', 'AGRICOLA EL PORVENIR SA DE CV', 'CARRETERA A NAVOLATO KM 7', 'ENTRE CAMINO VIEJO Y CANAL', 'CAMPO EL DIEZ', 'CULIACAN', 'SINALOA', 'MEXICO', '80300', 'APO010101AA1', '1234', '03', 1, 'CREDITO', 'REFACCIONES PARA TRACTOR', 30, 1, '2026-12-15', 2, 3, 2500, 400, 0, 2900, 1, 'OC-7781', 'ENTREGA EN RANCHO', '2026-11-15 12:00:00', 'ADMIN');
 
 INSERT INTO FacturasDet (Movimiento, Articulo, Descripcion, Cantidad, Precio, Importe, Total, Id_Empleado_Comision, Id_Empresa, Id_Sucursal, Concepto, UnidadVta, PrecioVenta, Iva, Impuesto, PorcDscto, Descuento, Subtotal, PrecioNormal, Id_Precio, PedidoTaller, SobrePedido, Porc_Sobre_Pedido) VALUES
  ('FA0000000001', 'FIL-ACE-01', 'FILTRO DE ACEITE', 2, 500, 1000, 1160, 0, '01', '01', 'FILTRO DE ACEITE', 'PZA', 500, 16, 160, 0, 0, 1160, 500, 1, '', 0, 0),

@@ -107,17 +107,20 @@ Error_ActualizaFolioCasoEnterado:
     End Sub
     ''' <summary>
     ''' Only one of the two pages is attached to SSTab at a time. Setting Parent to Nothing hides a
-    ''' page. The page being shown is attached before the other is removed, so SSTab is never empty.
+    ''' page. The page being shown is attached and selected before the other is removed, so SSTab
+    ''' is never empty and shows it (Mono selects no page by itself).
     ''' Values other than 0 and 1 change nothing.
     ''' </summary>
     Public Sub ResetTABS(ByVal iOpc As Integer)
         If iOpc = 0 Then
             TabIndice.Parent = SSTab
+            SSTab.SelectedTab = TabIndice
             TabDetalles.Parent = Nothing
             Reset()
 
         ElseIf iOpc = 1 Then
             TabDetalles.Parent = SSTab
+            SSTab.SelectedTab = TabDetalles
             TabIndice.Parent = Nothing
 
         End If

@@ -68,7 +68,7 @@ Public Class CasosTests
         Return New Object() {caso, movimiento}
     End Function
 
-    ''' <summary>Opens the cases screen from the main window, lists the client's cases and selects the case.</summary>
+    ''' <summary>Opens the cases screen from the main window, lists the client's cases (all, with no client) and selects the case.</summary>
     Private Shared Function ListaDelCliente(ByVal cliente As String, ByVal caso As Integer) As dalneZa.frmAbcCasos
         Dim frm = Abrir(Of dalneZa.frmAbcCasos)("frmAbcCasos")
         frm.TxtIdClienteConsulta.Text = cliente
@@ -113,7 +113,8 @@ Public Class CasosTests
 
     <Fact>
     Public Sub UnCasoNuevoSeRegistraYSuCorreoLlegaAlAsignado()
-        Dim cliente = NuevoCliente()
+        ' A client of the seed, picked through the client search
+        Dim cliente = "000001"
         Dim asunto = "REVISAR RUIDO EN TRANSMISION " & Unico("")
         Dim supervisor = CInt(Valor("Select Id From Gob_Usuarios Where Usuario = 'SUPERVISOR'"))
         Dim antes = If(Directory.Exists("/tmp/dalneza-correo/new"), Directory.GetFiles("/tmp/dalneza-correo/new").Length, 0)
@@ -122,7 +123,15 @@ Public Class CasosTests
                        Mensajes.Clear()
                        Dim frm = dalneZa.My.MyProject.Forms.frmAltaCasos
                        frm.Show()
-                       frm.TxtIdCliente.Text = cliente
+                       Dialogos.Enqueue(Sub(f)
+                                            Dim d = CType(f, dalneZa.frmSelCliente)
+                                            d.txtFiltro.Text = "AGRICOLA EL PORVENIR"
+                                            Llama(d, "cmdRefrescar_Click")
+                                            Llama(d, "cmdAceptar_Click")
+                                        End Sub)
+                       Llama(frm, "BtnBuscaCliente_Click")
+                       ' The next focus change keeps the id the search put back
+                       Llama(frm, "TxtIdCliente_LostFocus")
                        frm.CmbTipoCaso.Text = "PROBLEMA"
                        frm.CmbOrigen.Text = "TELEFONO"
                        frm.CmbPrioridad.Text = "ALTA"
@@ -235,13 +244,20 @@ Public Class CasosTests
                                      CambiaEstatus("DETENIDO")
                                      Llama(frm, "BtnModificarCaso_Click")
                                      Dim enGrid = CStr(frm.Grid.CurrentRow.Cells("ColEstatus").Value)
-                                     frm.VerDetalle()
+                                     ' A click on the case's button shows its detail page
+                                     Llama(frm, "Grid_CellContentClick", New DataGridViewCellEventArgs(0, frm.Grid.CurrentCell.RowIndex))
+                                     Dim detalle = frm.SSTab.SelectedTab Is frm.TabDetalles AndAlso frm.TabDetalles.Visible AndAlso frm.TxtFolioCaso.Text.Trim = CStr(caso)
                                      CambiaEstatus("FINALIZADO")
                                      Llama(frm, "BtnConcluirCaso_Click")
+                                     ' Regresar shows the list again
+                                     Llama(frm, "cmdRegresar_Click")
+                                     Dim lista = frm.SSTab.SelectedTab Is frm.TabIndice AndAlso frm.TabIndice.Visible
                                      frm.Dispose()
-                                     Return enGrid
+                                     Return New Object() {enGrid, detalle, lista}
                                  End Function)
-        Assert.Equal("DETENIDO", estatus)
+        Assert.Equal("DETENIDO", CStr(estatus(0)))
+        Assert.True(CBool(estatus(1)))
+        Assert.True(CBool(estatus(2)))
         Assert.Equal("FINALIZADO", CStr(Valor("Select EstatusCaso From Casos Where Caso = @p0", caso)))
     End Sub
 
@@ -288,9 +304,16 @@ Public Class CasosTests
         Dim cliente = NuevoCliente()
         Dim datos = NuevoCaso(cliente, "SERVICIO TALLER", "ACTIVO", True)
         Dim caso = CInt(datos(0))
+        Dim maquina = TallerTests.MaquinaConCheckList()
+        Dim movimiento As String = Nothing
         Dim tablas = EnPantalla(Function()
+                                    ' A reception opens the case of its service
+                                    Dim taller = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                    movimiento = TallerTests.RecibeMaquina(taller, maquina)
+                                    taller.Dispose()
                                     Mensajes.Clear()
-                                    Dim frm = ListaDelCliente(cliente, caso)
+                                    ' The whole list
+                                    Dim frm = ListaDelCliente("", caso)
                                     Llama(frm, "CmdResumidoServicio_Click")
                                     Application.DoEvents()
                                     Dim resumido = CType(Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last.Visor.Grid.DataSource, DataTable)
@@ -309,6 +332,8 @@ Public Class CasosTests
         Assert.Equal(CStr(datos(1)), CStr(fila("ServicioTaller")))
         Assert.Equal("FACT-1", CStr(fila("Factura")))
         Assert.Equal("COT-1", CStr(fila("Cotizacion")))
+        Dim recibido = tablas(0).Rows.Cast(Of DataRow).Single(Function(r) CStr(r("ServicioTaller")) = movimiento)
+        Assert.Equal(CStr(Valor("Select Nombre From Gob_Usuarios Where Usuario = 'ADMIN'")), CStr(recibido("Responsable")))
         Assert.Equal(1, tablas(1).Rows.Count)
         Assert.Equal("FIL-ACE-01", CStr(tablas(1).Rows(0)("Articulo")))
         Assert.Equal(CStr(caso), CStr(tablas(1).Rows(0)("Caso")))

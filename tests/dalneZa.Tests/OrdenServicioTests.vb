@@ -253,7 +253,7 @@ Public Class OrdenServicioTests
                                     frm.Close()
                                     Return c
                                 End Function)
-        Assert.Equal("C00001", campos(0))
+        Assert.Equal("000001", campos(0))
         Assert.Equal("AGRICOLA EL PORVENIR SA DE CV", campos(1))
         Assert.Equal("NOTA DE CREDITO", campos(2))
         Assert.Equal("SOFIA LUGO VEGA", campos(3))
@@ -271,7 +271,7 @@ Public Class OrdenServicioTests
                                     frm.Close()
                                     Return c
                                 End Function)
-        Assert.Equal("C00001", CStr(campos(0)))
+        Assert.Equal("000001", CStr(campos(0)))
         Assert.Equal("AGRICOLA EL PORVENIR SA DE CV", CStr(campos(1)))
         Assert.Equal("TRANSFERENCIA ELECTRONICA", CStr(campos(2)))
         Assert.Equal("CARLOS MENDOZA ARCE", CStr(campos(3)))

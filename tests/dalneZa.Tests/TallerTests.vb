@@ -16,7 +16,7 @@ Public Class TallerTests
     End Sub
 
     ''' <summary>A client of the test's own with a machine and a free checklist.</summary>
-    Private Shared Function MaquinaConCheckList() As Object()
+    Friend Shared Function MaquinaConCheckList() As Object()
         Dim clave = Unico("")
         Dim cliente = "T" & clave.Substring(clave.Length - 5)
         Ejecuta("Insert Into Clientes (Id_Cliente, Nombre, Rfc, Direccion, EntreCalles, Colonia, CPostal, Ciudad, Edo, Pais, Estatus) Values (@p0, @p1, 'XAXX010101000', 'CALLE 1', '', 'CENTRO', '80000', 'CULIACAN', 'SINALOA', 'MEXICO', 'NORMAL')", cliente, "CLIENTE TALLER " & clave)
@@ -35,7 +35,7 @@ Public Class TallerTests
     End Function
 
     ''' <summary>Registers a reception through the screen and returns its movement.</summary>
-    Private Shared Function RecibeMaquina(ByVal frm As dalneZa.FrmServicioTaller, ByVal datos As Object()) As String
+    Friend Shared Function RecibeMaquina(ByVal frm As dalneZa.FrmServicioTaller, ByVal datos As Object()) As String
         Dim tecnico = CInt(Valor("Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T001'"))
         Llama(frm, "CmdNuevo_Click")
         frm.TxtId_Cliente.Text = CStr(datos(0))
