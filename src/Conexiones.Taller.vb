@@ -295,8 +295,8 @@ L0:
         Cmd.Parameters.AddWithValue("@Fum", Date.Now)
         Cmd.ExecuteNonQuery()
 
-        Cmd = New SqlCommand("Insert Into Casos (Caso, FechaCreacion, Id_Cliente, ServicioTaller, id_FolioServicio, TipoCaso, EstatusCaso, Prioridad, Descripcion, AsignadoA, Genera, Fum, Id_Usuario) " &
-                             "Values (@Caso, @Fecha, @Id_Cliente, @Movimiento, @Folio, 'SERVICIO TALLER', 'ACTIVO', 'NORMAL', @Descripcion, @AsignadoA, @Genera, @Fum, @Id_Usuario)", Glb_cnnServer, Trans)
+        Cmd = New SqlCommand("Insert Into Casos (Caso, FechaCreacion, Id_Cliente, ServicioTaller, id_FolioServicio, TipoCaso, EstatusCaso, Prioridad, Descripcion, AsignadoA, Id_MecanicoResponsable, Genera, Fum, Id_Usuario) " &
+                             "Values (@Caso, @Fecha, @Id_Cliente, @Movimiento, @Folio, 'SERVICIO TALLER', 'ACTIVO', 'NORMAL', @Descripcion, @AsignadoA, @Id_MecanicoResponsable, @Genera, @Fum, @Id_Usuario)", Glb_cnnServer, Trans)
         Cmd.Parameters.AddWithValue("@Caso", iCaso)
         Cmd.Parameters.AddWithValue("@Fecha", Date.Now)
         Cmd.Parameters.AddWithValue("@Id_Cliente", Trim(Campos(5)))
@@ -304,6 +304,7 @@ L0:
         Cmd.Parameters.AddWithValue("@Folio", iFolio)
         Cmd.Parameters.AddWithValue("@Descripcion", Trim(Campos(4)))
         Cmd.Parameters.AddWithValue("@AsignadoA", CInt(Val(Glb_Id_Usuario)))
+        Cmd.Parameters.AddWithValue("@Id_MecanicoResponsable", CInt(Val(Campos(9))))
         Cmd.Parameters.AddWithValue("@Genera", CInt(Val(Glb_Id_Usuario)))
         Cmd.Parameters.AddWithValue("@Fum", Date.Now)
         Cmd.Parameters.AddWithValue("@Id_Usuario", Trim(Glb_Usuario))

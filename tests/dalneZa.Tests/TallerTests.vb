@@ -175,6 +175,8 @@ Public Class TallerTests
         Assert.Equal("SERVICIO", CStr(Valor("Select Estatus From RecepcionMaquinaria Where Movimiento = @p0", mov)))
         Assert.Equal(mov, CStr(Valor("Select Movimiento From InspeccionMaq Where Serie = 'TT' And Folio = @p0", datos(3))))
         Assert.Equal("ACTIVO", CStr(Valor("Select C.EstatusCaso From Casos C inner join RecepcionMaquinaria R on R.Caso = C.Caso Where R.Movimiento = @p0", mov)))
+        ' The case carries the reception's mechanic.
+        Assert.Equal(1, CInt(Valor("Select Count(*) From Casos C inner join RecepcionMaquinaria R on R.Caso = C.Caso Where R.Movimiento = @p0 And C.Id_MecanicoResponsable = R.Id_Empleado And R.Id_Empleado > 0", mov)))
     End Sub
 
     <Fact>
