@@ -658,7 +658,10 @@ CREATE TABLE Articulos (
   Division varchar(2) NULL,
   Depto varchar(4) NULL,
   Familia varchar(6) NULL,
-  Inventariable int NULL
+  Inventariable int NULL,
+  Nombre varchar(150) NOT NULL DEFAULT '',
+  CodigoProveedor varchar(30) NOT NULL DEFAULT '',
+  Estatus varchar(10) NOT NULL DEFAULT 'ACTIVO'
 );
 
 -- Physical counts: Estatus 0 open, 1 closed; Periodo '01'..'12'.

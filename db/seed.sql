@@ -115,6 +115,36 @@ INSERT INTO Existencias (Id_Empresa, Tienda, Articulo, Existencia, CostoProm) VA
  ('01', '02', 'FIL-AIR-01', 5, 320),
  ('01', '02', 'LLAVE-TOR-01', 3, 2500);
 
+-- == Selector de articulos (FrmSelArtTaldedex) ==
+-- The workshop's parts and tools as the picker lists them (Articulos with their stock); the
+-- tools are the articles of the departments in tablas 'tipoherramienta'.
+INSERT INTO Articulos (Articulo, Descripcion, Nombre, CodigoProveedor, Division, Depto, Familia, Estatus) VALUES
+ ('REF-FILTRO-01', 'FILTRO DE ACEITE MOTOR', 'FILTRO DE ACEITE MOTOR', 'FA-100', '01', '0101', '010101', 'ACTIVO'),
+ ('REF-BANDA-02', 'BANDA DE VENTILADOR', 'BANDA DE VENTILADOR', 'BV-220', '01', '0101', '010101', 'ACTIVO'),
+ ('REF-ACEITE-03', 'ACEITE 15W40 CUBETA 19 L', 'ACEITE 15W40 CUBETA 19 L', 'AC-15W40', '01', '0102', '010201', 'ACTIVO'),
+ ('HER-LLAVE-01', 'JUEGO DE LLAVES COMBINADAS', 'JUEGO DE LLAVES COMBINADAS', 'LC-24', '03', '0301', '030101', 'ACTIVO'),
+ ('HER-GATO-02', 'GATO HIDRAULICO 20 TON', 'GATO HIDRAULICO 20 TON', 'GH-20', '03', '0301', '030102', 'ACTIVO'),
+ ('HER-TORQ-03', 'TORQUIMETRO 1/2', 'TORQUIMETRO 1/2', 'TQ-12', '03', '0302', '030201', 'ACTIVO');
+
+-- The inventory's articles above are listed under their description.
+UPDATE Articulos SET Nombre = Descripcion WHERE Nombre = '';
+
+INSERT INTO alm_Articulos (articulo, estatus, codigo, CodigoProveedor, division, depto, familia, nombre, iva, unidadvta, Inventariable, PrecioVenta, CostoMinimo, CostoMaximo) VALUES
+ ('HER-LLAVE-01', 'ACTIVO', 9101, 'LC-24', '03', '0301', '030101', 'JUEGO DE LLAVES COMBINADAS', 16, 'JGO', 1, 2400, 1200, 1800),
+ ('HER-GATO-02', 'ACTIVO', 9102, 'GH-20', '03', '0301', '030102', 'GATO HIDRAULICO 20 TON', 16, 'PZA', 1, 5200, 2800, 3800),
+ ('HER-TORQ-03', 'ACTIVO', 9103, 'TQ-12', '03', '0302', '030201', 'TORQUIMETRO 1/2', 16, 'PZA', 1, 4100, 2100, 3000);
+
+INSERT INTO Existencias (Id_Empresa, Articulo, Tienda, Existencia, Disponible, CostoUltimo, CostoProm) VALUES
+ ('01', 'HER-LLAVE-01', '02', 6, 6, 1500, 1500),
+ ('01', 'HER-GATO-02', '02', 4, 4, 3200, 3200),
+ ('01', 'HER-TORQ-03', '02', 3, 3, 2500, 2500);
+
+INSERT INTO deptos (depto, descripcion) VALUES
+ ('0301', 'HERRAMIENTA MANUAL'), ('0302', 'HERRAMIENTA DE MEDICION');
+
+INSERT INTO tablas (tabla, clave, campo1) VALUES
+ ('tipoherramienta', 'MANUAL', '0301'), ('tipoherramienta', 'MEDICION', '0302');
+
 -- == Checador ==
 INSERT INTO Nom_Checadores (Id_Checador, Id_Empresa, Ip_Checador, Puerto_Checador, Pass_Checador, EstaSincronizado) VALUES
  (1, '01', '127.0.0.1', 4370, '', 0);

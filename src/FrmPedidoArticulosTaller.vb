@@ -348,13 +348,13 @@ Public Class FrmPedidoArticulosTaller
                     Me.Cursor = Cursors.Default
                     MsgBox("El Articulo : " & Trim(TxtArticulo.Text) & ", Se Modifico en el Pedido Correctamente", MsgBoxStyle.Information, "Articulo Modificado")
                     Reset()
-                    Me.Dispose()
+                    Me.Close()
                     Exit Sub
                 End If
 
             Case "3"
                 Reset()
-                Me.Dispose()
+                Me.Close()
 
             Case "4"
 
@@ -386,7 +386,7 @@ Public Class FrmPedidoArticulosTaller
                         Me.Cursor = Cursors.Default
                         MsgBox("El Articulo : " & Trim(TxtArticulo.Text) & ", Se Elimino del Pedido Correctamente", MsgBoxStyle.Information, "Articulo Eliminado")
                         Reset()
-                        Me.Dispose()
+                        Me.Close()
 
                     End If
                 End If
@@ -596,7 +596,7 @@ L0:
         If Trim(txtAccion.Text) = ("1") Then
             txtAccion.Text = 0
         Else
-            Me.Dispose()
+            Me.Close()
 
         End If
 
@@ -604,7 +604,7 @@ L0:
 
     Private Sub CmdSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSalir.Click
         Reset()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

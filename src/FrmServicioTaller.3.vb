@@ -148,6 +148,8 @@ Err_RellenaGrid:
 
         Reset()
         ResetTABS(2)
+        ' Going back from the services tab (after Eliminar) closes the screen: nothing is left to show.
+        If Me.IsDisposed Then Exit Sub
         ActivaAcciones()
         DesActivaOpciones()
         Me.Text = My.Application.Info.ProductName

@@ -60,12 +60,12 @@ Partial Public Class FrmServicioTaller
                 sMovimiento = Trim(dr("Movimiento"))
                 'Datos Generales del servicio
                 CboTaller.Text = Trim(dr("sucursal_taller"))
-                CboTaller.SelectedValue = Trim(dr("id_Taller"))
+                CboTaller.SelectedValue = CInt(dr("id_Taller"))
                 CboSucursalProveedor.Text = Trim(dr("sucursal_proveedor"))
-                CboSucursalProveedor.SelectedValue = Trim(dr("id_Proveedor"))
+                CboSucursalProveedor.SelectedValue = CInt(dr("id_Proveedor"))
                 dpEntrega.Value = Format(dr("FechaCompromiso"), "dd/MM/yyyy")
-                CboMecanico_R.SelectedValue = Trim(dr("id_Empleado"))
-                CboRecibio.SelectedValue = Trim(dr("Id_usuario_Recibio"))
+                CboMecanico_R.SelectedValue = CInt(dr("id_Empleado"))
+                CboRecibio.SelectedValue = CInt(dr("Id_usuario_Recibio"))
                 CboRecibio.Text = Trim(dr("NombreUsuario"))
                 txtEstatusCli.Text = Trim(dr("EstatusCliente")).ToUpper
                 'Datos del cliente

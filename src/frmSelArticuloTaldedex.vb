@@ -152,6 +152,8 @@ Public Class FrmSelArtTaldedex
         lector.Close()
         lector = Nothing
         cmdConsultas = Nothing
+        ' Under Mono the first cell was entered before its values were set: the current row is taken now.
+        If Grid.CurrentCell IsNot Nothing Then Grid_CellContentClick(Grid, Nothing)
         Grid.Focus()
     End Sub
     Private Sub cmdRefrescar_Click(sender As Object, e As EventArgs) Handles cmdRefrescar.Click
@@ -193,6 +195,8 @@ Public Class FrmSelArtTaldedex
 
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
         ' Moving between cells with the keyboard also updates the returned selection.
+        ' Mono enters the first cell while Rows.Add is still adding the row, before its values are set.
+        If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         Grid_CellContentClick(sender, e)
     End Sub
 

@@ -121,6 +121,8 @@ Public Class frmSelServicioTaller
     rsT.Close()
     rsT = Nothing
     cmm = Nothing
+    ' Under Mono the first cell was entered before its values were set: the current row is taken now.
+    If Grid.CurrentCell IsNot Nothing Then Grid_CellContentClick(Grid, Nothing)
     Grid.Focus()
   End Sub
 
@@ -151,6 +153,8 @@ Public Class frmSelServicioTaller
 
   Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
     ' Moving with the keyboard also updates the selection, not just clicking.
+    ' Mono enters the first cell while Rows.Add is still adding the row, before its values are set.
+    If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
     Grid_CellContentClick(sender, e)
   End Sub
 

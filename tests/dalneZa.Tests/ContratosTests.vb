@@ -9,7 +9,7 @@ Public Class ContratosTests
     End Sub
 
     ''' <summary>The supervisor grants the next permission that is asked for.</summary>
-    Private Shared Sub AutorizaSupervisor()
+    Friend Shared Sub AutorizaSupervisor()
         InspeccionesTests.Contesta(Sub(f)
                              Dim sup = CType(f, dalneZa.frmSupervisor)
                              sup.txtUsuario.Text = "SUPERVISOR"

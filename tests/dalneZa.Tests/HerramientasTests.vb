@@ -27,17 +27,21 @@ Public Class HerramientasTests
                          End Sub)
     End Sub
 
-    ''' <summary>The tool picker hands back the article chosen.</summary>
+    ''' <summary>Picks the tool in the tool picker (FrmSelArtTaldedex) as the user does.</summary>
     Private Shared Sub EligeArticulo(ByVal articulo As String)
         Dialogos.Enqueue(Sub(d)
-                             dalneZa.NetVariables.Glb_Articulo = articulo
-                             dalneZa.NetVariables.Glb_NombreArticulo = "HERRAMIENTA " & articulo
-                             d.Close()
+                             Ctl(Of TextBox)(d, "TxtArticulo").Text = articulo
+                             Ctl(Of Button)(d, "cmdRefrescar").PerformClick()
+                             Dim grid = Ctl(Of DataGridView)(d, "Grid")
+                             grid.CurrentCell = grid.Rows(0).Cells(1)
+                             Ctl(Of Button)(d, "cmdAceptar").PerformClick()
                          End Sub)
     End Sub
 
+    ''' <summary>A tool (an article of the seed's tool department 0301) in the branch's store.</summary>
     Private Shared Function HerramientaConExistencia(ByVal existencia As Integer) As String
         Dim articulo = Unico("H")
+        Ejecuta("Insert Into Articulos (Articulo, Descripcion, Nombre, CodigoProveedor, Division, Depto, Familia, Estatus) Values (@p0, @p1, @p1, @p0, '03', '0301', '030101', 'ACTIVO')", articulo, "HERRAMIENTA " & articulo)
         Ejecuta("Insert Into Existencias (Id_Empresa, Tienda, Articulo, Existencia) Values ('01', '02', @p0, @p1)", articulo, existencia)
         Return articulo
     End Function
@@ -58,6 +62,7 @@ Public Class HerramientasTests
                        Ctl(Of Button)(f, "BtnBuscaEmpleado").PerformClick()
                        EligeArticulo(articulo)
                        Ctl(Of Button)(f, "BtnBuscaServicioTaller").PerformClick()
+                       Assert.Equal(articulo & " - HERRAMIENTA " & articulo, Ctl(Of TextBox)(f, "txtNomArticulo").Text)
                        Assert.Equal("3", Ctl(Of TextBox)(f, "txtDisponible").Text)
                        Mensajes.Clear()
                        Agrega(f, "4")
@@ -231,6 +236,55 @@ Public Class HerramientasTests
         Return Tuple.Create(lunes, CInt(semana))
     End Function
 
+    ''' <summary>The weekly summary of the week (of May) as its report shows it.</summary>
+    Private Shared Function ResumenDeLaSemana(ByVal semana As Tuple(Of Date, Integer)) As DataTable
+        Return EnPantalla(Function()
+                              Dim f = Abrir(Of dalneZa.frmResumenBitacoraMecanicos)("frmResumenBitacoraMecanicos")
+                              Ctl(Of ComboBox)(f, "CboEjercicio").Text = semana.Item1.Year.ToString
+                              Ctl(Of ComboBox)(f, "CboMes").SelectedValue = 5
+                              Ctl(Of ComboBox)(f, "CboSemana").Text = semana.Item2.ToString
+                              Mensajes.Clear()
+                              Ctl(Of Button)(f, "cmdRefrescar").PerformClick()
+                              Return TallerTests.Impreso(Sub() Ctl(Of Button)(f, "BtnReporte").PerformClick())
+                          End Function)
+    End Function
+
+    <Fact>
+    Public Sub UnaActividadSobreUnServicioDeTallerCuentaEnElResumen()
+        Dim datos = TallerTests.MaquinaConCheckList()
+        Dim semana = LunesDePrueba()
+        Dim servicio = EnPantalla(Function()
+                                      Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                                      Dim m = TallerTests.RecibeMaquina(frm, datos)
+                                      frm.Dispose()
+                                      Return m
+                                  End Function)
+        ' The reception's mechanic (T001) logs two hours on it, picked in the service search.
+        EnPantalla(Sub()
+                       Dim f = Abrir(Of dalneZa.FrmBitacora)("FrmBitacora")
+                       Ctl(Of Button)(f, "CmdNuevo").PerformClick()
+                       EligeEmpleado("T001")
+                       Ctl(Of Button)(f, "BtnBuscaEmpleado").PerformClick()
+                       Ctl(Of ComboBox)(f, "CboClasificacion").SelectedValue = 1
+                       Dialogos.Enqueue(Sub(d)
+                                            Ctl(Of TextBox)(d, "txtMovFiltro").Text = servicio
+                                            Ctl(Of Button)(d, "cmdRefrescar").PerformClick()
+                                            Ctl(Of Button)(d, "cmdAceptar").PerformClick()
+                                        End Sub)
+                       Ctl(Of Button)(f, "BtnBuscaServicioTaller").PerformClick()
+                       Assert.Equal(servicio, Ctl(Of TextBox)(f, "TxtServicio").Text)
+                       Ctl(Of TextBox)(f, "TxtDescripcion").Text = "AFINACION"
+                       Mensajes.Clear()
+                       Registra(f, semana.Item1, "08:00", "10:00")
+                       Assert.Contains("Satisfactoriamente", Mensajes.Last)
+                       Assert.Contains(Ctl(Of DataGridView)(f, "Grid").Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColServicio").Value) = servicio)
+                       Ctl(Of Button)(f, "CmdAceptar").PerformClick()
+                   End Sub)
+        Assert.Equal(servicio, CStr(Valor("Select Servicio From Bitacora Where Id_Empleado = (Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T001') And Fecha = @p0", semana.Item1)))
+        Dim fila = ResumenDeLaSemana(semana).Rows.Cast(Of DataRow).Single(Function(r) r("Nombre").ToString = "ROBERTO SANCHEZ RUIZ")
+        Assert.Equal("2", fila("Lunes").ToString)
+    End Sub
+
     <Fact>
     Public Sub ElResumenSemanalSumaLasHorasDeLunesADomingo()
         Dim mecanico = CreaMecanico()
@@ -241,21 +295,8 @@ Public Class HerramientasTests
             Ejecuta("Insert Into Bitacora (Id_Empleado, Id_Clasificacion, Fecha, HrInicio, HrFin, Descripcion, Clasificacion, Id_Usuario, Fum) Values (@p0, 3, @p1, @p2, @p3, 'X', 'LIMPIEZA DE TALLER', 1, getdate())",
                     mecanico.Item1, registro.Item1, registro.Item2, registro.Item3)
         Next
-        Dim datos = EnPantalla(Function()
-                                   Dim f = Abrir(Of dalneZa.frmResumenBitacoraMecanicos)("frmResumenBitacoraMecanicos")
-                                   Ctl(Of ComboBox)(f, "CboEjercicio").Text = lunes.Year.ToString
-                                   Ctl(Of ComboBox)(f, "CboMes").SelectedValue = 5
-                                   Ctl(Of ComboBox)(f, "CboSemana").Text = semana.Item2.ToString
-                                   Mensajes.Clear()
-                                   Ctl(Of Button)(f, "cmdRefrescar").PerformClick()
-                                   Ctl(Of Button)(f, "BtnReporte").PerformClick()
-                                   Dim visor = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last
-                                   Dim tabla = CType(visor.Visor.Grid.DataSource, DataTable)
-                                   visor.Close()
-                                   Return tabla
-                               End Function)
         ' The Sunday before and the Monday after belong to other weeks.
-        Dim fila = datos.Rows.Cast(Of DataRow).Single(Function(r) r("Nombre").ToString = "MECANICO " & mecanico.Item2)
+        Dim fila = ResumenDeLaSemana(semana).Rows.Cast(Of DataRow).Single(Function(r) r("Nombre").ToString = "MECANICO " & mecanico.Item2)
         Assert.Equal("2", fila("Lunes").ToString)
         Assert.Equal("3", fila("Domingo").ToString)
         Assert.Equal("0", fila("Martes").ToString)

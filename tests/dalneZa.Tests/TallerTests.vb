@@ -16,7 +16,7 @@ Public Class TallerTests
     End Sub
 
     ''' <summary>A client of the test's own with a machine and a free checklist.</summary>
-    Private Shared Function MaquinaConCheckList() As Object()
+    Friend Shared Function MaquinaConCheckList() As Object()
         Dim clave = Unico("")
         Dim cliente = "T" & clave.Substring(clave.Length - 5)
         Ejecuta("Insert Into Clientes (Id_Cliente, Nombre, Rfc, Direccion, EntreCalles, Colonia, CPostal, Ciudad, Edo, Pais, Estatus) Values (@p0, @p1, 'XAXX010101000', 'CALLE 1', '', 'CENTRO', '80000', 'CULIACAN', 'SINALOA', 'MEXICO', 'NORMAL')", cliente, "CLIENTE TALLER " & clave)
@@ -35,7 +35,7 @@ Public Class TallerTests
     End Function
 
     ''' <summary>Registers a reception through the screen and returns its movement.</summary>
-    Private Shared Function RecibeMaquina(ByVal frm As dalneZa.FrmServicioTaller, ByVal datos As Object()) As String
+    Friend Shared Function RecibeMaquina(ByVal frm As dalneZa.FrmServicioTaller, ByVal datos As Object()) As String
         Dim tecnico = CInt(Valor("Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T001'"))
         Llama(frm, "CmdNuevo_Click")
         frm.TxtId_Cliente.Text = CStr(datos(0))
@@ -65,16 +65,26 @@ Public Class TallerTests
         Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
     End Sub
 
-    ''' <summary>Answers the line dialog: adds the article with the quantity and closes it.</summary>
+    ''' <summary>
+    ''' Answers the line dialog: picks the article through its search (FrmSelArtTaldedex), adds it
+    ''' with the quantity and leaves with the dialog's Salir.
+    ''' </summary>
     Private Shared Sub AgregaRenglon(ByVal articulo As String, ByVal cantidad As Decimal)
         Dialogos.Enqueue(Sub(f)
                              Dim d = CType(f, dalneZa.FrmPedidoArticulosTaller)
-                             d.TxtArticulo.Text = articulo
+                             Dialogos.Enqueue(Sub(b)
+                                                  Dim s = CType(b, dalneZa.FrmSelArtTaldedex)
+                                                  s.TxtArticulo.Text = articulo
+                                                  Llama(s, "cmdRefrescar_Click")
+                                                  s.Grid.CurrentCell = s.Grid.Rows(0).Cells(1)
+                                                  Llama(s, "cmdAceptar_Click")
+                                              End Sub)
+                             Llama(d, "cmdBuscaArtiConsulta_Click")
                              Llama(d, "TxtArticulo_LostFocus")
                              d.TxtCantidad.Text = CStr(cantidad)
                              Llama(d, "TxtCantidad_LostFocus")
                              Llama(d, "CmdAceptar_Click")
-                             d.Close()
+                             Llama(d, "CmdSalir_Click")
                          End Sub)
     End Sub
 
@@ -130,8 +140,16 @@ Public Class TallerTests
                          End Sub)
     End Sub
 
+    ''' <summary>Lists the service alone and puts the cursor on its folio.</summary>
+    Private Shared Sub ListaServicio(ByVal frm As dalneZa.FrmServicioTaller, ByVal movimiento As String)
+        frm.txtMovFiltro.Text = movimiento
+        frm.CboEstatus.SelectedIndex = 0
+        Llama(frm, "CmdRefrescar_Click")
+        frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(frm.GridServicios.Columns("ColFolioServicio").Index)
+    End Sub
+
     ''' <summary>Runs a print and returns the rows the report viewer (FrmReporte) shows, closing it.</summary>
-    Private Shared Function Impreso(ByVal imprime As Action) As DataTable
+    Friend Shared Function Impreso(ByVal imprime As Action) As DataTable
         Dim antes = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Count
         imprime()
         Application.DoEvents()
@@ -280,18 +298,57 @@ Public Class TallerTests
                                  Llama(frm, "CmdRefrescar_Click")
                                  frm.GridServicios.CurrentCell = frm.GridServicios.Rows(0).Cells(frm.GridServicios.Columns("ColFolioServicio").Index)
                                  Mensajes.Clear()
-                                 Dialogos.Enqueue(Sub(f)
-                                                      Dim s = CType(f, dalneZa.frmSupervisor)
-                                                      s.txtUsuario.Text = "SUPERVISOR"
-                                                      s.txtPassword.Text = "super"
-                                                      Llama(s, "cmdAceptar_Click")
-                                                  End Sub)
+                                 ContratosTests.AutorizaSupervisor()
                                  Llama(frm, "CmdModificar_Click")
                                  frm.Dispose()
                                  Return m
                              End Function)
         Assert.Equal("DETENIDO", CStr(Valor("Select Estatus From RecepcionMaquinaria Where Movimiento = @p0", mov)))
         Assert.Contains(Mensajes, Function(m) m.Contains("no cuenta con un estatus de Servicio"))
+    End Sub
+
+    <Fact>
+    Public Sub ModificarMuestraYConservaMecanicoTallerYSucursal()
+        Dim datos = MaquinaConCheckList()
+        Dim r = EnPantalla(Function()
+                               Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                               Dim m = RecibeMaquina(frm, datos)
+                               ListaServicio(frm, m)
+                               ContratosTests.AutorizaSupervisor()
+                               Llama(frm, "CmdModificar_Click")
+                               Dim combos = New Object() {frm.CboTaller.SelectedValue, frm.CboSucursalProveedor.SelectedValue, frm.CboMecanico_R.SelectedValue, frm.CboRecibio.SelectedValue}
+                               Mensajes.Clear()
+                               Llama(frm, "CmdAceptar_Click")
+                               frm.Dispose()
+                               Return New Object() {m, combos}
+                           End Function)
+        Dim guardado = Consulta("Select Id_Sucursal_Taller, Id_Sucursal_Proveedor, Id_Empleado, Id_Usuario_Recibio From RecepcionMaquinaria Where Movimiento = @p0", r(0)).Rows(0)
+        Dim mostrados = CType(r(1), Object())
+        Assert.Equal(CInt(Valor("Select Id From Gob_Sucursales Where Id_Sucursal = '02'")), CInt(guardado(0)))
+        Assert.Equal(CInt(Valor("Select Id From Gob_Sucursales Where Id_Sucursal = '03'")), CInt(guardado(1)))
+        Assert.Equal(CInt(Valor("Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T001'")), CInt(guardado(2)))
+        For i = 0 To 3
+            Assert.Equal(CInt(guardado(i)), CInt(mostrados(i)))
+        Next
+        Assert.Contains(Mensajes, Function(m) m.Contains("Actualizada Satisfactoriamente"))
+    End Sub
+
+    <Fact>
+    Public Sub EliminarUnaRecepcionCierraLaPantallaYLiberaSuCheckList()
+        Dim datos = MaquinaConCheckList()
+        Dim r = EnPantalla(Function()
+                               Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
+                               Dim m = RecibeMaquina(frm, datos)
+                               ListaServicio(frm, m)
+                               ContratosTests.AutorizaSupervisor()
+                               Mensajes.Clear()
+                               Llama(frm, "CmdEliminar_Click")
+                               Return New Object() {m, frm.IsDisposed}
+                           End Function)
+        Assert.Contains(Mensajes, Function(m) m.Contains("Ha Sido Eliminada"))
+        Assert.True(CBool(r(1)))
+        Assert.Equal(0, CInt(Valor("Select Count(*) From RecepcionMaquinaria Where Movimiento = @p0", r(0))))
+        Assert.Equal("", CStr(Valor("Select Movimiento From InspeccionMaq Where Serie = 'TT' And Folio = @p0", datos(3))))
     End Sub
 
     <Fact>
@@ -303,6 +360,8 @@ Public Class TallerTests
                                     Dim p = NuevoPedido(frm, "REF-FILTRO-01", 2)
                                     AgregaRenglon("REF-BANDA-02", 1)
                                     Llama(frm, "CmdAgregaArticulos_Click")
+                                    ' The dialog closed by its own Salir leaves the main window usable.
+                                    Assert.True(Principal().Enabled)
                                     frm.Dispose()
                                     Return p
                                 End Function)
