@@ -558,7 +558,7 @@ L3:
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGridServicios)")
     End Sub
-    Private Sub GridServicios_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridServicios.CellContentClick
+    Private Sub GridServicios_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridServicios.CellClick
         Dim Value As Integer
         Value = e.RowIndex
         ' Clicks on the column header arrive with RowIndex -1 and are ignored.
@@ -567,7 +567,8 @@ L3:
             Exit Sub
 
         End If
-        ' The picked contract is the one the report names.
+        ' The picked contract is the one the report names. (A click anywhere in the cell: under
+        ' Mono CellContentClick answers only over the text's width from the cell's left edge.)
         sMovimiento = GridServicios.Rows(Value).Cells("ColMovimiento").Value
 
     End Sub

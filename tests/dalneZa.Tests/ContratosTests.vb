@@ -127,7 +127,12 @@ Public Class ContratosTests
                                       Dim frm = Abrir(Of dalneZa.FrmServiciosContrato)("FrmServiciosContrato")
                                       For Each texto In {segundo, primero}
                                           Busca(frm, texto)
-                                          MaquinariaTests.Dispara(frm.GridServicios, "OnCellContentClick", New DataGridViewCellEventArgs(0, 0))
+                                          ' A click in the middle of the movement's cell, as the user gives it.
+                                          Dim celda = frm.GridServicios.GetCellDisplayRectangle(0, 0, False)
+                                          Dim clic As New MouseEventArgs(MouseButtons.Left, 1, celda.X + celda.Width \ 2, celda.Y + celda.Height \ 2, 0)
+                                          For Each metodo In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                                              MaquinariaTests.Dispara(frm.GridServicios, metodo, clic)
+                                          Next
                                       Next
                                       frm.Close()
                                       Return GetType(dalneZa.FrmServiciosContrato).GetField("sMovimiento", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
