@@ -16,7 +16,7 @@ Public Class ReportesTests
         Dim marca = Consulta("Select Max(Id_Marca) From Marcas Where Marca = @p0", clave).Rows(0)(0)
         Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipo, marca, clave)
         Dim modelo = Consulta("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", clave).Rows(0)(0)
-        Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo, FechaAlta, Fum) Values ('', @p0, @p1, @p2, getdate(), getdate())", clave, marca, modelo)
+        Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo, FechaAlta, Fum, Id_Usuario) Values ('000000', @p0, @p1, @p2, getdate(), getdate(), 1)", clave, marca, modelo)
         Dim maquina = Consulta("Select Max(Id_Maquinaria) From Maquinaria Where Serie = @p0", clave).Rows(0)(0)
         ' A movement number as the program gives them (six digits).
         Dim movimiento = Unico("").Substring(3)

@@ -29,7 +29,7 @@ Public Class TallerTests
         Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo, FechaAlta, Fum, Id_Usuario) Values (@p0, @p1, @p2, @p3, getdate(), getdate(), 1)", cliente, "S" & clave, marca, modelo)
         Dim maquina = CInt(Valor("Select Id_Maquinaria From Maquinaria Where Serie = @p0", "S" & clave))
         Dim folio = CInt(clave.Substring(clave.Length - 7))
-        Ejecuta("Insert Into Folios_InspeccionMAQ (Id_Empresa, Id_Empleado, Serie, Folio, Usado, Id_Usuario, Fum) Values ('01', 0, 'TT', @p0, 1, 'ADMIN', getdate())", folio)
+        Ejecuta("Insert Into Folios_InspeccionMAQ (Id_Empresa, Id_Empleado, Serie, Folio, Usado, Id_Usuario, Fum) Values ('01', (Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T001'), 'TT', @p0, 1, 'ADMIN', getdate())", folio)
         Ejecuta("Insert Into InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Tipo, Fecha, Id_Usuario, Fum) Values ('TT', @p0, @p1, '', 'SERVICIO', @p2, 'ADMIN', @p2)", folio, maquina, Date.Now)
         Return New Object() {cliente, maquina, "S" & clave, folio}
     End Function
