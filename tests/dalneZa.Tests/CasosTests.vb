@@ -39,11 +39,11 @@ Public Class CasosTests
         Dim movimiento As String = ""
         Dim folio As Integer = 0
         If conServicio Then
-            Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria) Values (@p0)", "TRACTOR " & clave)
+            Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria, Id_usuario, Fum) Values (@p0, 1, getdate())", "TRACTOR " & clave)
             Dim tipoMaq = CInt(Valor("Select Max(Id_TipoMaquinaria) From TipoMaquinaria Where TipoMaquinaria = @p0", "TRACTOR " & clave))
             Ejecuta("Insert Into Marcas (Marca) Values (@p0)", "MARCA " & clave)
             Dim marca = CInt(Valor("Select Max(Id_Marca) From Marcas Where Marca = @p0", "MARCA " & clave))
-            Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipoMaq, marca, "MOD " & clave)
+            Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo, Id_usuario, Fum) Values (@p0, @p1, @p2, 1, getdate())", tipoMaq, marca, "MOD " & clave)
             Dim modelo = CInt(Valor("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", "MOD " & clave))
             Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo, FechaAlta, Fum, Id_Usuario) Values (@p0, @p1, @p2, @p3, getdate(), getdate(), 1)", cliente, "S" & clave, marca, modelo)
             Dim maquina = CInt(Valor("Select Max(Id_Maquinaria) From Maquinaria Where Serie = @p0", "S" & clave))

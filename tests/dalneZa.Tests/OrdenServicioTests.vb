@@ -197,11 +197,11 @@ Public Class OrdenServicioTests
     <Fact>
     Public Sub UnaRelacionDeMantenimientoRecibeArticulosYSeElimina()
         Dim clave = Unico("")
-        Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria) Values (@p0)", "TIPO MTTO " & clave)
+        Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria, Id_usuario, Fum) Values (@p0, 1, getdate())", "TIPO MTTO " & clave)
         Dim tipo = CInt(Valor("Select Max(Id_TipoMaquinaria) From TipoMaquinaria Where TipoMaquinaria = @p0", "TIPO MTTO " & clave))
         Ejecuta("Insert Into Marcas (Marca) Values (@p0)", "MARCA MTTO " & clave)
         Dim marca = CInt(Valor("Select Max(Id_Marca) From Marcas Where Marca = @p0", "MARCA MTTO " & clave))
-        Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipo, marca, "MOD MTTO " & clave)
+        Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo, Id_usuario, Fum) Values (@p0, @p1, @p2, 1, getdate())", tipo, marca, "MOD MTTO " & clave)
         Dim modelo = CInt(Valor("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", "MOD MTTO " & clave))
         Dim r = EnPantalla(Function()
                                Mensajes.Clear()

@@ -10,11 +10,11 @@ Public Class ReportesTests
     ''' <summary>A movement already applied (not in CAPTURA) of a machine of the test's own.</summary>
     Private Shared Function CreaMovimiento() As String
         Dim clave = Unico("R")
-        Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria) Values (@p0)", clave)
+        Ejecuta("Insert Into TipoMaquinaria (TipoMaquinaria, Id_usuario, Fum) Values (@p0, 1, getdate())", clave)
         Ejecuta("Insert Into Marcas (Marca) Values (@p0)", clave)
         Dim tipo = Consulta("Select Max(Id_TipoMaquinaria) From TipoMaquinaria Where TipoMaquinaria = @p0", clave).Rows(0)(0)
         Dim marca = Consulta("Select Max(Id_Marca) From Marcas Where Marca = @p0", clave).Rows(0)(0)
-        Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo) Values (@p0, @p1, @p2)", tipo, marca, clave)
+        Ejecuta("Insert Into ModeloMaquinaria (Id_TipoMaquinaria, Id_Marca, Modelo, Id_usuario, Fum) Values (@p0, @p1, @p2, 1, getdate())", tipo, marca, clave)
         Dim modelo = Consulta("Select Max(Id_Modelo) From ModeloMaquinaria Where Modelo = @p0", clave).Rows(0)(0)
         Ejecuta("Insert Into Maquinaria (Id_Cliente, Serie, Id_Marca, Id_Modelo, FechaAlta, Fum, Id_Usuario) Values ('000000', @p0, @p1, @p2, getdate(), getdate(), 1)", clave, marca, modelo)
         Dim maquina = Consulta("Select Max(Id_Maquinaria) From Maquinaria Where Serie = @p0", clave).Rows(0)(0)
