@@ -12,7 +12,10 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/2525) 2>/dev/null; then
 fi
 if [ -z "${DISPLAY:-}" ]; then
   if ! pgrep -f "Xvfb :99" >/dev/null; then
+    # A lock left by an Xvfb that no longer runs (a copied /tmp) would keep this one from starting.
+    rm -f /tmp/.X99-lock /tmp/.X11-unix/X99
     nohup Xvfb :99 -screen 0 1280x1024x24 >/tmp/dalneza-xvfb.log 2>&1 &
-    sleep 1
   fi
+  for _ in $(seq 50); do [ -S /tmp/.X11-unix/X99 ] && break; sleep 0.2; done
+  [ -S /tmp/.X11-unix/X99 ] || { echo "servicios.sh: Xvfb :99 did not start, see /tmp/dalneza-xvfb.log" >&2; exit 1; }
 fi

@@ -17,6 +17,8 @@ Public Module Harness
     Private ReadOnly cola As New BlockingCollection(Of Action)
     Private temporizador As System.Windows.Forms.Timer
     Private rescate As Boolean
+    ' Why the screens' thread could not start (no X display), so each test fails at once.
+    Private sinPantalla As Exception
 
     ''' <summary>Texts of the message boxes shown since the last call to EnPantalla.</summary>
     Public ReadOnly Mensajes As New List(Of String)
@@ -28,10 +30,13 @@ Public Module Harness
     ''' <summary>Runs the action on the screens' thread and waits for it.</summary>
     Public Sub EnPantalla(ByVal accion As Action)
         If hilo Is Nothing Then
-            hilo = New Thread(AddressOf Bucle) With {.IsBackground = True}
+            Dim arrancado As New ManualResetEventSlim(False)
+            hilo = New Thread(Sub() Bucle(arrancado)) With {.IsBackground = True}
             hilo.SetApartmentState(ApartmentState.STA)
             hilo.Start()
+            arrancado.Wait()
         End If
+        If sinPantalla IsNot Nothing Then Throw New InvalidOperationException("Sin pantalla (DISPLAY=" & Environment.GetEnvironmentVariable("DISPLAY") & "): " & sinPantalla.Message, sinPantalla)
         Dim listo As New ManualResetEventSlim(False)
         Dim fallo As Exception = Nothing
         cola.Add(Sub()
@@ -61,10 +66,17 @@ Public Module Harness
         Return resultado
     End Function
 
-    Private Sub Bucle()
-        temporizador = New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler temporizador.Tick, AddressOf ContestaDialogos
-        temporizador.Start()
+    Private Sub Bucle(ByVal arrancado As ManualResetEventSlim)
+        Try
+            temporizador = New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler temporizador.Tick, AddressOf ContestaDialogos
+            temporizador.Start()
+        Catch ex As Exception
+            sinPantalla = ex
+            Return
+        Finally
+            arrancado.Set()
+        End Try
         For Each accion In cola.GetConsumingEnumerable()
             accion()
         Next
