@@ -156,7 +156,7 @@ Public Class frmAltaFoliosCheckList
                             Trim(Rs.Item("Responsable")), _
                             Trim(Rs.Item("Serie")), _
                             Rs.Item("FOLIO"), _
-                            Trim(Rs.Item("Usado")), _
+                            CBool(Rs.Item("Usado")), _
                             Trim(Rs.Item("Tipo")), _
                             Trim(Rs.Item("Movimiento")), _
                               Format(Rs.Item("FUM"), "dd/MM/yyyy HH:mm:ss"), _
