@@ -359,7 +359,7 @@ L0:
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( InsertarRecepcionMaquinaria )")
     End Function
     ''' <summary>
-    ''' Deletes the reception of the movement and frees its checklist for another reception.
+    ''' Deletes the reception of the movement with the case its insert wrote, and frees its checklist for another reception.
     ''' </summary>
     Private Function Eliminar(sMov As String) As Boolean
         On Error GoTo L0
@@ -371,6 +371,9 @@ L0:
             Exit Function
         End If
         cmd = New SqlCommand("Update InspeccionMaq Set Movimiento = '' Where Movimiento = @Movimiento", Glb_cnnServer)
+        cmd.Parameters.AddWithValue("@Movimiento", Trim(sMov))
+        cmd.ExecuteNonQuery()
+        cmd = New SqlCommand("Delete From Casos Where ServicioTaller = @Movimiento", Glb_cnnServer)
         cmd.Parameters.AddWithValue("@Movimiento", Trim(sMov))
         cmd.ExecuteNonQuery()
         Return True

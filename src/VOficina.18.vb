@@ -409,7 +409,6 @@ ErrIn:
             ' El formulario ya existe, de modo que le damos foco. 
             loForm.Select()
             MDIPrincipal.MaximumSize = Screen.FromRectangle(MDIPrincipal.Bounds).WorkingArea.Size
-            loForm.WindowState = FormWindowState.Maximized
             loForm.BringToFront()
         End If
         Return loForm

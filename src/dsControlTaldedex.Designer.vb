@@ -430,7 +430,7 @@ Partial Public Class dsControlTaldedex
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
-        Public Overloads Function AdddtCasosServicioResumidoRow(ByVal FolioCaso As String, ByVal ServicioTaller As String, ByVal FechaAltaCaso As String, ByVal Empresa As String, ByVal Sucursal_Taller As String, ByVal Sucursal_Proveedor As String, ByVal Id_Cliente As String, ByVal Cliente As String, ByVal Id_Maquinaria As Integer, ByVal TipoMaquinaria As String, ByVal Marca As String, ByVal Modelo As String, ByVal Serie As String, ByVal ConceptoServicio As String, ByVal FechaRecepcion As String, ByVal EstatusCaso As String, ByVal Genera As String, ByVal Responsable As String, ByVal Mecanico As String, ByVal Factura As String, ByVal Cotizacion As String, ByVal Art_Totales As Decimal, ByVal Art_Pendientes As Decimal, ByVal Art_enCotizacion As Decimal, ByVal Art_Facturados As Decimal) As dtCasosServicioResumidoRow
+        Public Overloads Function AdddtCasosServicioResumidoRow(ByVal FolioCaso As String, ByVal ServicioTaller As String, ByVal FechaAltaCaso As String, ByVal Empresa As String, ByVal Sucursal_Taller As String, ByVal Sucursal_Proveedor As String, ByVal Id_Cliente As String, ByVal Cliente As String, ByVal Id_Maquinaria As String, ByVal TipoMaquinaria As String, ByVal Marca As String, ByVal Modelo As String, ByVal Serie As String, ByVal ConceptoServicio As String, ByVal FechaRecepcion As String, ByVal EstatusCaso As String, ByVal Genera As String, ByVal Responsable As String, ByVal Mecanico As String, ByVal Factura As String, ByVal Cotizacion As String, ByVal Art_Totales As Decimal, ByVal Art_Pendientes As Decimal, ByVal Art_enCotizacion As Decimal, ByVal Art_Facturados As Decimal) As dtCasosServicioResumidoRow
             Dim rowdtCasosServicioResumidoRow As dtCasosServicioResumidoRow = CType(Me.NewRow,dtCasosServicioResumidoRow)
             Dim columnValuesArray() As Object = New Object() {FolioCaso, ServicioTaller, FechaAltaCaso, Empresa, Sucursal_Taller, Sucursal_Proveedor, Id_Cliente, Cliente, Id_Maquinaria, TipoMaquinaria, Marca, Modelo, Serie, ConceptoServicio, FechaRecepcion, EstatusCaso, Genera, Responsable, Mecanico, Factura, Cotizacion, Art_Totales, Art_Pendientes, Art_enCotizacion, Art_Facturados}
             rowdtCasosServicioResumidoRow.ItemArray = columnValuesArray
@@ -501,7 +501,7 @@ Partial Public Class dsControlTaldedex
             MyBase.Columns.Add(Me.columnId_Cliente)
             Me.columnCliente = New Global.System.Data.DataColumn("Cliente", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCliente)
-            Me.columnId_Maquinaria = New Global.System.Data.DataColumn("Id_Maquinaria", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnId_Maquinaria = New Global.System.Data.DataColumn("Id_Maquinaria", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnId_Maquinaria)
             Me.columnTipoMaquinaria = New Global.System.Data.DataColumn("TipoMaquinaria", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTipoMaquinaria)
@@ -727,10 +727,10 @@ Partial Public Class dsControlTaldedex
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
-        Public Property Id_Maquinaria() As Integer
+        Public Property Id_Maquinaria() As String
             Get
                 Try 
-                    Return CType(Me(Me.tabledtCasosServicioResumido.Id_MaquinariaColumn),Integer)
+                    Return CType(Me(Me.tabledtCasosServicioResumido.Id_MaquinariaColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("El valor de la columna 'Id_Maquinaria' de la tabla 'dtCasosServicioResumido' es DBNull.", e)
                 End Try

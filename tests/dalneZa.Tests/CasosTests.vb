@@ -307,6 +307,8 @@ Public Class CasosTests
         Dim datos = NuevoCaso(cliente, "SERVICIO TALLER", "ACTIVO", True)
         Dim caso = CInt(datos(0))
         Dim maquina = TallerTests.MaquinaConCheckList()
+        ' A workshop case whose reception is not there
+        Dim sinRecepcion = CInt(NuevoCaso(cliente, "SERVICIO TALLER", "ACTIVO", False)(0))
         Dim movimiento As String = Nothing
         Dim tablas = EnPantalla(Function()
                                     ' A reception opens the case of its service
@@ -334,6 +336,7 @@ Public Class CasosTests
         Assert.Equal(CStr(datos(1)), CStr(fila("ServicioTaller")))
         Assert.Equal("FACT-1", CStr(fila("Factura")))
         Assert.Equal("COT-1", CStr(fila("Cotizacion")))
+        Assert.Equal("", CStr(tablas(0).Rows.Cast(Of DataRow).Single(Function(r) CStr(r("FolioCaso")) = CStr(sinRecepcion))("Id_Maquinaria")))
         Dim recibido = tablas(0).Rows.Cast(Of DataRow).Single(Function(r) CStr(r("ServicioTaller")) = movimiento)
         Assert.Equal(CStr(Valor("Select Nombre From Gob_Usuarios Where Usuario = 'ADMIN'")), CStr(recibido("Responsable")))
         Assert.Equal(1, tablas(1).Rows.Count)

@@ -12,8 +12,7 @@ Public Class ComunTests
     End Function
 
     ''' <summary>
-    ''' The screen opened from the menu; when an earlier test left it open, that one (opening it
-    ''' again through lF_oFormulario maximizes it, which hangs under Mono).
+    ''' The screen opened from the menu; when an earlier test left it open, that one.
     ''' </summary>
     Private Shared Function Pantalla(Of T As Form)(ByVal nombre As String) As T
         Dim abierta = Application.OpenForms.OfType(Of T).LastOrDefault

@@ -129,8 +129,7 @@ Public Module Harness
     ''' <summary>Opens a screen from the main window's menu, as the program does, and returns it.</summary>
     Public Function Abrir(Of T As Form)(ByVal nombre As String) As T
         Principal()
-        ' Each test opens the screen anew. (Under Mono, lF_oFormulario's branch for a screen
-        ' already open maximises a docked MDI child, which never finishes its layout.)
+        ' Each test opens the screen anew.
         For Each abierta In Application.OpenForms.OfType(Of T).ToList
             abierta.Close()
         Next

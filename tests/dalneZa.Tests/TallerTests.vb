@@ -376,7 +376,7 @@ Public Class TallerTests
     End Sub
 
     <Fact>
-    Public Sub EliminarUnaRecepcionCierraLaPantallaYLiberaSuCheckList()
+    Public Sub EliminarUnaRecepcionCierraLaPantallaLiberaSuCheckListYQuitaSuCaso()
         Dim datos = MaquinaConCheckList()
         Dim r = EnPantalla(Function()
                                Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
@@ -391,6 +391,7 @@ Public Class TallerTests
         Assert.True(CBool(r(1)))
         Assert.Equal(0, CInt(Valor("Select Count(*) From RecepcionMaquinaria Where Movimiento = @p0", r(0))))
         Assert.Equal("", CStr(Valor("Select Movimiento From InspeccionMaq Where Serie = 'TT' And Folio = @p0", datos(3))))
+        Assert.Equal(0, CInt(Valor("Select Count(*) From Casos Where ServicioTaller = @p0", r(0))))
     End Sub
 
     <Fact>
