@@ -133,7 +133,7 @@ Public Class FrmAbcInspeccionMaquinaria
 
         If Len(Trim(txtSerie.Text)) <> 0 Then
             Qy = Qy & " And I.Serie= @SerieInspeccion"
-            Parametros.Add(New SqlParameter("@SerieInspeccion", txtSerie.Text))
+            Parametros.Add(New SqlParameter("@SerieInspeccion", Trim(txtSerie.Text)))
         End If
 
         If Len(Trim(txtFolio.Text)) <> 0 Then
@@ -163,9 +163,9 @@ Public Class FrmAbcInspeccionMaquinaria
         If DataReader.HasRows Then
             While DataReader.Read
                 ' The 14 values fill the columns in designer order, so they must stay in that
-                ' order. ColComentarios is left empty. In the Fum format, "hh" is the 12-hour hour
-                ' and carries no AM/PM marker.
-                Grid.Rows.Add(Trim(DataReader("Serie")), DataReader("Folio"), Format(DataReader("Fecha"), "dd/MM/yyyy"), Trim(DataReader("Id_Cliente")), Trim(DataReader("Cliente")), Convert.ToInt32(DataReader("Id_Maquinaria")), Trim(DataReader("Marca")), Trim(DataReader("TipoMaquinaria")), Trim(DataReader("Modelo")), Trim(DataReader("SerieChasis")), Trim(DataReader("SerieMotor")), Trim(DataReader("SerieTransmision")), Format(DataReader("fum"), "dd/MM/yyyy hh:mm:ss"), Trim(DataReader("Id_Usuario")))
+                ' order. ColComentarios is left empty. In the Fum format, "HH" is the 24-hour
+                ' hour.
+                Grid.Rows.Add(Trim(DataReader("Serie")), DataReader("Folio"), Format(DataReader("Fecha"), "dd/MM/yyyy"), Trim(DataReader("Id_Cliente")), Trim(DataReader("Cliente")), Convert.ToInt32(DataReader("Id_Maquinaria")), Trim(DataReader("Marca")), Trim(DataReader("TipoMaquinaria")), Trim(DataReader("Modelo")), Trim(DataReader("SerieChasis")), Trim(DataReader("SerieMotor")), Trim(DataReader("SerieTransmision")), Format(DataReader("fum"), "dd/MM/yyyy HH:mm:ss"), Trim(DataReader("Id_Usuario")))
                 i = i + 1
                 ' Raising Maximum along with the count keeps Value from ever passing it. For
                 ' example, after 3 rows Maximum = 3 and Value = 3, so the bar ends full.
@@ -187,6 +187,7 @@ Public Class FrmAbcInspeccionMaquinaria
         Exit Sub
 L0:
         ' On failure the cursor is restored and the bar is shown full before the message appears.
+        If DataReader IsNot Nothing AndAlso Not DataReader.IsClosed Then DataReader.Close()
         DataReader = Nothing
         Cmd = Nothing
 
@@ -220,8 +221,8 @@ L0:
     End Sub
 
     Private Sub CmdModificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdModificar.Click
-        ' Because of the trailing yellow row, this check passes even when a refresh found nothing.
-        If Grid.Rows.Count < 1 Then
+        ' The trailing yellow row has an empty folio, so it is rejected here as well.
+        If Grid.Rows.Count < 1 OrElse Trim(Convert.ToString(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColFoliochk").Value)) = "" Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -292,7 +293,7 @@ L0:
     End Sub
 
     Private Sub CmdConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdConsultar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count < 1 OrElse Trim(Convert.ToString(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColFoliochk").Value)) = "" Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -327,7 +328,7 @@ L0:
     End Sub
 
     Private Sub CmdEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEliminar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count < 1 OrElse Trim(Convert.ToString(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColFoliochk").Value)) = "" Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -343,6 +344,7 @@ L0:
 
         Serie = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColSeriechk").Value.ToString()
         Folio = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColFoliochk").Value.ToString()
+        Id_Maquinaria = Convert.ToInt32(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColId_Maquinaria").Value)
 
         Respuesta = MsgBox("Desea Eliminar el Registro del Check List " & Serie & " " & Folio & "?", vbQuestion + vbYesNo, "Eliminar el Registro '" & Trim(Id_Maquinaria) & "'")
 
