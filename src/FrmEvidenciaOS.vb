@@ -7,12 +7,19 @@ Public Class FrmEvidenciaOS
         Using ofd As New OpenFileDialog()
             ofd.Filter = "Image (*.jpg, *.jpeg)|*.jpg;*.jpeg|Portable Network Graphics (*.png)|*.png|Todos los archivos (*.*)|*.*"
             If ofd.ShowDialog() = DialogResult.OK Then
+                Dim nuevaImagen As Image
+                Try
+                    nuevaImagen = Image.FromFile(ofd.FileName)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Return
+                End Try
                 If pb.Image IsNot Nothing Then
                     ' Image.FromFile keeps the file open until the image is disposed, so the old
-                    ' image is released before replacing it.
+                    ' image is released once the new one has loaded.
                     pb.Image.Dispose()
                 End If
-                pb.Image = Image.FromFile(ofd.FileName)
+                pb.Image = nuevaImagen
                 pb.SizeMode = PictureBoxSizeMode.StretchImage
             End If
         End Using
@@ -36,6 +43,7 @@ Public Class FrmEvidenciaOS
                 End If
             Next
         Catch ex As Exception
+            Throw
         End Try
 
         Return imagenesEnBytes
