@@ -255,13 +255,13 @@ Partial Public Class FrmInspeccionDiaria
     Private Sub BtnBuscaMaquinaria_Click(sender As Object, e As EventArgs) Handles BtnBuscaMaquinaria.Click
 
         On Error Resume Next
-        ' The message does not stop the method. The selector still opens, with an empty client id.
+        ' The message stops the method, so the selector opens only with a client id.
         If TxtId_Cliente.Text.Trim.Length() > 0 Then
 
         Else
             MsgBox("Indica el Id De Cliente Para Seleccionar la Unidad", vbInformation, "Atencion")
             TxtId_Cliente.Focus()
-
+            Exit Sub
         End If
         ' The client id is passed in before ShowDialog. The results are read back from shared
         ' variables only after the modal dialog closes.
@@ -331,7 +331,7 @@ Partial Public Class FrmInspeccionDiaria
         Else
             MsgBox("Indica el Id De Cliente Para Seleccionar la Unidad", vbInformation, "Atencion")
             TxtId_Cliente.Focus()
-
+            Exit Sub
         End If
         ' The client id goes to the selector here in the same way as for the filter search. The
         ' pick fills the data tab instead of the filters.
