@@ -87,7 +87,7 @@ Partial Public Class FrmMaquinaria
         txtSerieMotor.Text = ""
         txtSerieTransmision.Text = ""
         TxtComentarios.Text = ""
-        TxtFum.Text = Format(DateTime.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(DateTime.Now, "dd/MM/yyyy HH:mm:ss")
         TxtUsuario.Text = ""
         txtIVA.Text = CStr(0)
         chk_EsPropia.Checked = False
