@@ -137,13 +137,17 @@ Partial Public Class FrmMaquinaria
         open.Filter = "Image (*.jpg) |*.jpg;*.jpeg|(*.png) |*.png|(*.*) |*.* "
         If (open.ShowDialog() = DialogResult.OK) Then
             ' Image.FromFile keeps the file open while the image is in use.
+            Dim anterior As Image = pictureBox1.Image
             pictureBox1.Image = Image.FromFile(open.FileName)
+            If anterior IsNot Nothing Then anterior.Dispose()
             pictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         End If
     End Sub
 
     Private Sub btnBorrarImg_Click(sender As Object, e As EventArgs) Handles btnBorrarImg.Click
+        Dim anterior As Image = pictureBox1.Image
         pictureBox1.Image = Nothing
+        If anterior IsNot Nothing Then anterior.Dispose()
     End Sub
 
     Private Sub txtId_ClienteFiltro_TextChanged(sender As Object, e As EventArgs) Handles txtId_ClienteFiltro.TextChanged
