@@ -43,7 +43,7 @@ Partial Public Class FrmMovimientosMaquinaria
             lstParametros.Add(New SqlParameter With {.ParameterName = "@Estatus", .Value = CboEstatusConsulta.Text})
         End If
         ' A selected value of 0 means no filter for brand, type and model.
-        If CboMarcaFiltro.SelectedValue <> 0 And CboMarcaFiltro.SelectedValue.ToString.Trim.Length > 0 Then
+        If CboMarcaFiltro.SelectedValue <> 0 AndAlso CboMarcaFiltro.SelectedValue.ToString.Trim.Length > 0 Then
             sSql += " And MAR.id_marca = @Marca"
             lstParametros.Add(New SqlParameter With {.ParameterName = "@Marca", .Value = CboMarcaFiltro.SelectedValue})
         End If
@@ -97,7 +97,7 @@ Partial Public Class FrmMovimientosMaquinaria
                         Estado = ""
                     End If
                     'Agregamos el Registro
-                    Grid.Rows.Add(Estado, Trim(drd.Item("Movimiento")), Trim(drd.Item("E_S")), Trim(drd.Item("TipoMovimiento")), Trim(drd.Item("Referencia")), Trim(drd.Item("Estatus")), Format(drd.Item("Fecha"), "dd/MM/yyyy"), Trim(drd.Item("Concepto")), Trim(drd.Item("Id_Maquinaria")), Trim(drd.Item("TipoMaquinaria")), Trim(drd.Item("Marca")), Trim(drd.Item("Modelo")), Trim(drd.Item("Serie")), Format(drd.Item("fum"), "dd/MM/yyyy hh:mm:ss"), drd.Item("Id_Usuario"))
+                    Grid.Rows.Add(Estado, Trim(drd.Item("Movimiento")), Trim(drd.Item("E_S")), Trim(drd.Item("TipoMovimiento")), Trim(drd.Item("Referencia")), Trim(drd.Item("Estatus")), Format(drd.Item("Fecha"), "dd/MM/yyyy"), Trim(drd.Item("Concepto")), Trim(drd.Item("Id_Maquinaria")), Trim(drd.Item("TipoMaquinaria")), Trim(drd.Item("Marca")), Trim(drd.Item("Modelo")), Trim(drd.Item("Serie")), Format(drd.Item("fum"), "dd/MM/yyyy HH:mm:ss"), drd.Item("Id_Usuario"))
                     ' White and black are reset on each new row before colouring. Cell-level
                     ' styles from the entry/exit block take precedence over the row default. So a
                     ' CANCELADO or CAPTURA row keeps its entry/exit colours in cells 0 to 3 and
@@ -143,6 +143,7 @@ Partial Public Class FrmMovimientosMaquinaria
 ' On any error the cursor is restored and the error text is shown. The grid keeps whatever rows
 ' were added before the failure.
 ErrorLLenado:
+        If Not drd Is Nothing Then drd.Close()
         drd = Nothing
         cmd = Nothing
         Me.Cursor = Cursors.Default
@@ -257,6 +258,7 @@ ErrorLLenado:
         drd = Nothing
         Exit Function
 ErrorDatos:
+        If Not drd Is Nothing Then drd.Close()
         cmd = Nothing
         drd = Nothing
         ' After an error the function returns False, so the caller also shows its "not found"
