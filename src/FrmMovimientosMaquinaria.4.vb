@@ -38,6 +38,11 @@ Partial Public Class FrmMovimientosMaquinaria
 
             dpFechaChekList.Value = Now.Date
 
+            txtChofer.Text = ""
+            txtTransporte.Text = ""
+            txtHoras.Text = ""
+            txtPlacasTransporte.Text = ""
+
             rbPropio.Checked = False
             rbCliente.Checked = False
             rbNinguno.Checked = False
@@ -117,6 +122,7 @@ Partial Public Class FrmMovimientosMaquinaria
         If TxtId_Cliente.Text.Trim.Length <= Nothing Then
             MsgBox("Seleccione un Cliente ", MsgBoxStyle.Information, "Atencion")
             TxtId_Cliente.Focus()
+            Exit Sub
         End If
 
         My.Forms.frmSelMaquinaria.TxtId_cliente.Text = TxtId_Cliente.Text
@@ -167,7 +173,7 @@ Partial Public Class FrmMovimientosMaquinaria
         ' Coalesce turns null columns into '' or 0, so they can be assigned to Text without DBNull
         ' values.
         sSql = sSql & " SELECT F.Serie ,F.Folio,I.Fecha,coalesce(I.Horas,0) as Horas, Coalesce(I.DeDir,'') as DeDir,Coalesce(I.DeCiudad,'') as DeCiudad,Coalesce(I.DeEdo,'') as DeEdo,Coalesce(I.DePais,'') as DePais,"
-        sSql = sSql & " (Select  E.NOMBRE  FROM Nom_Empleados  E WHERE E.ID_EMPLEADO = F.Id_Empleado ) AS Responsable ,Coalesce(I.Chofer,'') as Chofer,Coalesce(I.TipoTransporte,'') as TipoTransporte,Coalesce(I.Transporte,'') as Transporte,Coalesce(I.Placas,'') as Placas,"
+        sSql = sSql & " Coalesce((Select  E.NOMBRE  FROM Nom_Empleados  E WHERE E.ID_EMPLEADO = F.Id_Empleado ),'') AS Responsable ,Coalesce(I.Chofer,'') as Chofer,Coalesce(I.TipoTransporte,'') as TipoTransporte,Coalesce(I.Transporte,'') as Transporte,Coalesce(I.Placas,'') as Placas,"
         sSql = sSql & " Coalesce(I.ADir,'') as ADir,Coalesce(I.ACiudad,'') as ACiudad,Coalesce(I.AEdo,'') as AEdo,Coalesce(I.APais,'') as APais"
         sSql = sSql & " FROM Folios_InspeccionMAQ F "
         sSql = sSql & " Inner Join InspeccionMaq I on F.Serie =I.Serie and F.Folio =I.Folio "
@@ -193,6 +199,15 @@ Partial Public Class FrmMovimientosMaquinaria
         txtAPais.Text = ""
 
         dpFechaChekList.Value = Now.Date
+
+        txtChofer.Text = ""
+        txtTransporte.Text = ""
+        txtPlacasTransporte.Text = ""
+        txtHoras.Text = ""
+        rbPropio.Checked = False
+        rbCliente.Checked = False
+        rbOtro.Checked = False
+        rbNinguno.Checked = False
 
         Dim CmdConsulta As New SqlClient.SqlCommand(sSql, Glb_cnnServer)
         CmdConsulta.Parameters.AddWithValue("@Serie", sSerieParam)
@@ -255,6 +270,7 @@ Partial Public Class FrmMovimientosMaquinaria
         Return True
 ' Error handler: the function returns False after showing the message.
 L0:
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         CmdConsulta = Nothing
         TraerFolioCheckList = False
