@@ -363,6 +363,7 @@ Public Class FrmRentaMaquinaria
         Exit Sub
 ' Restores the cursor and reports the error. The grid keeps any rows added before the failure.
 L5:
+        If dr IsNot Nothing Then dr.Close()
         dr = Nothing
         cmd = Nothing
         Cursor = Cursors.Default
@@ -485,6 +486,7 @@ L5:
         Return TraerDatos
 ' Falls off the end with TraerDatos False after showing the error.
 L0:
+        If dr IsNot Nothing Then dr.Close()
         cmd = Nothing
         dr = Nothing
         TraerDatos = False
@@ -794,8 +796,12 @@ L0:
         Dim ofdCheckList As New OpenFileDialog
         ofdCheckList.Filter = "Image (*.jpg) |*.jpg;*.jpeg|(*.png) |*.png|(*.*) |*.* "
         If ofdCheckList.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Image.FromFile keeps the file open for as long as the image lives.
-            pbCheck.Image = Image.FromFile(ofdCheckList.FileName)
+            ' The file image is copied into a new bitmap, so the file is not held open.
+            Dim imgAnterior As Image = pbCheck.Image
+            Using imgArchivo As Image = Image.FromFile(ofdCheckList.FileName)
+                pbCheck.Image = New Bitmap(imgArchivo)
+            End Using
+            If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
             pbCheck.SizeMode = PictureBoxSizeMode.StretchImage
         End If
     End Sub
