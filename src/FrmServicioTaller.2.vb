@@ -262,7 +262,7 @@ Err_Form_Load:
                                                 FormatNumber(rsPedidos("Cantidad"), 2),
                                                 FormatNumber(rsPedidos("totalcosto"), 2),
                                                 FormatNumber(rsPedidos("totalPrecioVenta"), 2),
-                                                 Format(rsPedidos("fum"), "dd/MM/yyyy hh:mm:ss"),
+                                                 Format(rsPedidos("fum"), "dd/MM/yyyy HH:mm:ss"),
                                                     Trim(rsPedidos("Id_Usuario")))
 
                 ' The totals skip CANCELADO orders only. CANCPOS orders are still added in, even
@@ -327,6 +327,7 @@ Err_Form_Load:
         Exit Sub
 
 Err_RellenaGridPedido:
+        If rsPedidos IsNot Nothing Then rsPedidos.Close()
         rsPedidos = Nothing
         cmPedidos = Nothing
 
@@ -605,7 +606,7 @@ Err_RevizarSiHayPedido:
 Err_InsertaPedido:
 
         Me.Cursor = Cursors.Default
-        TrnIngresos.Rollback()
+        If TrnIngresos IsNot Nothing Then TrnIngresos.Rollback()
         InsertaPedido = False
         MsgBox(Err.Description, vbOKOnly, "Error ( InsertaPedido )")
 
