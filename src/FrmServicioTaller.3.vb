@@ -59,18 +59,20 @@ Partial Public Class FrmServicioTaller
 
 
                 ' A line with zero ordered quantity is shaded silver. Otherwise the row gets a
-                ' white background.
+                ' white background, unless it was marked dark red above.
                 If CDec(Rs("Pedida")) = 0 Then
                     GridArti.Rows(GridArti.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Silver
-                Else
+                ElseIf GridArti.Rows(GridArti.Rows.Count - 1).DefaultCellStyle.BackColor <> Color.DarkRed Then
                     GridArti.Rows(GridArti.Rows.Count - 1).DefaultCellStyle.BackColor = Color.White
                 End If
 
             End While
         End If
         Me.Cursor = Cursors.Default
+        Rs.Close()
         Exit Sub
 Err_RellenaGrid:
+        If Rs IsNot Nothing Then Rs.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGridPedidosArti)")
     End Sub
@@ -124,7 +126,7 @@ Err_RellenaGrid:
                                          Rs("Iva"),
                                          Rs("ImpIvaPrecioVenta"),
                                          Rs("SubtotalPrecioVenta"),
-                                         Format(Rs("fum"), "dd/MM/yyyy hh:mm:ss"),
+                                         Format(Rs("fum"), "dd/MM/yyyy HH:mm:ss"),
                                          Trim(Rs("Id_Usuario")),
                                          Rs("Pedido")
                                     )
@@ -138,6 +140,7 @@ Err_RellenaGrid:
 
         Exit Sub
 Err_RellenaGrid:
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         Cmd = Nothing
         Me.Cursor = Cursors.Default
