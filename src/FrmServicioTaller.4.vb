@@ -120,7 +120,7 @@ Partial Public Class FrmServicioTaller
 
 mError:
         ActualizaAutorizacion = False
-        Trans.Rollback() 'Deshacemos los datos
+        If Trans IsNot Nothing Then Trans.Rollback() 'Deshacemos los datos
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error al intentar actualizar el estatus de la Solicitud de Autorizacion del pedido Taller)")
     End Function
 
@@ -270,6 +270,7 @@ mError:
         Exit Function
 mError:
         Me.Cursor = Cursors.Default
+        If Reader_Rep IsNot Nothing Then Reader_Rep.Close()
         Buscar_Rep = Nothing : Reader_Rep = Nothing
         CargarDatosReporte = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReportePedidos)")
