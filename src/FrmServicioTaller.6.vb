@@ -281,7 +281,7 @@ Partial Public Class FrmServicioTaller
                                        FormatNumber(Rs("CostoNeto"), 2),
                                        FormatNumber(Rs("PrecioVentaNeto"), 2),
                                        Rs("Estatus"),
-                                       Format(Rs("fum"), "dd/MM/yyyy hh:mm:ss"),
+                                       Format(Rs("fum"), "dd/MM/yyyy HH:mm:ss"),
                                        Rs("Es_propia"),
                                        Rs("TipoCaso"),
                                        Rs("EstatusCaso"))
@@ -360,9 +360,9 @@ Partial Public Class FrmServicioTaller
 
 
                 ' This runs last, so the first four cells keep a white background whatever colour
-                ' the row gets.
+                ' the row gets, except cell 1 of an order whose case is 0.
                 GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(0).Style.BackColor = Color.White
-                GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(1).Style.BackColor = Color.White
+                If Trim(Rs("caso")) <> "0" Then GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(1).Style.BackColor = Color.White
                 GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(2).Style.BackColor = Color.White
                 GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(3).Style.BackColor = Color.White
 
@@ -386,6 +386,7 @@ Partial Public Class FrmServicioTaller
         Exit Sub
 
 ErrorGrid:
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         CMD = Nothing
         Cursor = Cursors.Default
