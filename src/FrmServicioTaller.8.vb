@@ -67,7 +67,7 @@ Partial Public Class FrmServicioTaller
                 ServicioFacturadoCompleto = False
             Loop
         Else
-            ServicioFacturadoCompleto = True
+            ServicioFacturadoCompleto = Not dReader2.HasRows
         End If
 L0:
         dReader2.Close()
@@ -78,6 +78,8 @@ L0:
         dReader = Nothing
         Exit Function
 L1:
+        If dReader2 IsNot Nothing Then dReader2.Close()
+        If dReader IsNot Nothing Then dReader.Close()
         Cmd = Nothing
         dReader = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error al Verificar Serivicio Facturado Completo")
@@ -203,7 +205,7 @@ L1:
 
         ' The concept comes from txtConcepto here, while the transfer order asks for it in a
         ' prompt.
-        If InsertaPedido(TipoPedido.Trim, TipoPedido, Me.txtConcepto.Text) = True Then
+        If InsertaPedido(TipoPedido.Trim, "ALMACEN", Me.txtConcepto.Text) = True Then
             MsgBox("El Pedido " & Trim(sPedido) & "  De Tipo " & TipoPedido.Trim & " de Servicio Ha Sido Dado De Alta ", MsgBoxStyle.Information, "Pedido De Servicio")
             Me.Cursor = Cursors.Default
             CmdAgregaArticulos.Enabled = True
