@@ -192,6 +192,8 @@ Partial Module VOficina
                 End If
 
             End If
+            rsSaldo.Close()
+            rsSaldo = Nothing
 
 
         End If
@@ -313,7 +315,7 @@ Partial Module VOficina
         Mensaje = Mensaje & "'" & DuplicaApostrofes(Empresa) & "'" & ","
         Mensaje = Mensaje & "'" & DuplicaApostrofes(Sucursal) & "'" & ","
         Mensaje = Mensaje & "'" & Format(MiReader("Fecha"), "yyyy") & "'" & ","
-        Mensaje = Mensaje & "'" & Format(MiReader("Fecha"), "yyyy/MM/dd") & ","
+        Mensaje = Mensaje & "'" & Format(MiReader("Fecha"), "yyyy/MM/dd") & "'" & ","
         Mensaje = Mensaje & "'PASIVO'" & ","
         Mensaje = Mensaje & "'" & ClaveDe_Afectacion & "'" & ","
         Mensaje = Mensaje & "'" & TipoMovimientoFinancieroFlete & "'" & ","
@@ -375,11 +377,11 @@ Partial Module VOficina
         Mensaje = Mensaje & "'0'" & ","
         Mensaje = Mensaje & "'0'" & ","
         Mensaje = Mensaje & "'0'" & ","
-        Mensaje = Mensaje & "'0,"
         Mensaje = Mensaje & "'0'" & ","
         Mensaje = Mensaje & "'0'" & ","
         Mensaje = Mensaje & "'0'" & ","
-        Mensaje = Mensaje & "'0,"
+        Mensaje = Mensaje & "'0'" & ","
+        Mensaje = Mensaje & "'0'" & ","
         ' The VAT rate is stored only when the movement carries VAT.
         If MiReader("ivacosto") > 0 Then
             Mensaje = Mensaje & Valor(Glb_Iva)
@@ -560,6 +562,7 @@ Partial Module VOficina
         Return True
 ' Any runtime error in the body ends here, including a null or badly typed column in a conversion.
 L4:
+        If Not MiReader Is Nothing Then MiReader.Close()
         MsgBox("Error al Actualizar Pasivo", MsgBoxStyle.Critical, "Error al Actualizar Pasivo")
         Return False
     End Function
