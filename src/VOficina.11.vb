@@ -373,6 +373,7 @@ Err_Inserta:
 
         If Mid(CveTipo, 1, 1) = "1" Then  ' entradas
             BndActProm = True
+            BndActCosto = True
 
             Sql = ""
             Sql = Sql & " saldocosto = " & VarSaldoCosto & ","
