@@ -305,6 +305,7 @@ Err_Renamed:
                         Case "DEVPRO" : p_DevProveedor = False
                         Case "TRAENV" : p_TraspasoEnv = False
                         Case "TRAREC" : p_Traspaso = False
+                        Case "SALIDA" : p_Salida = False
                         Case "MERMAS" : p_Mermas = False
                         Case "VENTA" : p_Ventas = False
                         Case "AJUSTE" : p_Ajustes = False
@@ -331,6 +332,7 @@ Err_Renamed:
 
         Exit Sub
 Err_Renamed:
+        If drcTipos IsNot Nothing AndAlso Not drcTipos.IsClosed Then drcTipos.Close()
         MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Error al Rellenar Grupos")
     End Sub
 
@@ -405,6 +407,7 @@ Err_Renamed:
         Exit Function
 Err_Renamed:
 
+        If drcsaldo IsNot Nothing AndAlso Not drcsaldo.IsClosed Then drcsaldo.Close()
         MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Error al Buscar Saldos Anteriores")
     End Function
 
