@@ -175,7 +175,7 @@ Error_:
         CmdLocal = CmdLocal + " and p.id_empresa=@Id_Empresa and p.id_sucursal =@Id_Sucursal"
 
         CmdLocal = CmdLocal + " Select E.CostoProm , E.Existencia,        "
-        CmdLocal = CmdLocal + " (@CantPedidaTaller + @CantPedida) as Fincada "
+        CmdLocal = CmdLocal + " (COALESCE(@CantPedidaTaller, 0) + COALESCE(@CantPedida, 0)) as Fincada "
         CmdLocal = CmdLocal + " From Existencias E                        "
         CmdLocal = CmdLocal & " Where E.Id_Empresa    = @Id_Empresa     "
         CmdLocal = CmdLocal & " And E.Tienda          = (Select Clave         "
@@ -214,6 +214,7 @@ Error_:
         Cmd5 = Nothing
         Exit Function
 Error_:
+        If Not IsNothing(Registro) Then Registro.Close()
         TraerValorArticuloAlmacen = 0
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerValorArticuloAlmacen )")
     End Function
