@@ -330,7 +330,7 @@ ErrorTrae:
         Sql = ""
         Sql = Sql & " Select CoalEsce (Count(*),0) As Cuenta, "
         Sql = Sql & " Cve_Documento,    "
-        Sql = Sql & " Cve_Movimiento    "
+        Sql = Sql & " Cve_Movimiento, Max(Cve_Aplico) As Cve_Aplico "
         Sql = Sql & " From NetCliAplicacion     "
         Sql = Sql & " Where Cve_Documento   = @Cve_Documento "
         Sql = Sql & " Or Cve_Aplico         = @Cve_Documento "
@@ -358,6 +358,7 @@ ErrorTrae:
         Exit Function
 
 TieneAplicacion:
+        If Dtr IsNot Nothing AndAlso Not Dtr.IsClosed Then Dtr.Close()
         Cmd = Nothing
         DocumentoClienteNetTieneAplicacion = -1
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error al checar aplicaciones del documento ")
@@ -376,7 +377,7 @@ TieneAplicacion:
         Dim Sql As String = ""
         Sql = Sql & " Select CoalEsce(Count(*),0) As Cuenta,   "
         Sql = Sql & " Cve_Documento,            "
-        Sql = Sql & " Cve_Movimiento            "
+        Sql = Sql & " Cve_Movimiento, Max(Cve_Aplico) As Cve_Aplico "
         Sql = Sql & " From NetProAplicacion     "
         Sql = Sql & " Where Cve_Documento   = @Cve_Documento "
         Sql = Sql & " Or Cve_Aplico         = @Cve_Documento "
@@ -393,6 +394,7 @@ TieneAplicacion:
             Else
                 Cve_Movimiento = Trim(Dtr!Cve_Documento)
             End If
+            DocumentoProveedorNetTieneAplicacion = 1
         End If
 
         Dtr.Close()
@@ -663,7 +665,11 @@ TieneAplicacion:
 
         Sql = " Update Clientes Set "
         Sql = Sql & " Saldo = saldo + " & Val(Cargo) & " - " & Val(Abono)
-        Sql = Sql & " Where Id_Cliente = '" & id_cliente & "' "
+        Sql = Sql & " Where Id_Cliente = @id_cliente "
+
+        Dim CmdCliente As New SqlCommand(Sql, Glb_cnnServer)
+        CmdCliente.Parameters.AddWithValue("@id_cliente", id_cliente)
+        CmdCliente.ExecuteNonQuery()
 
         pubActSaldoCLIOFI = RecAfe
     End Function
