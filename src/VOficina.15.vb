@@ -164,6 +164,7 @@ Err_Renamed:
         Dim Bien As Boolean
         Dim Reintentos As Integer = 0
         Dim Folio As Long = 0
+        Dim MyData As SqlClient.SqlDataReader = Nothing
 
         On Error GoTo Err_Renamed
 
@@ -184,7 +185,6 @@ Err_Renamed:
             MyCmd.Parameters.AddWithValue("@Id_Sucursal", Trim(VarId_Sucursal))
             MyCmd.Parameters.AddWithValue("@Serie", Trim(VarSerie))
             MyCmd.Parameters.AddWithValue("@CliPro", Trim(VarCliPro))
-            Dim MyData As SqlClient.SqlDataReader
             MyData = MyCmd.ExecuteReader
 
             If MyData.HasRows = False Then
@@ -272,6 +272,7 @@ Err_Renamed:
         Return Folio
 
 Err_Renamed:
+        If MyData IsNot Nothing AndAlso Not MyData.IsClosed Then MyData.Close()
         MsgBox(Err().Description, MsgBoxStyle.Critical, "Error ( sp_NetIncTipoDoctosOFI )")
         Sp_NetIncTipoDoctosOFI = 0
     End Function
