@@ -404,6 +404,9 @@ L0_TotalizaDocumentoNetFacturacion:
             Sql += " From PedidosControlDet Where id_Empresa = PedidosControl.Id_Empresa And Pedido = PedidosControl.Pedido ),  "
             Sql += " Neto		= (Select CoalEsce(Sum(Total),0)             "
             Sql += " From PedidosControlDet Where id_Empresa = PedidosControl.Id_Empresa And Pedido = PedidosControl.Pedido )   "
+            Sql += " Where PedidosControl.id_empresa  = @Id_Empresa    "
+            Sql += " And   PedidosControl.Id_Sucursal = @Id_Sucursal   "
+            Sql += " And   PedidosControl.Pedido      = @Pedido     "
 
             Sql1 = ""
             Sql1 += " Update PedidosTiendaControl Set    "
