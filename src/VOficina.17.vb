@@ -42,6 +42,7 @@ Partial Module VOficina
         Exit Function
 CatchDame:
         Cmd = Nothing
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         ' An error also yields "", so callers cannot tell a failure from a document that was not
         ' found.
@@ -80,7 +81,7 @@ CatchDame:
         If Dr.HasRows Then
             ' Only the first matching row is read; any further rows are ignored.
             Dr.Read()
-            DameNetCliSaldoDocumento = Dr!SaldoDocto
+            If Not IsDBNull(Dr!SaldoDocto) Then DameNetCliSaldoDocumento = Dr!SaldoDocto
             Dr.Close()
             Dr = Nothing
             Cmd = Nothing
@@ -119,7 +120,7 @@ CatchDame:
         DameNetProSaldoDocumento = 0
         If Dr.HasRows Then
             Dr.Read()
-            DameNetProSaldoDocumento = Dr!SaldoDocto
+            If Not IsDBNull(Dr!SaldoDocto) Then DameNetProSaldoDocumento = Dr!SaldoDocto
             Dr.Close()
             Dr = Nothing
             Cmd = Nothing
@@ -302,6 +303,7 @@ Catch2:
         Exit Function
 Catch2:
         Cmd = Nothing
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         TraeDatosEmpresa = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraeDatosEmpresa )")
@@ -424,6 +426,7 @@ Catch2:
         End If
         Exit Function
 ErrorLoad:
+        If Dr IsNot Nothing Then Dr.Close()
         TraeDatosProveedor = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraeDatosProveedor )")
     End Function
