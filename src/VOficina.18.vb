@@ -395,7 +395,8 @@ ErrIn:
         If loForm Is Nothing Then
             ' Regresa la nueva instancia de la clase indicada. 
             Try
-                With lsAssembly.CreateInstance(vsNombre)
+                loForm = CType(lsAssembly.CreateInstance(vsNombre), Form)
+                With loForm
                     .MdiParent = MDIPrincipal
                     .FormBorderStyle = Windows.Forms.FormBorderStyle.None
                     .Dock = DockStyle.Fill
@@ -467,10 +468,10 @@ ErrRCombExpa:
             While (Rs.Read() = True)
                 TraeCtaGastoxDepto = Rs("campo1")
             End While
-            Rs.Close()
-            M = Nothing
-            Rs = Nothing
         End If
+        Rs.Close()
+        M = Nothing
+        Rs = Nothing
 
         Exit Function
 ErrCGxD:
@@ -503,10 +504,10 @@ ErrCGxD:
             While (Rs.Read() = True)
                 TraeCtaEmpleado = Rs("campo1")
             End While
-            Rs.Close()
-            M = Nothing
-            Rs = Nothing
         End If
+        Rs.Close()
+        M = Nothing
+        Rs = Nothing
 
         Exit Function
 ErrCGxD:
@@ -739,10 +740,10 @@ ErrSP_XML:
 
     Public Function DiasHab(Año As Integer, Mes As Integer, Dia As Integer) As Integer
         DiasHab = 0
-        Dim FI As Date = DateSerial(Año, Mes, 0)
+        Dim FI As Date = DateSerial(Año, Mes, 1)
         Dim FF As Date = DateSerial(Año, Mes, Dia)
 
-        While FI <> FF
+        While FI <= FF
             If FI.DayOfWeek <> DayOfWeek.Sunday Then
                 'es lunes - sabado
                 DiasHab = DiasHab + 1
@@ -753,7 +754,7 @@ ErrSP_XML:
 
     Public Function DiasHab(Año As Integer, Mes As Integer) As Integer
         DiasHab = 0
-        Dim FI As Date = DateSerial(Año, Mes, 0)
+        Dim FI As Date = DateSerial(Año, Mes, 1)
         Dim FF As Date = DateSerial(Año, Mes + 1, 0)
         If FF < Now Then
             glb_iDiaHabil_Mes = DiasHab
@@ -761,14 +762,14 @@ ErrSP_XML:
             glb_iDiaHabil_Mes = 0
         End If
 
-        While FI <> FF
+        While FI <= FF
             If FI.DayOfWeek <> DayOfWeek.Sunday Then
                 'es lunes - sabado
                 DiasHab = DiasHab + 1
             End If
 
-            FI = FI.AddDays(1)
             If FI <= Now Then glb_iDiaHabil_Mes = DiasHab
+            FI = FI.AddDays(1)
         End While
     End Function
 
