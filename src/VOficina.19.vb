@@ -96,7 +96,7 @@ Partial Module VOficina
         Dim diff As Double = Math.Abs(roundedValue - value * factor)
         Dim remainder As Double = Math.Floor(value * factor * 10) Mod 10
 
-        If diff < 0.5 AndAlso roundedValue Mod 2 = 0 AndAlso remainder = 5 Then
+        If diff = 0.5 AndAlso Math.Floor(value * factor) Mod 2 = 0 AndAlso remainder = 5 Then
             roundedValue = Math.Floor(value * factor) ' Redondea hacia abajo si el valor anterior es par
         End If
 
