@@ -378,9 +378,8 @@ hayerror:
         If UCase(Trim(Tipo)) <> "TODOS" And UCase(Trim(Tipo)) <> "TODAS" Then
             cadSql += " And Tipo = @Tipo   "
         End If
-        ' Depto is compared untrimmed here but bound trimmed below, so " 00" is used as a
-        ' department filter.
-        If Depto <> "00" Then
+        ' Depto is compared trimmed here and bound trimmed below, so " 00" means all departments.
+        If Trim(Depto) <> "00" Then
             cadSql += " And Cve_Depto = @Depto"
         End If
 
@@ -442,7 +441,7 @@ hayerror:
         Return Cuenta + CInt(cmdPolCap.ExecuteScalar)
 hayerror:
         cmd = Nothing
-        CuentaContableSePuedeEliminar = 0
+        CuentaContableSePuedeEliminar = 1
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( CuentaContableSePuedeEliminar )")
         Exit Function
     End Function
