@@ -32,6 +32,7 @@ Partial Module VOficina
         ' path2 is overwritten by the transform output.
         Dim path1 As String = Path.GetTempFileName()
         Dim path2 As String = Path.GetTempFileName()
+        Try
         ' Only the root element is saved, and XElement.Save writes its own XML declaration. Any
         ' declaration on XMLstring is therefore not carried into path1.
         e.Save(path1)
@@ -598,6 +599,12 @@ Partial Module VOficina
         ' Everything between them comes from the templates applied to Comprobante and its
         ' children.
         Return cadenaoriginal
+        Catch
+            ' The temporary files are removed before the error is passed on.
+            File.Delete(path1)
+            File.Delete(path2)
+            Throw
+        End Try
 
     End Function
 
