@@ -70,6 +70,7 @@ Partial Module VOficina
         Reader = Nothing
         Exit Sub
 Err_Renamed:
+        If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
         Query = Nothing
         Reader = Nothing
         MsgBox(Err().Description, vbOKOnly, "Error ( CargaRFCEmpresas )")
@@ -379,6 +380,7 @@ Err_Renamed:
             End If
 
         Catch ex As Exception
+            If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
             Reader = Nothing
             Query = Nothing
             ChecarVersionReporte = False
@@ -413,6 +415,7 @@ Err_Renamed:
         Reader = Nothing
         Exit Function
 ErrCheck:
+        If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
         ExisteCuenta = False
         ' "00" marks failure and is never a key this function produces on success.
         DameClaveEmpresaUsuario = "00"
@@ -454,6 +457,7 @@ ErrCheck:
         Exit Function
 ' Errors return "" silently, which looks the same as a company with no row.
 ErrCheck:
+        If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
         ExisteCuenta = False
         DameFormatoReporteEmpresaUsuario = ""
 
@@ -493,6 +497,7 @@ ErrCheck:
         Exit Function
 ' Errors return "" with no message, the same as when no PDF path is found.
 ErrCheck:
+        If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
         DameRutaPDFXmlUsuario = ""
 
     End Function
@@ -536,9 +541,9 @@ ErrCheck:
 
 
     Sub CargaCentrosCostoConta(ByVal Combo As ComboBox, ByVal Empresa As String)
-        ' Errors are ignored and execution continues. A failed query leaves the combo as it was,
+        ' Errors end the fill without a message. A failed query leaves the combo as it was,
         ' or partly filled.
-        On Error Resume Next
+        On Error GoTo ErrCheck
         Dim Sql As String, Query As SqlCommand
         Dim Reader As SqlDataReader
         Sql = ""
@@ -560,6 +565,10 @@ ErrCheck:
         Query = Nothing
         Reader = Nothing
         Exit Sub
+ErrCheck:
+        If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
+        Query = Nothing
+        Reader = Nothing
     End Sub
 
     Function InsertaCentroCostoConta(ByVal Empresa As String, ByVal Tipo As String,
