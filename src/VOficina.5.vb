@@ -84,7 +84,7 @@ Err_DatosCuentaCtb:
 
 Err_ActualizaAlimCostoMes:
         Cmd = Nothing
-        NetVariables.ActualizaVistaColumnasTodos = False
+        NetVariables.ActualizaAlimCostosTodos = False
         ActualizaAlimCostoMes = False
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( ActualizaAlimCostoMes )")
     End Function
@@ -408,8 +408,8 @@ Err_ActualizaBookPRUEBASaREAL:
                 pubSaldoIni_Tes = Conexiones.Valor(Rs.Item("saldo2"))
             End If
 
-            Rs.Close()
         End If
+        Rs.Close()
 
         ''si era primero de mes ya estan las lineas de arriba ejecutadas
         If iErr2 <> 1 Then
@@ -531,7 +531,7 @@ Err_Inserta_TesMovOfi:
         sSql = sSql & " From Pro_Edocta PEC    "
         sSql = sSql & " Where Proveedor = @Proveedor   "
         sSql = sSql & " And Id_empresa  = @Id_Empresa  "
-        sSql = sSql & " And Fecha >= '" & Trim(dFecVar) & "'           "
+        sSql = sSql & " And Fecha >= '" & Format(dFecVar, "yyyy/MM/dd") & "'           "
         sSql = sSql & " And Fecha <= @Fecha            "
 
 
@@ -570,7 +570,7 @@ Err_pubSaldoFin_Pro:
         Dim Cmd1 As New SqlClient.SqlCommand("", Conexiones.Glb_cnnServer())
 
         sSql = ""
-        sSql = sSql & " Select Sum (Total) As Tot      "
+        sSql = sSql & " Select CoalEsce (Sum(Total),0) As Tot      "
         sSql = sSql & " From Pedidos "
         sSql = sSql & " Where Pedido In (" & ParametrosPedidos(Cmd1, Pedidos) & ")   "
 
