@@ -132,8 +132,8 @@ prError:
             Parametros = Nothing
             Exit Function
         End If
-        ' This returns Valor_Inicial as passed, while the stored copy was trimmed.
-        Return Valor_Inicial
+        ' This returns Valor_Inicial trimmed, the same as the stored copy.
+        Return Trim(Valor_Inicial)
 
 prError:
         PubParametroAuto = ""
