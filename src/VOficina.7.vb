@@ -35,13 +35,15 @@ Partial Module VOficina
 
       ' Errors while opening or streaming are caught here and those from building the request by
       ' the outer Try; both show the same message and return False.
+      Dim fs As System.IO.FileStream = Nothing
+      Dim ReqStr As System.IO.Stream = Nothing
       Try
         Dim intLength As Integer
         Dialogo += " Voy a realizar: fs = infoFichero.OpenRead()"
-        Dim fs As System.IO.FileStream = infoFichero.OpenRead()
+        fs = infoFichero.OpenRead()
         Dialogo += " He realizado: fs = infoFichero.OpenRead()"
 
-        Dim ReqStr As System.IO.Stream = FtpWebRequest1.GetRequestStream
+        ReqStr = FtpWebRequest1.GetRequestStream
         intLength = fs.Read(bytBuffer, 0, intBufferLength)
         ' Read returns 0 only at end of file, so an empty file opens the stream and writes
         ' nothing.
@@ -57,6 +59,9 @@ Partial Module VOficina
       Catch ex As System.Exception
         MsgBox(ex.Message & vbCr & Dialogo, MsgBoxStyle.Critical, "Error al Actualizar Reportes en el Servidor FTP")
         subirFichero = False
+      Finally
+        If fs IsNot Nothing Then fs.Close()
+        If ReqStr IsNot Nothing Then ReqStr.Close()
       End Try
 
     Catch ex As System.Exception
@@ -120,6 +125,7 @@ Partial Module VOficina
     Return AutorizaArea
 Err_Renamed:
     ' After an error the function returns its default, False, so a failed check denies.
+    If Rs IsNot Nothing AndAlso Not Rs.IsClosed Then Rs.Close()
     MsgBox(Err.Description, MsgBoxStyle.Critical, "Error al validar seguridad de areas por usuario en la tabla 'areas_parapago")
   End Function
 
