@@ -324,7 +324,7 @@ Partial Module VOficina
                         Cad_Aux = "*** NO EXISTE ***"
                     Else
                         sdr.Read()
-                        Cad_Aux = Cad_Aux & Trim(sdr("cuentactb1")) & Orden
+                        Cad_Aux = Cad_Aux & Trim(sdr("cuentactb1") & "") & Orden
                         sdr.Close() : sdr = Nothing : Cmd = Nothing
                     End If
 
@@ -380,12 +380,12 @@ Partial Module VOficina
                         ' Digit 3 picks Cuenta3 and 2 picks Cuenta2; any other digit falls back to
                         ' Cuenta1.
                         If Mid(Trim(LCase(CadAux2)), 8, 1) = "3" Then
-                            Cad_Aux = Cad_Aux & Trim(sdr("cuenta3")) & Orden
+                            Cad_Aux = Cad_Aux & Trim(sdr("cuenta3") & "") & Orden
                         Else
                             If Mid(Trim(LCase(CadAux2)), 8, 1) = "2" Then
-                                Cad_Aux = Cad_Aux & Trim(sdr("cuenta2")) & Orden
+                                Cad_Aux = Cad_Aux & Trim(sdr("cuenta2") & "") & Orden
                             Else
-                                Cad_Aux = Cad_Aux & Trim(sdr("cuenta1")) & Orden
+                                Cad_Aux = Cad_Aux & Trim(sdr("cuenta1") & "") & Orden
                             End If
                         End If
                         sdr.Close() : sdr = Nothing : Cmd = Nothing
@@ -499,7 +499,7 @@ Partial Module VOficina
                             Bandera = False
                         Else
                             sdr2.Read()
-                            Cad_Aux = sdr2("cuenta")
+                            Cad_Aux = sdr2("cuenta") & ""
                             sdr2.Close() : sdr2 = Nothing : Cmd2 = Nothing
                         End If
                     End If
