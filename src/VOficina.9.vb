@@ -93,8 +93,8 @@ Err_Traerid:
                     DiaC = Dia2 - DiaSem
                 End If
             End If
-            If DiaC > 0 Then
-                If DiasParaPG > 0 Then
+            If Dia2 > 0 Then
+                If Dia1 > 0 Then
                     If DiaC < DiasParaPG Then
                         DiasParaPG = DiaC
                     End If
@@ -169,6 +169,7 @@ Err_Traerid:
         Exit Sub
 
 Err_Operaciones:
+        If sm_RegDat IsNot Nothing AndAlso Not sm_RegDat.IsClosed Then sm_RegDat.Close()
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error al Rellenar Combo de Operaciones")
     End Sub
     Function pubUltFechaMes(ByVal Mes As Integer, ByVal Año As Integer) As Date
@@ -221,6 +222,7 @@ Err_Operaciones:
         Exit Function
 
 Err_DameNomfam:
+        If sm_RegDat IsNot Nothing AndAlso Not sm_RegDat.IsClosed Then sm_RegDat.Close()
         sm_ComDat = Nothing
         sm_RegDat = Nothing
         DameNombreFamilia = ""
@@ -263,6 +265,7 @@ Err_DameNomfam:
         Exit Function
 
 Err_DameCuenta:
+        If sm_RegDat IsNot Nothing AndAlso Not sm_RegDat.IsClosed Then sm_RegDat.Close()
         sm_ComDat = Nothing
         sm_RegDat = Nothing
         DameCuentaConsumoFamilia = ""
@@ -286,7 +289,7 @@ Err_DameCuenta:
         strValores += " And Articulo      = @Articulo  "
         strValores += " And Tienda        = @Tienda    "
 
-        Dim cmdComLoc = New SqlClient.SqlCommand(strValores, Glb_cnnServer)
+        Dim cmdComLoc = New SqlClient.SqlCommand(strValores, Glb_cnnServer, Transa)
         cmdComLoc.Parameters.AddWithValue("@Id_Empresa", Trim(Empresa))
         cmdComLoc.Parameters.AddWithValue("@Articulo", Trim(Articulo))
         cmdComLoc.Parameters.AddWithValue("@Tienda", Trim(Tienda))
@@ -322,10 +325,12 @@ Err_DameCuenta:
                     rdrReader = Nothing
                     Exit Function
                 Else
+                    rdrReader.Close()
                     Return True
                 End If
 
             Else
+                rdrReader.Close()
                 Return False
             End If
         Else
