@@ -74,8 +74,8 @@ Partial Module VOficina
         Sql = Sql & " Update PolizasCaptura Set                 "
         Sql = Sql & " Estatus   = '" & Estatus & "',            "
         Sql = Sql & " Renglones = '" & CStr(Renglones) & "',       "
-        Sql = Sql & " Debe      = '" & FormatNumber(TotDebe, 2) & "', "
-        Sql = Sql & " Haber     = '" & FormatNumber(TotHaber, 2) & "' "
+        Sql = Sql & " Debe      = '" & TotDebe.ToString("0.00", System.Globalization.CultureInfo.InvariantCulture) & "', "
+        Sql = Sql & " Haber     = '" & TotHaber.ToString("0.00", System.Globalization.CultureInfo.InvariantCulture) & "' "
         Sql = Sql & " Where Poliza = @Poliza"
 
         Dim Cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(Sql, Glb_cnnServer(), Transa)
