@@ -110,6 +110,9 @@ Partial Public Class frmAbcCasos
         'EL default es que nos muestre los informes de los últimos 30 días  
         DpFechaIni.Value = Format(DateAdd(DateInterval.Day, -30, Date.Today), "dd/MM/yyyy")
 
+        'llenamos los tipos de actividad 
+        CargaTiposActividadesCRM(LstTiposActividades)
+
         ' With no items, setting SelectedIndex to 0 would throw, so the list is only touched when
         ' it holds at least one entry.
         If LstTiposActividades.Items.Count >= 1 Then
@@ -145,8 +148,6 @@ Partial Public Class frmAbcCasos
             RellenaGrid()
 
         End If
-        'llenamos los tipos de actividad 
-        CargaTiposActividadesCRM(LstTiposActividades)
 
     End Sub
 
