@@ -81,9 +81,9 @@ Partial Public Class frmAbcCasos
                     sSql = sSql + " And Casos.Caso = '" + Trim(TxtFiltro.Text).Replace("'", "''") + "'"
                     Return sSql
                 Else
-                    ' The text is compared as a number. A filter of 0 matches the folio exactly;
+                    ' A numeric filter of 0 matches the folio exactly;
                     ' any other value matches folios that end with it, so "15" finds "A0015".
-                    If TxtFiltro.Text = 0 Then
+                    If IsNumeric(TxtFiltro.Text) AndAlso TxtFiltro.Text = 0 Then
                         sSql = sSql + " And Casos.id_FolioServicio ='" + Trim(TxtFiltro.Text).Replace("'", "''") + "'"
                     Else
                         sSql = sSql + " And Casos.id_FolioServicio like '%" + Trim(TxtFiltro.Text).Replace("'", "''") + "'"
@@ -173,7 +173,7 @@ Partial Public Class frmAbcCasos
                               Trim(sResponsableMecanico), _
                               Trim(Rec!ChecaVence), _
                               Format(Rec!FechaVence, "dd/MM/yyyy"), _
-                               Trim(Rec!UsuarioGenera), _
+                               Trim(Rec!UsuarioGenera.ToString), _
                               Format(Rec!fum, "dd/MM/yyyy hh:mm:ss"), _
                               Rec!Genera)
 
@@ -245,6 +245,7 @@ Partial Public Class frmAbcCasos
         cmm = Nothing
         Exit Sub
 ErrorRelleno:
+        If Rec IsNot Nothing Then Rec.Close()
         Rec = Nothing
         cmm = Nothing
         Me.Cursor = Cursors.Default
@@ -311,9 +312,11 @@ ErrorRelleno:
                 End If
             End While
         End If
+        Rec.Close()
         Cursor = Cursors.Default
         Exit Sub
 ErrGrid:
+        If Rec IsNot Nothing Then Rec.Close()
         Cursor = Cursors.Default
         MsgBox(Err.Description, , "Error (RellenaGridPedidosArti)")
     End Sub
@@ -338,6 +341,7 @@ ErrGrid:
         Dim cmm As New SqlCommand(sSql, Glb_cnnServer)
         Dim Rec As SqlDataReader = cmm.ExecuteReader
         Dim nCuentaReg As Integer = 0
+        Try
 
         Cursor = Cursors.WaitCursor
         GridActividades.Rows.Clear()
@@ -369,8 +373,10 @@ ErrGrid:
         GridActividades.Rows(GridActividades.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightCyan
         ' Each grid fill overwrites the form title, so the last fill called sets it.
         Me.Text = My.Application.Info.ProductName & " (" & nCuentaReg & ") Llamadas Encontradas "
+        Finally
         Me.Cursor = Cursors.Default
         Rec.Close()
+        End Try
         Rec = Nothing
         cmm = Nothing
     End Sub
