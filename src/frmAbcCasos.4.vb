@@ -42,7 +42,7 @@ Partial Public Class frmAbcCasos
         lblEstatus.Text = ""
         DpFechaVence.Value = CDate(Format(Date.Today, "dd/MM/yyyy"))
         TxtUsuario.Text = Trim(Glb_Usuario)
-        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         ChkVence.Checked = False
         lblTipo.Text = ""
         EstatusCaso = ""
@@ -63,6 +63,11 @@ Partial Public Class frmAbcCasos
         TxtpvSubtotal.Text = FormatCurrency(0, 2)
         txtpvImpuestos.Text = FormatCurrency(0, 2)
         TxtpvTotal.Text = FormatCurrency(0, 2)
+        txtCSubtotal.Text = FormatCurrency(0, 2)
+        txtCImpuestos.Text = FormatCurrency(0, 2)
+        txtCTotal.Text = FormatCurrency(0, 2)
+        txtEstatusServicio.Text = ""
+        GridMO.Rows.Clear()
         txtTotalHrs.Text = 0
 
     End Sub
@@ -167,6 +172,7 @@ Partial Public Class frmAbcCasos
         Lector = Nothing
         Exit Function
 L8:
+        If Lector IsNot Nothing Then Lector.Close()
         Comando = Nothing
         Lector = Nothing
         TraerDatosFolioCaso = False
@@ -232,7 +238,7 @@ L8:
         SqlStr = SqlStr & " COALESCE(x.Articulos,0) AS Articulos, COALESCE(x.Cantidad,0) AS Cantidad, COALESCE(x.ImpC,0) AS ImpC, COALESCE(x.ImpP,0) AS ImpP, COALESCE(x.Renglones,0) AS Renglones, COALESCE(x.SubtotalC,0) AS SubtotalC, COALESCE(x.SubtotalP,0) AS SubtotalP, COALESCE(x.TotC,0) AS TotC, COALESCE(x.TotP,0) AS  TotP,"
         ' Each log row's minutes are turned into hours rounded to two places before summing; for
         ' example, 90 minutes gives 1.50. With no log rows the sum is NULL, and COALESCE shows 0.
-        SqlStr = SqlStr & " COALESCE((Select sum( round(convert(decimal(5,2), datediff(MINUTE ,B.HrInicio,        B.HrFin)) /60,2)) "
+        SqlStr = SqlStr & " COALESCE((Select sum( round(convert(decimal(10,2), datediff(MINUTE ,B.HrInicio,        B.HrFin)) /60,2)) "
         SqlStr = SqlStr & " From Bitacora B  where B.Servicio =R.movimiento),0) as HR_MO,R.Estatus as EstatusServicio "
         SqlStr = SqlStr & " From Maquinaria M            "
         SqlStr = SqlStr & " inner join  Clientes C on M.id_cliente            = C.Id_cliente         "
@@ -294,6 +300,7 @@ L8:
                 RellenaGridPedidosArti(txtServicio.Text)
             End While
         End If
+        Lector.Close()
     End Sub
 
     Private Sub CmdNuevo_Click(sender As Object, e As EventArgs) Handles CmdNuevo.Click
