@@ -258,8 +258,8 @@ Partial Public Class frmInvFisicos
                             Format(lDr("FechaApertura"), "dd/MM/yyyy"), _
                             If(IsDBNull(lDr("FechaCierre")), "", Format(lDr("FechaCierre"), "dd/MM/yyyy")), _
                             Trim(lDr("Responsable")), _
-                            FormatNumber(lDr("CostoTotalSistema"), 2), _
-                            FormatNumber(lDr("CostoTotalFisico"), 2), _
+                            FormatNumber(If(IsDBNull(lDr("CostoTotalSistema")), 0, lDr("CostoTotalSistema")), 2), _
+                            FormatNumber(If(IsDBNull(lDr("CostoTotalFisico")), 0, lDr("CostoTotalFisico")), 2), _
                             FormatNumber(lDr("NumArticulos"), 2), _
                             Format(lDr("Fum"), "dd/MM/yyyy hh:mm:ss"), _
                             Trim(lDr("id_Usuario")))
@@ -311,6 +311,7 @@ Partial Public Class frmInvFisicos
 L0:
         Me.Cursor = Cursors.Default
         lcmd = Nothing
+        If lDr IsNot Nothing AndAlso Not lDr.IsClosed Then lDr.Close()
         lDr = Nothing
 
         MsgBox(Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error ( RellenaGrid )")
