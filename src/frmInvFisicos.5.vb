@@ -8,7 +8,7 @@ Partial Public Class frmInvFisicos
         ' Cells are unlocked one at a time, and only when the status is 0 and the action is 2. The
         ' black background marks the cells opened for editing.
         If iEstatusInvFisico = 0 Then
-            If GridArti.Rows.Count > 0 And AccionInvFisico = 2 Then
+            If GridArti.Rows.Count > 0 And AccionInvFisico = 2 And e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
                 If GridArti.Columns(e.ColumnIndex).Name.Trim.ToUpper = "EXISTENCIAFISICA" Then
                     GridArti.CurrentCell = GridArti.Rows(e.RowIndex).Cells("EXISTENCIAFISICA")
                     GridArti.CurrentCell.ReadOnly = False
@@ -52,12 +52,14 @@ Partial Public Class frmInvFisicos
 
         If GridArti.Rows.Count > 0 Then
 
-            Dim Description As String = GridArti.Rows(e.RowIndex).Cells("Descripcion").Value.ToString
-            ' A row whose description is "VACIO" (any case, blanks trimmed) is shown in red.
-            If UCase(Trim(Description)) = "VACIO" Then
-                GridArti.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.Red
-                GridArti.Rows(e.RowIndex).DefaultCellStyle.ForeColor = Color.White
-            End If
+            For i As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
+                Dim Description As String = Convert.ToString(GridArti.Rows(i).Cells("Descripcion").Value)
+                ' A row whose description is "VACIO" (any case, blanks trimmed) is shown in red.
+                If UCase(Trim(Description)) = "VACIO" Then
+                    GridArti.Rows(i).DefaultCellStyle.BackColor = Color.Red
+                    GridArti.Rows(i).DefaultCellStyle.ForeColor = Color.White
+                End If
+            Next
 
         End If
 
@@ -68,7 +70,7 @@ Partial Public Class frmInvFisicos
             iSelectTab = 1
             SSTab.SelectTab(TabCaptura)
         Else
-            If AccionClientes = 0 Then
+            If AccionInvFisico = 0 Then
                 iSelectTab = 1
                 SSTab.SelectTab(TabConsulta)
             End If
