@@ -167,6 +167,7 @@ Partial Public Class frmOrdenServicio
 Err_Renamed:
         ' Rows added before the error stay in the grid.
         Me.Cursor = Cursors.Default
+        If xRegistros IsNot Nothing Then xRegistros.Close()
         xComando = Nothing
         xRegistros = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
@@ -396,6 +397,7 @@ Err_Renamed:
         xRegistros = Nothing
         Exit Function
 Err_Renamed:
+        If xRegistros IsNot Nothing Then xRegistros.Close()
         xComando = Nothing
         xRegistros = Nothing
         TraerDatosOS = False
