@@ -316,6 +316,7 @@ MyErr:
                 Exit Sub
             Else
                 sDestinatarios = CopiaAVendedor.Trim & ";"
+                MyMailMessage.CC.Add(CopiaAVendedor.Trim)
                 Dim Msg As MsgBoxResult
                 Msg = MsgBox("Se enviara el correo a los suiguientes destinatarios: " & sDestinatarios, vbYesNo + MsgBoxStyle.Information, "Deseas Continuar?")
                 If Msg = vbNo Then Exit Sub
@@ -341,6 +342,7 @@ MyErr:
                     Dim Msg As MsgBoxResult
                     Msg = MsgBox("No seleccionaste ningun contacto,deseas enviar la cotizacion unicamente al vendedor?", vbYesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Envio de Correo Electronico")
                     If Msg = vbNo Then Exit Sub
+                    If CopiaAVendedor.Trim.Length > 0 Then MyMailMessage.CC.Add(CopiaAVendedor.Trim)
                 Else
                     Exit Sub
                 End If
@@ -369,6 +371,7 @@ MyErr:
 
         Exit Sub
 MyErr:
+        If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error al intentar enviar cotizacion por correo")
     End Sub
 
@@ -548,6 +551,7 @@ MyErr:
 
         Return True
 MyErr:
+        If DataID IsNot Nothing AndAlso Not DataID.IsClosed Then DataID.Close()
         DataID = Nothing
         cmd = Nothing
         TraerDatosServicio = False
@@ -592,7 +596,7 @@ MyErr:
     End Sub
 
     Private Sub TxtId_Empleado_TextChanged(sender As Object, e As EventArgs) Handles TxtId_Empleado.TextChanged
-
+        If TxtId_Empleado.Focused Then TxtNomEmpleado.Text = ""
     End Sub
 
     Private Sub cboTipoOS_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTipoOS.SelectedIndexChanged
