@@ -89,9 +89,8 @@ Public Class FrmSelArtTaldedex
             strSelect = strSelect & " And a.articulo Like @articulo"
         End If
         If Trim(txtFiltro.Text) <> "" Then
-            ' The name has to equal the filter exactly, while the supplier code matches it
-            ' anywhere in the text.
-            strSelect = strSelect & " And (a.nombre = @nombre"
+            ' The name and the supplier code both match the filter anywhere in the text.
+            strSelect = strSelect & " And (a.nombre Like @filtro"
             strSelect = strSelect & " Or a.CodigoProveedor Like @filtro )"
         End If
         strSelect = strSelect & " Order By a.articulo Asc"
@@ -114,10 +113,10 @@ Public Class FrmSelArtTaldedex
             cmdConsultas.Parameters.AddWithValue("@articulo", "%" & Trim(TxtArticulo.Text) & "%")
         End If
         If Trim(txtFiltro.Text) <> "" Then
-            cmdConsultas.Parameters.AddWithValue("@nombre", Trim(txtFiltro.Text))
             cmdConsultas.Parameters.AddWithValue("@filtro", "%" & Trim(txtFiltro.Text) & "%")
         End If
         Dim lector As SqlClient.SqlDataReader = cmdConsultas.ExecuteReader
+        Try
 
         If lector.HasRows Then
             Me.Cursor = Cursors.WaitCursor
@@ -149,7 +148,9 @@ Public Class FrmSelArtTaldedex
         Me.Cursor = Cursors.Default
 
         ' The reader must be closed before the shared connection can run another command.
-        lector.Close()
+        Finally
+            lector.Close()
+        End Try
         lector = Nothing
         cmdConsultas = Nothing
         ' Under Mono the first cell was entered before its values were set: the current row is taken now.
