@@ -168,7 +168,7 @@ L0:
                                             Trim(olRs("EstatusCaso")), Trim(olRs("UsuarioResponsable")),
                                             Trim(olRs("UsuarioGenera")), Trim(olRs("MecanicoResponsable")),
                                             Trim(olRs("PedidoMO")),
-                                            Format(olRs("fum"), "dd/MM/yyyy hh:mm:ss"), olRs("Genera"), olRs("Id_MecanicoResponsable")})
+                                            Format(olRs("fum"), "dd/MM/yyyy HH:mm:ss"), olRs("Genera"), olRs("Id_MecanicoResponsable")})
 
                 ' Only the exact trimmed text of the type gets a colour. Any other type keeps the
                 ' default cell style.
@@ -238,6 +238,7 @@ L0:
 
 ' Any error ends the fill and shows the message. Rows added up to that point stay in the grid.
 L12:
+        If olRs IsNot Nothing Then olRs.Close()
         olRs = Nothing
         osCmd = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
