@@ -33,14 +33,21 @@ Public Class frmSelContrato
 
         sSql += " Select Count(*) As Registros  "
         sSql += " from servicioscontrato E "
+        sSql += " inner join clientes C on E.id_cliente = C.id_Cliente "
+        sSql += " Where E.movimiento <> -1 "
 
         If Trim(Me.txtFiltro.Text) <> "" Then
-            sSql += " Where E.Contrato Like @Filtro"
+            sSql += " and E.Contrato Like @Filtro"
+        End If
+
+        If Trim(Me.cmbEstatus.Text) <> "TODOS" Then
+            sSql += " And E.Estatus = @Estatus"
         End If
 
         Dim Cmd As New SqlCommand(sSql, Conexiones.Glb_cnnServer)
         ' The trimmed filter is wrapped for a substring match, e.g. "AB" becomes "%AB%".
         Cmd.Parameters.AddWithValue("@Filtro", "%" & Trim(Me.txtFiltro.Text) & "%")
+        Cmd.Parameters.AddWithValue("@Estatus", Trim(Me.cmbEstatus.Text))
 
         iResultado = Cmd.ExecuteScalar
 
@@ -80,7 +87,7 @@ Public Class frmSelContrato
         Cursor = Cursors.WaitCursor
         Me.Grid.Rows.Clear()
 
-        ' The progress bar maximum comes from this count, which applies only the contract filter.
+        ' The progress bar maximum comes from this count, which applies the same filters as the grid query.
         Dim iReg As Integer = CuentaRegistros()
         Me.Barra.Maximum = iReg
         Me.Barra.Value = 0
@@ -116,6 +123,8 @@ Public Class frmSelContrato
         Me.Grid.Focus()
         Exit Sub
 Err_Datos:
+        Cursor = Cursors.Default
+        If Not Dr Is Nothing Then Dr.Close()
         Dr = Nothing
         Cmd = Nothing
         MsgBox(Err.Description, , "Error (RellenaGrid)")
