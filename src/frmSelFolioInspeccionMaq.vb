@@ -77,7 +77,7 @@ L0:
         ' Text columns are coalesced to '' so the Trim calls in the loop get strings rather than
         ' DBNull.
         cSql = cSql & " SELECT F.Serie ,F.Folio,I.Fecha,Coalesce(I.DeDir,'') as DeDir,Coalesce(I.DeCiudad,'') as DeCiudad,Coalesce(I.DeEdo,'') as DeEdo,Coalesce(I.DePais,'') as DePais,"
-        cSql = cSql & " (Select  E.NOMBRE  FROM Nom_Empleados  E WHERE E.ID_EMPLEADO = F.Id_Empleado ) AS Responsable ,"
+        cSql = cSql & " Coalesce((Select  E.NOMBRE  FROM Nom_Empleados  E WHERE E.ID_EMPLEADO = F.Id_Empleado ),'') AS Responsable ,"
         cSql = cSql & " Coalesce(I.Horas,0) as Horas,Coalesce(I.ADir,'') as ADir,Coalesce(I.ACiudad,'') as ACiudad,Coalesce(I.AEdo,'') as AEdo,Coalesce(I.APais,'') as APais,Coalesce(I.Chofer,'') as Chofer,Coalesce(I.TipoTransporte,'') as TipoTransporte,Coalesce(I.Transporte,'') as Transporte ,Coalesce(I.Placas,'') as Placas "
         cSql = cSql & " FROM Folios_InspeccionMAQ F "
         cSql = cSql & " Inner Join InspeccionMaq I on F.Serie =I.Serie and F.Folio =I.Folio "
@@ -151,6 +151,7 @@ L0:
         If Grid.CurrentCell IsNot Nothing Then Grid_CellContentClick(Grid, Nothing)
         Exit Sub
 L0:
+        If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         cmd = Nothing
         Me.Cursor = Cursors.Default
