@@ -76,9 +76,9 @@ Public Class frmSelMaquinaria
                 ' 3 rows, Maximum is 4 and Value is 3.
                 Cont += 1 : Barra.Maximum = Cont + 1 : Barra.Value = Cont
                 ' The EnServicio column counts receptions for this machine still in 'SERVICIO'
-                ' with AutorizaFactura = 0. Only a count of exactly 1 paints the row red on white;
+                ' with AutorizaFactura = 0. Any count above 0 paints the row red on white;
                 ' Accept asks for approval on any count above 0.
-                If oData("EnServicio") = 1 Then
+                If oData("EnServicio") > 0 Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Red
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.White
                 Else
@@ -97,6 +97,8 @@ Public Class frmSelMaquinaria
         ' This keeps the success path out of the error handler.
         Exit Sub
 Err_:
+        If Not oData Is Nothing AndAlso Not oData.IsClosed Then oData.Close()
+        Me.Cursor = Cursors.Default
         oData = Nothing : ClsComand = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
     End Sub
