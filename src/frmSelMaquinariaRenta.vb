@@ -108,7 +108,7 @@ Public Class frmSelMaquinariaRenta
                 ' to stay valid: after 3 rows, Maximum is 4 and Value is 3.
                 Barra.Maximum = Barra1 + 1
                 Barra.Value = Barra1
-                If LectorSQL("EnServicio") = 1 Then
+                If LectorSQL("EnServicio") > 0 Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGreen
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.DarkBlue
                 Else
@@ -140,6 +140,8 @@ Public Class frmSelMaquinariaRenta
         Exit Sub
 ' Rows added before the error stay in the grid.
 Errores:
+        Me.Cursor = Cursors.Default
+        If LectorSQL IsNot Nothing Then LectorSQL.Close()
         LectorSQL = Nothing
         Cmd = Nothing
 
