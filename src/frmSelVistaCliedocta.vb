@@ -218,6 +218,7 @@ Public Class frmSelVistaCliedocta
         Exit Function
 ' A failure shows this error and returns False. consultar then also shows its not-found message.
 L0:
+        If Not Dr Is Nothing Then Dr.Close()
         Cmd = Nothing
         Dr = Nothing
         TraerDatos = False
@@ -335,7 +336,7 @@ L0:
         Sql += " Fecha         = '" & Format(DpFecha.Value, "yyyy/MM/dd") & "',"
         Sql += " Cliente       = @Cliente,      "
         Sql += " NomFac        = @NomFac,"
-        Sql += " Fum           = '" & Format(Date.Today, "yyyy/MM/dd hh:mm:ss") & "',"
+        Sql += " Fum           = '" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "',"
         Sql += " id_Usuario    = @IdUsuario           "
         Sql += " Where Cve_Documento   = @CveDocumento    "
         ' The command runs inside Transa on the shared connection. The caller owns the commit or
