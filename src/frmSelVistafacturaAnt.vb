@@ -314,6 +314,7 @@ Public Class frmSelVistafacturaAnt
         dta_R_Pedido_Cte = Nothing
         Exit Function
 L0:
+        If dta_R_Pedido_Cte IsNot Nothing Then dta_R_Pedido_Cte.Close()
         Dta_Pedido_Cte = Nothing
         dta_R_Pedido_Cte = Nothing
         TraerDatosPedidoVenta = False
@@ -428,6 +429,7 @@ L0:
 L0:
         ' The wait cursor set above is restored on the error path as well.
         Me.Cursor = Cursors.Default
+        If dta_R_SqlDet IsNot Nothing Then dta_R_SqlDet.Close()
         dta_SqlDet = Nothing
         dta_R_SqlDet = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGridDetalle )")
