@@ -248,7 +248,7 @@ Public Class FrmAsigHerramienta
                                 Trim(reg1("id_articulo")),
                                 Trim(reg1("descripcion")),
                                 Trim(reg1("cantidad")),
-                                Format(reg1("fum"), "dd/MM/yyyy hh:mm:ss"),
+                                Format(reg1("fum"), "dd/MM/yyyy HH:mm:ss"),
                                 Trim(reg1("comentarios")),
                                 Trim(reg1("usuario")))
 
@@ -289,7 +289,7 @@ L0:
         Reset()
         TxtId_Empleado.Focus()
         ' This overwrites the date-only value set by Reset with the current date and time.
-        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         Me.Text = My.Application.Info.ProductName & " ( Nuevo Registro de Bitacora )"
     End Sub
 

@@ -311,7 +311,7 @@ Public Class FrmBitacora
                  Trim(Rs.Item("Cotizacion")),
                  Trim(Rs.Item("Factura")),
                  Trim(Rs.Item("Descripcion")),
-                 Format(Rs.Item("fum"), "dd/MM/yyyy hh:mm:ss"),
+                 Format(Rs.Item("fum"), "dd/MM/yyyy HH:mm:ss"),
                  Trim(Rs.Item("Usuario")))
 
                 J = J + 1
@@ -355,7 +355,7 @@ L0:
         TxtId_Empleado.Focus()
         ' This replaces the date set by Reset with the current time. Insertar still stores only
         ' the day.
-        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         Me.Text = My.Application.Info.ProductName & " ( Nuevo Registro de Bitacora )"
 
     End Sub

@@ -372,8 +372,8 @@ lerror:
                                 Trim(Registros("Modelo")),
                                 Trim(Registros("TipoMaquinaria")),
                                 Trim(Registros("empleado")),
-                                Format(Registros("Fecha"), "dd/MM/yyyy hh:mm:ss"),
-                                Format(Registros("fum"), "dd/MM/yyyy hh:mm:ss"),
+                                Format(Registros("Fecha"), "dd/MM/yyyy HH:mm:ss"),
+                                Format(Registros("fum"), "dd/MM/yyyy HH:mm:ss"),
                                 Trim(Registros("Id_Usuario"))
                                  )
                 ' i counts the rows read and is shown in the form title.

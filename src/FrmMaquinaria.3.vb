@@ -426,7 +426,7 @@ Merr:
                               FormatCurrency(Reg("CostoFinal"), 2),
                               Reg("Hrs_MO"),
                               Trim(Reg("UltimaUbicacion")),
-                              Format(Reg("fum"), "dd/MM/yyyy hh:mm:ss"),
+                              Format(Reg("fum"), "dd/MM/yyyy HH:mm:ss"),
                               Trim(Reg("Usuario")),
                               Trim(Reg("Comentarios")))
                 ' A purchase cost of zero or less is highlighted red; a positive cost is green.
@@ -502,8 +502,8 @@ Merr:
         CboTipoMaquinaria.SelectedIndex = 0
         ' The model list depends on both type and brand, so both are set before loading it.
         CargaModelosMaquinaria(Me.CboModelo, CboTipoMaquinaria.SelectedValue, CboMarca.SelectedValue, False)
-        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
-        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
+        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
 
         Text = My.Application.Info.ProductName & " ( Nuevo Regsitro de Maquinaria )"
         TxtId_Cliente.Focus()

@@ -67,7 +67,7 @@ Partial Public Class FrmMaquinaria
                 TxtId_Maquinaria.Text = dr.Item("Id_Maquinaria")
                 TxtUsuario.Text = Trim(dr.Item("Usuario"))
                 TxtComentarios.Text = Trim(dr.Item("Comentarios"))
-                TxtFum.Text = Format(dr.Item("Fum"), "dd/MM/yyyy hh:mm:ss")
+                TxtFum.Text = Format(dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss")
                 txtDivisionMnueva.Text = Trim(dr.Item("MNuevaDivision"))
                 txtDeptoMnueva.Text = Trim(dr.Item("MNuevaDepto"))
                 txtFamiliaMnueva.Text = Trim(dr.Item("MNuevaFamilia"))

@@ -35,7 +35,7 @@ Public Class FrmRentaMaquinaria
         ActivaControles()
         Resetear()
         ResetTABS()
-        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         Text = My.Application.Info.ProductName & " ( Nuevo Regsitro de Recepcion de Maquinaria )"
 
     End Sub
@@ -308,7 +308,7 @@ Public Class FrmRentaMaquinaria
                      Trim(dr("Marca")), _
                      Trim(dr("Modelo")), _
                      Trim(dr("Serie")), _
-                     Format(dr("fum"), "dd/MM/yyyy hh:mm:ss"), _
+                     Format(dr("fum"), "dd/MM/yyyy HH:mm:ss"), _
                      dr("Id_Usuario"))
 
                 Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.White

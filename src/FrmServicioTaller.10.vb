@@ -379,9 +379,9 @@ ManejaError:
     End Sub
 
     Private Sub dtpHrInicio_ValueChanged(sender As Object, e As EventArgs) Handles dtpHrInicio.ValueChanged
-        ' The "hh" format is the 12-hour clock, so a 14:30 value shows as 02:30 in the window
+        ' The "HH" format is the 24-hour clock, so a 14:30 value shows as 14:30 in the window
         ' title.
-        Dim dHora As String = dtpHrInicio.Value.ToString("hh", System.Globalization.CultureInfo.CurrentCulture)
+        Dim dHora As String = dtpHrInicio.Value.ToString("HH", System.Globalization.CultureInfo.CurrentCulture)
         Dim dMinuto As String = dtpHrInicio.Value.ToString("mm", System.Globalization.CultureInfo.CurrentCulture)
         Me.Text = dHora & ":" & dMinuto
 
@@ -407,7 +407,7 @@ ManejaError:
     End Sub
 
     Private Sub dtpHrFin_ValueChanged(sender As Object, e As EventArgs) Handles dtpHrFin.ValueChanged
-        Dim dHora As String = dtpHrFin.Value.ToString("hh", System.Globalization.CultureInfo.CurrentCulture)
+        Dim dHora As String = dtpHrFin.Value.ToString("HH", System.Globalization.CultureInfo.CurrentCulture)
         Dim dMinuto As String = dtpHrFin.Value.ToString("mm", System.Globalization.CultureInfo.CurrentCulture)
         Me.Text = dHora & ":" & dMinuto
 

@@ -202,7 +202,7 @@ L0:
 
                 ' Rows.Add fills columns by position, so the value order must follow the column
                 ' order of GridMaquinaria.
-                GridMaquinaria.Rows.Add(DReg!Id_Maquinaria, Trim(DReg!TipoMaquinaria), Trim(DReg!Marca), Trim(DReg!Modelo), Trim(DReg!Serie), "", "", Format(DReg!fum, "dd/MM/yyyy hh:mm:ss"), Trim(DReg!Id_Usuario), Trim(DReg!Movimiento))
+                GridMaquinaria.Rows.Add(DReg!Id_Maquinaria, Trim(DReg!TipoMaquinaria), Trim(DReg!Marca), Trim(DReg!Modelo), Trim(DReg!Serie), "", "", Format(DReg!fum, "dd/MM/yyyy HH:mm:ss"), Trim(DReg!Id_Usuario), Trim(DReg!Movimiento))
                 Cont = Cont + 1
 
             Loop
@@ -489,7 +489,7 @@ L0:
             Do While DReg.Read
                 ' Rows.Add fills columns by position, so the order of values here must follow the
                 ' designer's column order of GridServicios.
-                GridServicios.Rows.Add(Trim(DReg!Movimiento), Trim(DReg!Id_Cliente), Trim(DReg!Nombre), Trim(DReg!Contrato), Format(DReg!FechaContrato, "dd/MM/yyyy"), Trim(DReg!Concepto), DReg!NMaq, Trim(DReg!Estatus), Format(DReg!fum, "dd/MM/yyyy hh:mm:ss"), DReg!Id_Usuario)
+                GridServicios.Rows.Add(Trim(DReg!Movimiento), Trim(DReg!Id_Cliente), Trim(DReg!Nombre), Trim(DReg!Contrato), Format(DReg!FechaContrato, "dd/MM/yyyy"), Trim(DReg!Concepto), DReg!NMaq, Trim(DReg!Estatus), Format(DReg!fum, "dd/MM/yyyy HH:mm:ss"), DReg!Id_Usuario)
 
                 Select Case Trim(UCase(DReg!Estatus))
                     Case "ACTIVO"
@@ -666,7 +666,7 @@ L3:
         ' tab.
         Reset()
         ResetTABS(1)
-        Me.DpFechaContrato.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        Me.DpFechaContrato.Value = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         Me.Text = My.Application.Info.ProductName & " ( Nuevo Regsitro de Servicio por Contrato" & ")"
     End Sub
 

@@ -174,7 +174,7 @@ Partial Public Class frmAbcCasos
                               Trim(Rec!ChecaVence), _
                               Format(Rec!FechaVence, "dd/MM/yyyy"), _
                                Trim(Rec!UsuarioGenera.ToString), _
-                              Format(Rec!fum, "dd/MM/yyyy hh:mm:ss"), _
+                              Format(Rec!fum, "dd/MM/yyyy HH:mm:ss"), _
                               Rec!Genera)
 
                 Select Case Trim(Rec!TipoCaso)

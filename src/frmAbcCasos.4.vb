@@ -113,7 +113,7 @@ Partial Public Class frmAbcCasos
                 lblEstatus.Text = Trim(Lector.Item("EstatusCaso"))
                 DpFechaVence.Value = CDate(Format(Lector.Item("FechaVence"), "dd/MM/yyyy"))
                 TxtUsuario.Text = Trim(Lector.Item("Id_Usuario"))
-                TxtFum.Text = Format(Lector.Item("Fum"), "dd/MM/yyyy hh:mm:ss")
+                TxtFum.Text = Format(Lector.Item("Fum"), "dd/MM/yyyy HH:mm:ss")
 
                 txtServicio.Text = Lector.Item("ServicioTaller")
 
@@ -222,7 +222,7 @@ L8:
                    Lector.Item("HrFin"),
                    Trim(Lector.Item("Descripcion")),
                    Trim(IIf(IsDBNull(Lector.Item("Servicio")) = True, "", Lector.Item("Servicio"))),
-                   Format(Lector.Item("fum"), "dd/MM/yyyy hh:mm:ss"),
+                   Format(Lector.Item("fum"), "dd/MM/yyyy HH:mm:ss"),
                    Trim(Lector.Item("Usuario"))
                    )
             Loop

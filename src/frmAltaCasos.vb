@@ -13,7 +13,7 @@ Public Class frmAltaCasos
         RegistroTmp = RegistroTmp & "<tr><td colspan='4' align='center' width='100%' bgcolor='#40FF00'>Detalles del Nuevo Caso</td></tr>"
         RegistroTmp = RegistroTmp & "<tr>"
         RegistroTmp = RegistroTmp & "<td colspan='2'>Fecha de Creacion :</td>"
-        RegistroTmp = RegistroTmp & "<td colspan='2'>" & Format(Date.Now, "dd/MM/yyyy hh:mm:ss") & "</td>"
+        RegistroTmp = RegistroTmp & "<td colspan='2'>" & Format(Date.Now, "dd/MM/yyyy HH:mm:ss") & "</td>"
         RegistroTmp = RegistroTmp & "</tr>"
 
         RegistroTmp = RegistroTmp & "<tr>"
@@ -158,7 +158,7 @@ errHandler:
     Private Sub Reset()
         Me.TxtDescripcion.Text = ""
         Me.TxtMovimiento.Text = ""
-        Me.TxtFum.Text = Format(Date.Today, "dd/MM/yyyy hh:mm:ss")
+        Me.TxtFum.Text = Format(Date.Today, "dd/MM/yyyy HH:mm:ss")
         Me.TxtUsuario.Text = Trim(Glb_Usuario)
         Me.TxtDescripcion.Text = ""
         Me.DpFechaCreacion.Value = Format(Date.Today, "dd/MM/yyyy")

@@ -261,7 +261,7 @@ Partial Public Class frmInvFisicos
                             FormatNumber(If(IsDBNull(lDr("CostoTotalSistema")), 0, lDr("CostoTotalSistema")), 2), _
                             FormatNumber(If(IsDBNull(lDr("CostoTotalFisico")), 0, lDr("CostoTotalFisico")), 2), _
                             FormatNumber(lDr("NumArticulos"), 2), _
-                            Format(lDr("Fum"), "dd/MM/yyyy hh:mm:ss"), _
+                            Format(lDr("Fum"), "dd/MM/yyyy HH:mm:ss"), _
                             Trim(lDr("id_Usuario")))
 
                 ' Open counts are drawn gray and blue with a green status cell. Closed counts are
