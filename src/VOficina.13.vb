@@ -120,6 +120,7 @@ Salir:
         Exit Function
 
 Error_:
+        If Not IsNothing(RegMovto) Then RegMovto.Close()
         TraerCostoArticuloProveedor = 0
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerCostoArticuloProveedor )")
     End Function
@@ -240,6 +241,7 @@ Error_:
         CmdUsuario = Nothing
         Exit Function
 Error_:
+        If Not IsNothing(RegUsuario) Then RegUsuario.Close()
         CmdUsuario = Nothing
         EsSupervisor = "NO"
         MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error ( EsSupervisor )")

@@ -403,6 +403,7 @@ TieneAplicacion:
         Exit Function
 
 TieneAplicacion:
+        If Dtr IsNot Nothing AndAlso Not Dtr.IsClosed Then Dtr.Close()
         Cmd = Nothing
         DocumentoProveedorNetTieneAplicacion = -1
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error al checar aplicaciones del documento")

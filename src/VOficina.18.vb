@@ -475,7 +475,7 @@ ErrRCombExpa:
 
         Exit Function
 ErrCGxD:
-
+        If Rs IsNot Nothing Then Rs.Close()
         TraeCtaGastoxDepto = ""
 
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraeCtaGastoxDepto )")
@@ -511,7 +511,7 @@ ErrCGxD:
 
         Exit Function
 ErrCGxD:
-
+        If Rs IsNot Nothing Then Rs.Close()
         TraeCtaEmpleado = ""
 
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraeCtaEmpleado )")

@@ -157,6 +157,7 @@ Err_Renamed:
     Cmd = Nothing
     Exit Sub
 Err_Renamed:
+    If Rs IsNot Nothing AndAlso Not Rs.IsClosed Then Rs.Close()
     MsgBox(Err.Description, MsgBoxStyle.Critical, "Error al Rellenar Afectaciones Contables ")
   End Sub
 

@@ -400,6 +400,7 @@ ErrGrid:
         Dim Rec As SqlDataReader = cmm.ExecuteReader
 
         Dim nCuentaReg As Integer = 0
+        Try
 
         Cursor = Cursors.WaitCursor
         GridComentarios.Rows.Clear()
@@ -420,8 +421,10 @@ ErrGrid:
         GridComentarios.Rows.Add("", ListaImagenes.Images(6))
         GridComentarios.Rows(GridComentarios.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightCyan
         Me.Text = My.Application.Info.ProductName & " (" & nCuentaReg & ") Observaciones Encontradas "
+        Finally
         Me.Cursor = Cursors.Default
         Rec.Close()
+        End Try
         Rec = Nothing
         cmm = Nothing
     End Sub

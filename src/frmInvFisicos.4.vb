@@ -156,6 +156,7 @@ errores:
         Return BanderaCargarDatos
 ' On error the function returns False and leaves any values already copied into the controls.
 errores:
+        If OReader IsNot Nothing AndAlso Not OReader.IsClosed Then OReader.Close()
         OComm = Nothing
         OReader = Nothing
         BanderaCargarDatos = False
@@ -256,6 +257,7 @@ Salir:
 
 errores:
         Me.Cursor = Cursors.Default
+        If drGrid IsNot Nothing AndAlso Not drGrid.IsClosed Then drGrid.Close()
         cmbGrid = Nothing
         drGrid = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGridDetalle )")

@@ -170,6 +170,7 @@ MyError:
             Loop
 
         End If
+        dr.Close()
         Me.Cursor = Cursors.Default
 
         GridMO.DataSource = dtDetallePedidoMO
@@ -191,6 +192,7 @@ MyError:
         ' The cursor is restored here too because an error can occur after it was set to
         ' WaitCursor.
         Me.Cursor = Cursors.Default
+        If dr IsNot Nothing Then dr.Close()
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
     End Sub
     ''' <summary>
