@@ -329,8 +329,8 @@ Partial Module VOficina
         End If
         ' Due dates are written only for purchases ("D"). Return rows carry two fewer values.
         If Trim(Cve_FacturaInventario) = "D" Then
-            Mensaje = Mensaje & Format(FechaDeVencimiento, "yyyy/MM/dd") & ","
-            Mensaje = Mensaje & Format(FechaDeVencimiento, "yyyy/MM/dd") & ","
+            Mensaje = Mensaje & "'" & Format(FechaDeVencimiento, "yyyy/MM/dd") & "'" & ","
+            Mensaje = Mensaje & "'" & Format(FechaDeVencimiento, "yyyy/MM/dd") & "'" & ","
         End If
         Mensaje = Mensaje & "' ',"
         Mensaje = Mensaje & "'" & DuplicaApostrofes(ObservacionFactura) & "'" & ","
@@ -471,7 +471,7 @@ Partial Module VOficina
             Mensaje = Mensaje & "'" & DuplicaApostrofes(Empresa) & "'" & ","
             Mensaje = Mensaje & "'" & DuplicaApostrofes(Sucursal) & "'" & ","
             Mensaje = Mensaje & Format(MiReader("Fecha"), "yyyy") & ","
-            Mensaje = Mensaje & Format(MiReader("Fecha"), "yyyy/MM/dd") & ","
+            Mensaje = Mensaje & "'" & Format(MiReader("Fecha"), "yyyy/MM/dd") & "'" & ","
             Mensaje = Mensaje & "'PASIVO'" & ","
             Mensaje = Mensaje & "'" & ClaveDe_Afectacion & "'" & ","
             Mensaje = Mensaje & "'" & TipoMovFinanciero & "'" & ","
@@ -480,8 +480,8 @@ Partial Module VOficina
             Cve_Flete = "FL-" & MiReader("talon")
             Mensaje = Mensaje & "'" & DuplicaApostrofes(Cve_Flete) & "',"
             If Trim(Cve_FacturaInventario) = "D" Then
-                Mensaje = Mensaje & Format(FechaDeVencimiento, "yyyy/MM/dd") & ","
-                Mensaje = Mensaje & Format(FechaDeVencimiento, "yyyy/MM/dd") & ","
+                Mensaje = Mensaje & "'" & Format(FechaDeVencimiento, "yyyy/MM/dd") & "'" & ","
+                Mensaje = Mensaje & "'" & Format(FechaDeVencimiento, "yyyy/MM/dd") & "'" & ","
             End If
 
             Mensaje = Mensaje & "' ',"
@@ -563,6 +563,7 @@ Partial Module VOficina
 ' Any runtime error in the body ends here, including a null or badly typed column in a conversion.
 L4:
         If Not MiReader Is Nothing Then MiReader.Close()
+        If Not Rs Is Nothing Then Rs.Close()
         MsgBox("Error al Actualizar Pasivo", MsgBoxStyle.Critical, "Error al Actualizar Pasivo")
         Return False
     End Function

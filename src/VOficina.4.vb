@@ -693,12 +693,12 @@ ErrCheck:
         Query = New SqlCommand(Sql, Conexiones.Glb_cnnServer) ''GLOBAL
         Query.Parameters.AddWithValue("@Grupo", Trim(Grupo))
         ' The function value starts at 0, so this returns the number of Corrales rows that use the
-        ' group. It also returns 0 after an error.
+        ' group. It returns 1 after an error.
         GrupoAlimentacionSePuedeEliminar = GrupoAlimentacionSePuedeEliminar + CInt(Query.ExecuteScalar)
 
         Exit Function
 ErrCheck:
-        GrupoAlimentacionSePuedeEliminar = 0
+        GrupoAlimentacionSePuedeEliminar = 1
         MsgBox(Err().Description, vbOKOnly, "Error ( GrupoAlimentacionSePuedeEliminar )")
     End Function
 

@@ -70,7 +70,7 @@ Err_DatosCuentaCtb:
         sSql = sSql & " And Articulo = @Articulo"
 
         Dim Cmd As New SqlClient.SqlCommand(sSql, Conexiones.Glb_cnnServer(), Transa)
-        Cmd.Parameters.AddWithValue("@Costo", FormatNumber(Costo, 4))
+        Cmd.Parameters.AddWithValue("@Costo", Math.Round(CDec(Costo), 4))
         Cmd.Parameters.AddWithValue("@Estatus", Trim(Estatus))
         Cmd.Parameters.AddWithValue("@Anio", Trim(Año))
         Cmd.Parameters.AddWithValue("@Mes", Trim(Mes))

@@ -302,7 +302,7 @@ Partial Module VOficina
                         Cad_Aux = Cad_Aux & Orden
                     Else
                         sdr.Read()
-                        Cad_Aux = Cad_Aux & Mid(sdr("plaza"), 1, 2) & Orden
+                        Cad_Aux = Cad_Aux & Mid(sdr("plaza") & "", 1, 2) & Orden
                         sdr.Close() : sdr = Nothing : Cmd = Nothing
                     End If
 
@@ -473,7 +473,7 @@ Partial Module VOficina
                     Else
                         Bandera = True
                         sdr.Read()
-                        Cad_Aux = Cad_Aux & Trim(sdr("cuenta")) & Orden
+                        Cad_Aux = Cad_Aux & Trim(sdr("cuenta") & "") & Orden
                         sdr.Close() : sdr = Nothing : Cmd = Nothing
                     End If
 
@@ -528,16 +528,16 @@ Partial Module VOficina
                     Else
                         sdr2.Read()
                         Select Case LCase(Trim(Campo))
-                            Case "@cta1" : Cad_Aux = sdr2("cuentactb1")
-                            Case "@cta2" : Cad_Aux = sdr2("cuentactb2")
-                            Case "@cta3" : Cad_Aux = sdr2("cuentactb3")
-                            Case "@cta4" : Cad_Aux = sdr2("cuentactb4")
-                            Case "@cta5" : Cad_Aux = sdr2("cuentactb5")
-                            Case "@cta6" : Cad_Aux = sdr2("cuentactb6")
-                            Case "@cta7" : Cad_Aux = sdr2("cuentactb7")
-                            Case "@cta8" : Cad_Aux = sdr2("cuentactb8")
-                            Case "@cta9" : Cad_Aux = sdr2("cuentactb9")
-                            Case "@cta10" : Cad_Aux = sdr2("cuentactb10")
+                            Case "@cta1" : Cad_Aux = sdr2("cuentactb1") & ""
+                            Case "@cta2" : Cad_Aux = sdr2("cuentactb2") & ""
+                            Case "@cta3" : Cad_Aux = sdr2("cuentactb3") & ""
+                            Case "@cta4" : Cad_Aux = sdr2("cuentactb4") & ""
+                            Case "@cta5" : Cad_Aux = sdr2("cuentactb5") & ""
+                            Case "@cta6" : Cad_Aux = sdr2("cuentactb6") & ""
+                            Case "@cta7" : Cad_Aux = sdr2("cuentactb7") & ""
+                            Case "@cta8" : Cad_Aux = sdr2("cuentactb8") & ""
+                            Case "@cta9" : Cad_Aux = sdr2("cuentactb9") & ""
+                            Case "@cta10" : Cad_Aux = sdr2("cuentactb10") & ""
                             Case Else : Cad_Aux = Trim(Campo)
                         End Select
                         sdr2.Close() : sdr2 = Nothing : Cmd2 = Nothing
@@ -559,7 +559,7 @@ Partial Module VOficina
                     Else
                         sdr.Read()
                         ' Same query as "@ccostocta1", but the account is trimmed.
-                        Cad_Aux = Trim(sdr("Cuenta1"))
+                        Cad_Aux = Trim(sdr("Cuenta1") & "")
                         sdr.Close() : sdr = Nothing : Cmd = Nothing
                     End If
 
