@@ -27,10 +27,10 @@ Public Class HerramientasTests
                          End Sub)
     End Sub
 
-    ''' <summary>Picks the tool in the tool picker (FrmSelArtTaldedex) as the user does.</summary>
-    Private Shared Sub EligeArticulo(ByVal articulo As String)
+    ''' <summary>Picks the tool in the tool picker (FrmSelArtTaldedex) as the user does: by its code, or by a part of its name.</summary>
+    Private Shared Sub EligeArticulo(ByVal articulo As String, Optional ByVal parteDelNombre As String = "")
         Dialogos.Enqueue(Sub(d)
-                             Ctl(Of TextBox)(d, "TxtArticulo").Text = articulo
+                             If parteDelNombre = "" Then Ctl(Of TextBox)(d, "TxtArticulo").Text = articulo Else Ctl(Of TextBox)(d, "txtFiltro").Text = parteDelNombre
                              Ctl(Of Button)(d, "cmdRefrescar").PerformClick()
                              Dim grid = Ctl(Of DataGridView)(d, "Grid")
                              grid.CurrentCell = grid.Rows(0).Cells(1)
@@ -69,8 +69,8 @@ Public Class HerramientasTests
                        Assert.Contains("excede", Mensajes.Last)
                        Agrega(f, "2")
                        Assert.Contains("satisfactoriamente", Mensajes.Last)
-                       ' What is left available is the stock less the active assignments.
-                       EligeArticulo(articulo)
+                       ' What is left available is the stock less the active assignments (picked by a part of its name).
+                       EligeArticulo(articulo, "MIENTA " & articulo)
                        Ctl(Of Button)(f, "BtnBuscaServicioTaller").PerformClick()
                        Assert.Equal("1", Ctl(Of TextBox)(f, "txtDisponible").Text)
                        Agrega(f, "2")

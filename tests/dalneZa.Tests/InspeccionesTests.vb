@@ -215,13 +215,20 @@ Public Class InspeccionesTests
                                End Function)
         Assert.Equal("PEDRO|" & CStr(Ejecuta("Select Serie From Maquinaria Where Id_Maquinaria = @p0", idMaquina)) & "|False|1|" & serie, visto)
 
-        EnPantalla(Sub()
-                       Dim frm = Application.OpenForms.OfType(Of dalneZa.FrmAbcInspeccionMaquinaria).Last
-                       frm.Grid.CurrentCell = frm.Grid.Rows(0).Cells(0)
-                       Clic(frm, "CmdEliminar")
-                       frm.Close()
-                   End Sub)
+        ' Deleted; the list then holds only its closing yellow row, which Modificar refuses
+        Dim aviso = EnPantalla(Function()
+                                   Dim frm = Application.OpenForms.OfType(Of dalneZa.FrmAbcInspeccionMaquinaria).Last
+                                   frm.Grid.CurrentCell = frm.Grid.Rows(0).Cells(0)
+                                   Clic(frm, "CmdEliminar")
+                                   Clic(frm, "CmdRefrescar")
+                                   frm.Grid.CurrentCell = frm.Grid.Rows(0).Cells(0)
+                                   Mensajes.Clear()
+                                   Clic(frm, "CmdModificar")
+                                   frm.Close()
+                                   Return Mensajes.LastOrDefault
+                               End Function)
         Assert.Equal(0, CInt(Ejecuta("Select Count(*) From InspeccionMaq Where Serie = @p0", serie)))
+        Assert.Equal("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", aviso)
     End Sub
 
     <Fact>

@@ -145,6 +145,20 @@ Public Class InventariosTests
     End Sub
 
     <Fact>
+    Public Sub UnConteoSinRenglonesSeListaConCostoCero()
+        Dim datos = CreaSucursal()
+        Ejecuta("Delete From Existencias Where Tienda = @p0", datos.Item1)
+        Dim costo = EnPantalla(Function()
+                                   Dim f = Abrir(Of dalneZa.frmInvFisicos)("frmInvFisicos")
+                                   Dim mov = AbreConteo(f, datos.Item1)
+                                   Ctl(Of Button)(f, "CmdCancela").PerformClick()
+                                   Dim fila = SeleccionaEnLista(f, datos.Item1, mov)
+                                   Return Ctl(Of DataGridView)(f, "Grid").Rows(fila).Cells("ColTotalCostoSistema").Value.ToString
+                               End Function)
+        Assert.Equal(FormatNumber(0, 2), costo)
+    End Sub
+
+    <Fact>
     Public Sub CancelarUnConteoAbiertoLoBorra()
         Dim datos = CreaSucursal()
         Dim movimiento = EnPantalla(Function()

@@ -232,6 +232,8 @@ Public Class TallerTests
         Assert.Equal(1, CInt(Valor("Select Count(*) From PedidosTallerDet Where Pedido = @p0 And Articulo = 'REF-FILTRO-01'", pedido)))
         Assert.Equal("SI", CStr(Valor("Select Confirmo From PedidosTaller Where Pedido = @p0", pedido)))
         Assert.Equal("ACTUALIZAD", CStr(Valor("Select Estatus From PedidosTaller Where Pedido = @p0", pedido)))
+        ' the department validated for a parts order
+        Assert.Equal("ALMACEN", CStr(Valor("Select GrupoGastos From PedidosTaller Where Pedido = @p0", pedido)))
     End Sub
 
     <Fact>
@@ -259,6 +261,10 @@ Public Class TallerTests
                                frm.TxtId_Empleado.Text = CStr(mecanico)
                                frm.CboClasificacion.SelectedIndex = 0
                                frm.CboTipoMO.SelectedIndex = 0
+                               ' a start past the end moves the end up to it
+                               frm.dtpHrFin.Value = Date.Today.AddHours(13)
+                               frm.dtpHrInicio.Value = Date.Today.AddHours(14.5)
+                               Dim finMovido = frm.dtpHrFin.Value.TimeOfDay
                                frm.dtpHrInicio.Value = Date.Today.AddHours(12)
                                frm.dtpHrFin.Value = Date.Today.AddHours(14.5)
                                frm.txtPrecioVta.Text = "300"
@@ -287,9 +293,10 @@ Public Class TallerTests
                                Llama(frm, "GridServicios_CellContextMenuStripChanged", New DataGridViewCellEventArgs(col, 0))
                                Llama(frm, "GridServicios_CellContentClick", New DataGridViewCellEventArgs(col, 0))
                                frm.Dispose()
-                               Return New Object() {m, pedidoMO, renglones, accion, mensaje}
+                               Return New Object() {m, pedidoMO, renglones, accion, mensaje, finMovido}
                            End Function)
         Dim mov = CStr(r(0))
+        Assert.Equal(New TimeSpan(14, 30, 0), CType(r(5), TimeSpan))
         ' its quotation: the two article lines and the two labour lines (MO, commissioned to the
         ' mechanic), adding up to the service's sale; the article lines name it
         Assert.Contains("Se ha generado la cotizacion", CStr(r(4)))
