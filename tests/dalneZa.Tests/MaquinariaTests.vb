@@ -2,8 +2,8 @@ Imports System.Drawing
 Imports System.Reflection
 
 ''' <summary>
-''' Machinery catalogs (issue 7) and machinery movements and rentals (issue 8), driven through the
-''' screens as a user does.
+''' Machinery catalogs and machinery movements and rentals, driven through the screens as a user
+''' does.
 ''' </summary>
 Public Class MaquinariaTests
 
