@@ -46,7 +46,7 @@ Public Module RequestHandler
         If w.EndsWithDone Then
             w.SetLastDoneMore(False)
         Else
-            w.Done(TdsWriter.TOKEN_DONE, 0, 0, 0)
+            w.Done(TdsWriter.TOKEN_DONE, TdsWriter.DONE_FINAL, 0, 0)
         End If
     End Sub
 
@@ -124,7 +124,7 @@ Public Module RequestHandler
                 CallProcedure(b, name, params, w)
             End If
         End While
-        If w.EndsWithDone Then w.SetLastDoneMore(False) Else w.Done(TdsWriter.TOKEN_DONEPROC, 0, 0, 0)
+        If w.EndsWithDone Then w.SetLastDoneMore(False) Else w.Done(TdsWriter.TOKEN_DONEPROC, TdsWriter.DONE_FINAL, 0, 0)
     End Sub
 
     Private Sub ExecuteSql(b As MariaBackend, params As List(Of RpcParam), w As TdsWriter)
@@ -330,7 +330,7 @@ Public Module RequestHandler
                     w.Done(TdsWriter.TOKEN_DONE, TdsWriter.DONE_ERROR, 0, 0)
                     Return
             End Select
-            w.Done(TdsWriter.TOKEN_DONE, 0, 0, 0)
+            w.Done(TdsWriter.TOKEN_DONE, TdsWriter.DONE_FINAL, 0, 0)
         Catch ex As Exception
             WriteError(w, ex)
             w.Done(TdsWriter.TOKEN_DONE, TdsWriter.DONE_ERROR, 0, 0)

@@ -216,7 +216,7 @@ Public Class TdsConnection
         If verBE(0) > &H74 Then verBE = New Byte() {&H74, 0, 0, 4}
         w.LoginAck(verBE, "Microsoft SQL Server", New Byte() {11, 0, &H8, &H34})
         w.EnvChangeString(4, packetSize.ToString(), "4096")
-        w.Done(TdsWriter.TOKEN_DONE, 0, 0, 0)
+        w.Done(TdsWriter.TOKEN_DONE, TdsWriter.DONE_FINAL, 0, 0)
         Program.Log("connection " & spid & ": login user=" & user & " db=" & database & " packet=" & packetSize & " mars=" & clientMars)
         Return w.ToArray()
     End Function
