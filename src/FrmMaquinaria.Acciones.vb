@@ -544,9 +544,7 @@ L0:
     End Sub
 
     Private Function EstableceSqlReporte() As String
-        Dim Sql As String
-        Sql = ""
-        Return Sql
+        Return ""
     End Function
 
     Private Sub CmdCancela_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdCancela.Click

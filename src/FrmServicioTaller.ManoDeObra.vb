@@ -400,7 +400,7 @@ ManejaError:
         ' Decimal hours come from the whole hours plus the minutes divided by 60 and rounded to
         ' two places. For example, 08:15 to 10:45 gives 2 + 0.5 = 2.5, and a gap of 20 minutes
         ' adds 0.33.
-        txtTotalHoras.Text = CDec(nHrsMO.Hours.ToString()) + Math.Round(CDec(nHrsMO.Minutes.ToString()) * 1 / 60, 2)
+        txtTotalHoras.Text = CDec(nHrsMO.Hours) + Math.Round(CDec(nHrsMO.Minutes) / 60, 2)
         ' Billable hours are reset to the full total each time either time changes, so any hand
         ' edit has to be made after both times are set.
         txtHrsFacturables.Text = txtTotalHoras.Text
@@ -421,7 +421,7 @@ ManejaError:
             dtpHrInicio.Text = dHora & ":" & dMinuto
         End If
         nHrsMO = hrFin - hrIni
-        txtTotalHoras.Text = CDec(nHrsMO.Hours.ToString()) + Math.Round(CDec(nHrsMO.Minutes.ToString()) * 1 / 60, 2)
+        txtTotalHoras.Text = CDec(nHrsMO.Hours) + Math.Round(CDec(nHrsMO.Minutes) / 60, 2)
         txtHrsFacturables.Text = txtTotalHoras.Text
 
     End Sub

@@ -226,7 +226,7 @@ MyError:
             nHrsMO = hrFin - hrIni
             ' Minutes become a fraction of an hour rounded to 2 decimals, e.g. 1 h 45 min gives 1
             ' + 0.75 = 1.75 and 20 min gives 0.33.
-            txtHrsReales.Text = CDec(nHrsMO.Hours.ToString) + Math.Round(CDec(nHrsMO.Minutes.ToString * 1) / 60, 2)
+            txtHrsReales.Text = CDec(nHrsMO.Hours) + Math.Round(CDec(nHrsMO.Minutes) / 60, 2)
         End If
 
     End Sub
@@ -341,7 +341,7 @@ MyError:
                 tsHastaHrs = tsDesdeHrs
             End If
             nHrsMO = tsHastaHrs - tsDesdeHrs
-            decHoras = CDec(nHrsMO.Hours.ToString) + Math.Round(CDec(nHrsMO.Minutes.ToString * 1) / 60, 2)
+            decHoras = CDec(nHrsMO.Hours) + Math.Round(CDec(nHrsMO.Minutes) / 60, 2)
             'Rellenar Grid
             If GridMO.Columns(e.ColumnIndex).Name.Trim.ToUpper = "COLINICIO" Or GridMO.Columns(e.ColumnIndex).Name.Trim.ToUpper = "COLFIN" Then
                 irNum = 1
