@@ -36,7 +36,7 @@ Public Class FrmAbcInspeccionMaquinaria
 
     Shared iChange As Integer
 
-    Private Sub FrmMaquinaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAbcInspeccionMaquinaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' iChange stays 0 while the lists load and becomes 1 once loading ends. It is Shared, so
         ' the value is common to every instance of this form.
         iChange = 0
@@ -64,7 +64,7 @@ Public Class FrmAbcInspeccionMaquinaria
 
     End Sub
 
-    Private Sub FrmMaquinaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
+    Private Sub FrmAbcInspeccionMaquinaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         On Error Resume Next
 
         ' The tab and the grid fill the height left over by the fixed frames. For example, a form

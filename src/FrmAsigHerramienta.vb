@@ -819,7 +819,7 @@ L0:
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFiltroArticulo.Click
+    Private Sub BtnFiltroArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFiltroArticulo.Click
         On Error Resume Next
         FrmSelArtTaldedex.txtBandera.Text = "HER"
         FrmSelArtTaldedex.ShowDialog()

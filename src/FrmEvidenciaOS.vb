@@ -64,7 +64,7 @@ Public Class FrmEvidenciaOS
         End If
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmEvidenciaOS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LimpiarPictureBoxes()
     End Sub
 

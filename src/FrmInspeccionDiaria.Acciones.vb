@@ -323,7 +323,7 @@ Partial Public Class FrmInspeccionDiaria
     Private Sub btnBorrarImg2_Click(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnBuscaMaquina.Click
+    Private Sub BtnBuscaMaquina_Click(sender As Object, e As EventArgs) Handles BtnBuscaMaquina.Click
 
         On Error Resume Next
         If TxtId_Cliente.Text.Trim.Length() > 0 Then
@@ -347,7 +347,7 @@ Partial Public Class FrmInspeccionDiaria
         TxtIdMaquinariaFiltro.Focus()
     End Sub
 
-    Private Sub CheckBox24_CheckedChanged(sender As Object, e As EventArgs) Handles ChkTodasDiaria.CheckedChanged
+    Private Sub ChkTodasDiaria_CheckedChanged(sender As Object, e As EventArgs) Handles ChkTodasDiaria.CheckedChanged
         ' This ticks or clears the seven daily checks together. Clearing the group box also clears
         ' checks that were ticked one by one. Clearing a single check does not clear the group
         ' box.
@@ -374,7 +374,7 @@ Partial Public Class FrmInspeccionDiaria
 
     End Sub
 
-    Private Sub CheckBox12_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSopleteoFiltro.CheckedChanged
+    Private Sub ChkSopleteoFiltro_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSopleteoFiltro.CheckedChanged
 
     End Sub
 
@@ -406,7 +406,7 @@ Partial Public Class FrmInspeccionDiaria
         End If
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(sender As Object, e As EventArgs) Handles ChkFrenos.CheckedChanged
+    Private Sub ChkFrenos_CheckedChanged(sender As Object, e As EventArgs) Handles ChkFrenos.CheckedChanged
 
     End Sub
 
@@ -434,7 +434,7 @@ Partial Public Class FrmInspeccionDiaria
         End If
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles BtnBuscaEmpleado.Click
+    Private Sub BtnBuscaEmpleado_Click(sender As Object, e As EventArgs) Handles BtnBuscaEmpleado.Click
         ' If the selector fails, the rest of the method still runs, so the fields are still filled
         ' from the current shared values.
         On Error Resume Next
@@ -453,7 +453,7 @@ Partial Public Class FrmInspeccionDiaria
         CmdRefrescar.Focus()
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         On Error Resume Next
 
         ' The contract box always takes Glb_Contrato after the dialog closes, even if no contract

@@ -257,7 +257,7 @@ lerror:
         MsgBox(Err.Description, , "Error ( SP_ModificarInspeccionesDiarias )")
     End Function
 
-    Private Sub FrmMaquinaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmInspeccionDiaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' iChange stays 0 while the filter combo is filled and preselected, and becomes 1 only
         ' afterwards. Code that checks it can tell setup from user changes.
         iChange = 0
@@ -292,7 +292,7 @@ lerror:
         iChange = 1
 
     End Sub
-    Private Sub FrmMaquinaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
+    Private Sub FrmInspeccionDiaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         ' Sizing errors are ignored so a very small form does not raise.
         On Error Resume Next
         ' Example: form height 600 and options frame 100 give a tab height of 460, and the grid

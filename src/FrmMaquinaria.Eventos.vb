@@ -158,7 +158,7 @@ Partial Public Class FrmMaquinaria
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles CmdVenta.Click
+    Private Sub CmdVenta_Click(sender As Object, e As EventArgs) Handles CmdVenta.Click
         ' With no rows, or on the empty end row, the sale form is not opened.
         If Grid.Rows.Count < 1 OrElse Not IsNumeric(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value) Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")

@@ -63,7 +63,7 @@ Partial Public Class FrmServicioTaller
 
 #Region "Eventos Del Form, Botones , Menus ... etc"
 
-    Private Sub FrmPedidosServicioTaller_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmServicioTaller_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         ' Any failure while loading lookups shows its message and skips the remaining setup steps.
@@ -125,7 +125,7 @@ Err_Form_Load:
     ''' form 700 high with a 100-high options panel gives a tab 560 high. Any error during resizing
     ''' is ignored, so resizing never shows a message.
     ''' </summary>
-    Private Sub FrmPedidosServicioTaller_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub FrmServicioTaller_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
 
         SSTab.Height = Me.Height - FrmOpcPedidos.Height - 40

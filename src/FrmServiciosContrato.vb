@@ -129,7 +129,7 @@ L0:
         Me.TxtConcepto.Enabled = False
     End Sub
 
-    Private Sub FrmPedidosServicioTaller_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmServiciosContrato_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error GoTo L0
 
         ' iChange stays 0 while the initial state is applied and becomes 1 once setup is done.
@@ -404,7 +404,7 @@ L0:
         Return Sel
     End Function
 
-    Private Sub BtnReporteResumido_Click(sender As Object, e As EventArgs) Handles CmdReporte.Click
+    Private Sub CmdReporte_Click(sender As Object, e As EventArgs) Handles CmdReporte.Click
         Dim TabName As String
 
         TabName = Me.SSTab.SelectedTab.Name.Trim.ToUpper
@@ -558,7 +558,7 @@ L3:
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGridServicios)")
     End Sub
-    Private Sub GridServicios_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridServicios.CellClick
+    Private Sub GridServicios_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridServicios.CellClick
         Dim Value As Integer
         Value = e.RowIndex
         ' Clicks on the column header arrive with RowIndex -1 and are ignored.

@@ -413,7 +413,7 @@ L8:
         Columna = Grid.CurrentCell.ColumnIndex
     End Sub
 
-    Private Sub TxtFolioCasoOrigen_LostFocus(sender As Object, e As EventArgs) Handles TxtFolioCaso.LostFocus
+    Private Sub TxtFolioCaso_LostFocus(sender As Object, e As EventArgs) Handles TxtFolioCaso.LostFocus
         If IsNumeric(TxtFiltro.Text) = False Then
             TxtFiltro.Text = ""
         End If

@@ -12,7 +12,7 @@ Public Class frmComisionesMecanicosTaller
     ''' <summary>
     ''' The table schema is built here, before any refresh can load into it.
     ''' </summary>
-    Private Sub frmAbcEmpleados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmComisionesMecanicosTaller_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormateaGrid()
         CrearDtDetalle()
 
@@ -47,7 +47,7 @@ Public Class frmComisionesMecanicosTaller
         dtDetalleComisiones.Columns.Add("Comision", GetType(Double))
     End Sub
 
-    Private Sub frmAbcEmpleados_SizeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmComisionesMecanicosTaller_SizeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.SizeChanged
         ' Any error while resizing is ignored. The grid takes the tab height left above the bottom
         ' frame.
         On Error Resume Next

@@ -115,7 +115,7 @@ Partial Public Class frmInvFisicos
     ''' gets 1 added to its physical count per line; an unseen code gets a new row with count 1.
     ''' Example: lines A1, A1, B2 with A1 already present add 2 to A1 and create B2 with 1.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnCargaTxt.Click
+    Private Sub BtnCargaTxt_Click(sender As Object, e As EventArgs) Handles BtnCargaTxt.Click
         Dim lineas() As String
         Dim row As DataRow
         Dim iExiste As Integer = 0

@@ -103,7 +103,7 @@ Partial Public Class frmInvFisicos
 
     End Sub
 
-    Private Sub frmPedidosVentas_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmInvFisicos_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' Any error while resizing is ignored, so a failed step does not interrupt resizing the
         ' form.
         On Error Resume Next

@@ -564,7 +564,7 @@ MyErr:
     End Sub
 
 
-    Private Sub txtFolio_TextChanged(sender As Object, e As EventArgs) Handles txtMovimiento.TextChanged
+    Private Sub txtMovimiento_TextChanged(sender As Object, e As EventArgs) Handles txtMovimiento.TextChanged
 
     End Sub
 

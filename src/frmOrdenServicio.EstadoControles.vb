@@ -102,7 +102,7 @@ Partial Public Class frmOrdenServicio
 
     End Sub
 
-    Private Sub frmPedidosVentas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmOrdenServicio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormateaGrid()
         ' Held at 0 while the combos are filled, and raised to 1 before the detail table and grid
         ' load.
@@ -141,7 +141,7 @@ Partial Public Class frmOrdenServicio
 
     End Sub
 
-    Private Sub frmPedidosVentas_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmOrdenServicio_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
 
         ' Worked example: form height 700 with a 60-high action frame gives a 600 tab; with a

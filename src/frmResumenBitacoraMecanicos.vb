@@ -157,7 +157,7 @@ Err_Renamed:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( RellenaGrid ) ")
     End Sub
 
-    Private Sub frmProduccionLeche_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmResumenBitacoraMecanicos_Load(sender As Object, e As EventArgs) Handles Me.Load
         FormateaGrid()
 
         ' The current year is added first, so selecting index 0 later picks it.
@@ -254,7 +254,7 @@ Err_Renamed:
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteProduccion )")
     End Function
 
-    Private Sub frmProduccionLeche_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmResumenBitacoraMecanicos_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' The tab area takes the form height minus the action panel and 40 pixels for the frame.
         ' With a 440 form and the 57 panel it is 343. Any error while resizing is ignored.

@@ -40,7 +40,7 @@ Public Class FrmSelArtTaldedex
         sCveEmpresa = PubTraerClaveEmpresa(txtEmpresa.Text.Trim)
     End Sub
 
-    Private Sub frmSelArticulo_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub FrmSelArtTaldedex_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         Me.Grid.Height = Me.Height - Me.FrameOpciones.Height - 40
     End Sub

@@ -20,7 +20,7 @@ Public Class frmSelCasoServicio
         cmbTipoCaso.Text = "SERVICIO"
 
     End Sub
-    Private Sub frmSelArticulo_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmSelCasoServicio_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' Example: a form height of 430 and a frame height of 90 give a grid height of 300. Errors
         ' from very small sizes are ignored.

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 Public Class frmSelFolioInspeccionMaq
-    Private Sub frmSelCasoServicio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelFolioInspeccionMaq_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormateaGrid()
         Call Conexiones.CargaEmpleados(CboResponsable, True, "", "")
         CboResponsable.SelectedValue = 0
@@ -11,7 +11,7 @@ Public Class frmSelFolioInspeccionMaq
             Call RellenaGrid()
         End If
     End Sub
-    Private Sub frmSelArticulo_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmSelFolioInspeccionMaq_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' For example, a form 430 high with the 90-high options frame gives a grid 300 high.
         ' Errors while the form is being sized are ignored.

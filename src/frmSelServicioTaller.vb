@@ -6,21 +6,21 @@ Public Class frmSelServicioTaller
   
   Dim iId_Empleado As Integer
 
-  Private Sub frmSelArticulo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+  Private Sub frmSelServicioTaller_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     ' Clears the filter and rows on close so a reused instance does not reopen with the previous
     ' result.
     txtFiltro.Text = ""
     cmbEstatus.Text = "ACTIVO"
     Grid.Rows.Clear()
   End Sub
-  Private Sub frmSelArticulo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+  Private Sub frmSelServicioTaller_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
     Call FormateaGrid()
     ' First item is "Servicio", so the default search lists orders still in service.
     cmbEstatus.SelectedIndex = 0
     txtFiltro.Focus()
   End Sub
 
-  Private Sub frmSelArticulo_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+  Private Sub frmSelServicioTaller_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
     On Error Resume Next
     ' Keeps the grid filling the space above the bottom panel; 40 px is left for the title bar and
     ' borders.

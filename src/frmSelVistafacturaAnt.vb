@@ -124,7 +124,7 @@ Public Class frmSelVistafacturaAnt
         dtDetallePedidoVtaTempo.Rows.Clear()
     End Sub
 
-    Private Sub frmPedidosVentas_SizeChanged(sender As System.Object, e As System.EventArgs) Handles MyBase.SizeChanged
+    Private Sub frmSelVistafacturaAnt_SizeChanged(sender As System.Object, e As System.EventArgs) Handles MyBase.SizeChanged
         ' Sizes use fixed margins. A 662-high form with an 86-high FrameAcciones gives SSTab 662 -
         ' 126 = 536. Any error while resizing is ignored so it cannot stop the form.
         On Error Resume Next
@@ -470,7 +470,7 @@ L0:
     End Sub
 
     Private Sub frmSelVistafactura_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        frmPedidosVentas_SizeChanged(sender, e)
+        frmSelVistafacturaAnt_SizeChanged(sender, e)
 
         ' This must come before consultar, because filling the detail adds rows that need these
         ' columns to exist.

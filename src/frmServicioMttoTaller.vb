@@ -40,7 +40,7 @@ Public Class frmServicioMttoTaller
         Call Conexiones.CargaModelosMaquinaria(CboModelo, Cbo_TipoMaquinaria.SelectedValue, CboMarca.SelectedValue, False)
     End Sub
 
-    Private Sub CboTipoMaquinaria_LostFocus(sender As Object, e As EventArgs) Handles Cbo_TipoMaquinaria.LostFocus
+    Private Sub Cbo_TipoMaquinaria_LostFocus(sender As Object, e As EventArgs) Handles Cbo_TipoMaquinaria.LostFocus
         Call Conexiones.CargaModelosMaquinaria(CboModelo, Cbo_TipoMaquinaria.SelectedValue, CboMarca.SelectedValue, False)
     End Sub
 
