@@ -140,6 +140,7 @@ Public Class FrmBitacora
             sSQL = "UPDATE Bitacora Set "
             ' Only the day is written. The time part of DpFecha is dropped by the format.
             sSQL += " Fecha ='" & Format(DpFecha.Value, "yyyy/MM/dd ") & "'"
+            sSQL += " , Id_Empleado = @Id_Empleado"
             sSQL += " , Hrinicio = @HrInicio"
             sSQL += " , HrFin =@HrFin"
             sSQL += " , Descripcion =@Descripcion"
@@ -161,6 +162,7 @@ Public Class FrmBitacora
             sSQL += "WHERE Id_registro=" & Id_Registro
 
             Dim Cmd As New SqlCommand(sSQL, Glb_cnnServer)
+            Cmd.Parameters.AddWithValue("@Id_Empleado", TxtId_Empleado.Text)
             Cmd.Parameters.AddWithValue("@HrInicio", TxtInicio.Text)
             Cmd.Parameters.AddWithValue("@HrFin", TxtFin.Text)
             Cmd.Parameters.AddWithValue("@Descripcion", TxtDescripcion.Text)

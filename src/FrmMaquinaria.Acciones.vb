@@ -285,7 +285,7 @@ Partial Public Class FrmMaquinaria
 ' rolled back together and the function returns False after showing the message.
 L0:
         Me.Cursor = Cursors.Default
-        tran.Rollback()
+        If tran IsNot Nothing Then tran.Rollback()
         Bien = False
         MsgBox(Err.Description,, "Error ( InsertarMaquinaria )")
         InsertarMaquinaria = Bien

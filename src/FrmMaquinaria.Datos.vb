@@ -92,7 +92,7 @@ Partial Public Class FrmMaquinaria
         RegAfec = 0
         If chk_EsPropia.Checked = True Then
 
-            If InStr(txtDivisionMnueva.Text, "X") = -1 Or InStr(txtDivisionMnueva.Text, "X") = -1 Or InStr(txtDivisionMnueva.Text, "X") = -1 Then
+            If InStr(IIf(CboClasificacion.SelectedValue = 1, txtDivisionMnueva.Text, txtDivisionMusada.Text), "X") > 0 Or InStr(IIf(CboClasificacion.SelectedValue = 1, txtDeptoMnueva.Text, txtDeptoMusada.Text), "X") > 0 Or InStr(IIf(CboClasificacion.SelectedValue = 1, txtFamiliaMnueva.Text, txtFamiliaMusada.Text), "X") > 0 Then
                 MsgBox("Reviza la Clasificacion de la Maquinaria para generar el articulo de Almacen [Division,Depto,Familia] , en el catalogo del modelo especificado", MsgBoxStyle.Exclamation, "Clasificacion del Modelo de la Maquina no Valido")
                 GoTo Merr
             End If
@@ -256,7 +256,7 @@ Partial Public Class FrmMaquinaria
 Merr:
         Me.Cursor = Cursors.Default
         ' Undoes whatever part of the machine or warehouse changes had already run.
-        cmdTransaccion.Rollback()
+        If cmdTransaccion IsNot Nothing Then cmdTransaccion.Rollback()
         blnExiste = False
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( ActualizaMaquinaria )")
         Return blnExiste

@@ -143,9 +143,7 @@ Public Class FrmPedidoArticulosTaller
         ComandoAlta &= CDec(txtPrecioVta.Text) & ", "   '@PrecioVenta,             
         ComandoAlta &= CDec(txtImporteC.Text) & ","   '@ImporteCosto,                
         ComandoAlta &= CDec(txtImporteP.Text) & ", "   '@ImportePrecioVenta,          
-        ' Iva goes in as the box text without conversion, so the box must already hold a plain
-        ' number.
-        ComandoAlta &= txtIva.Text & ","   '@Iva,                       
+        ComandoAlta &= "@Iva,"   '@Iva,                       
         ComandoAlta &= CDec(TxtImpuestosC.Text) & ","   '@ImpIvaCosto,                
         ComandoAlta &= CDec(txtImpuestoP.Text) & ", "   '@ImpIvaPrecioVenta,            
         ComandoAlta &= CDec(txtTotalC.Text) & ","   '@SubtotalCosto,                 
@@ -174,6 +172,7 @@ Public Class FrmPedidoArticulosTaller
         cmd.Parameters.AddWithValue("@Articulo", Trim(TxtArticulo.Text))
         cmd.Parameters.AddWithValue("@Descripcion", Trim(txtNomArticulo.Text))
         cmd.Parameters.AddWithValue("@UnidadMedida", txtUm.Text.Trim)
+        cmd.Parameters.AddWithValue("@Iva", CDec(txtIva.Text))
         cmd.Parameters.AddWithValue("@Id_Usuario", CStr(Glb_Usuario))
         Dim n As Integer
         n = cmd.ExecuteNonQuery

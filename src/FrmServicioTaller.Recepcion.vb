@@ -32,7 +32,8 @@ Partial Public Class FrmServicioTaller
 
         sSql = sSql & " INNER JOIN Clientes C "
         ' A machine matches its owner and every client it was rented to, so one reception can
-        ' return several rows; the read loop keeps whichever row comes last.
+        ' return several rows; they are ordered so that the client of the reception's case comes
+        ' last, and the read loop keeps that row.
         sSql = sSql & "   ON (M.id_cliente = C.Id_cliente) "
         sSql = sSql & "   OR EXISTS ( "
         sSql = sSql & "       SELECT 1 "
@@ -47,6 +48,7 @@ Partial Public Class FrmServicioTaller
         sSql = sSql & " inner join TipoMaquinaria T on T.Id_TipoMaquinaria = M3.Id_TipoMaquinaria"
         ' Id is an Integer, so it is concatenated as a plain number.
         sSql = sSql & " Where R.Folio = " & Id
+        sSql = sSql & " Order By Case When C.Id_cliente = (Select Ca.Id_Cliente From Casos Ca Where Ca.Caso = R.Caso) Then 1 Else 0 End"
         Dim cmd As SqlCommand = New SqlCommand(sSql, Glb_cnnServer())
         Dim dr As SqlDataReader = cmd.ExecuteReader()
         Dim Cont As Integer = 0

@@ -325,7 +325,6 @@ Err_Renamed:
 
         MiSql += " Select Id_Vendedor                "
         MiSql += " From  Vendedores V                "
-        MiSql += " Where V                "
         MiSql += " Order By Id_Vendedor, Nombre Asc  "
 
         Dim MyCmd As New SqlClient.SqlCommand(MiSql, Glb_cnnServer)

@@ -250,6 +250,7 @@ Partial Public Class frmAbcCasos
             Visor.WindowState = FormWindowState.Maximized
             Visor.Show()
         End If
+        dtr.Close()
 
         Cursor = Cursors.Default
 

@@ -379,6 +379,7 @@ Error_ActualizaFolioCasoEnterado:
 ' Any error shows the message and returns False, so the caller skips the viewer.
 Error_GeneraReportePedidos:
         Me.Cursor = Cursors.Default
+        If DtrDatos IsNot Nothing AndAlso Not DtrDatos.IsClosed Then DtrDatos.Close()
         CmdDatos = Nothing
         DtrDatos = Nothing
         bRes = False

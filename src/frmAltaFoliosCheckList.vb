@@ -49,6 +49,8 @@ Public Class frmAltaFoliosCheckList
         Dim Prom As Integer = NumP
         ' For example, folios 10 to 15 give 15 - 10 + 1 = 6 folios.
         Dim FoliosTotales As Integer = NumU - NumP + 1
+        ' The range is written whole or not at all.
+        Dim TranFolios As SqlTransaction = Glb_cnnServer.BeginTransaction
         Try
             For Num As Integer = NumP To NumU
                 Dim sqlInsert As String = ""
@@ -67,7 +69,7 @@ Public Class frmAltaFoliosCheckList
                 sqlInsert = sqlInsert & "@Folio,"
                 sqlInsert = sqlInsert & "@Id_Usuario, "
                 sqlInsert = sqlInsert & "getdate() )"
-                Dim CmdInsert As New SqlCommand(sqlInsert, Glb_cnnServer)
+                Dim CmdInsert As New SqlCommand(sqlInsert, Glb_cnnServer, TranFolios)
                 CmdInsert.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa)
                 CmdInsert.Parameters.AddWithValue("@Id_Empleado", CboResponsable.SelectedValue)
                 CmdInsert.Parameters.AddWithValue("@Serie", txtSerie.Text)
@@ -78,9 +80,11 @@ Public Class frmAltaFoliosCheckList
                 CmdInsert = Nothing
                 Prom += 1
             Next
+            TranFolios.Commit()
             InsertaFolioRango = True
             MsgBox(Trim(FoliosTotales) & " Folios Serie " & txtSerie.Text & " del " & Trim(NumP) & " al " & Trim(NumU) & " han sido insertados", MsgBoxStyle.OkOnly, "Folios insertados")
         Catch ex As SqlException
+            TranFolios.Rollback()
             MsgBox("Varios folios del " & Trim(NumP) & " al " & Trim(NumU) & " ya se encuentran usados (" & Trim(FoliosUsados) & " folios)", MsgBoxStyle.OkOnly, "Folios usados")
         End Try
     End Function
@@ -205,6 +209,7 @@ L0:
                             (Trim(Rs.Item("Serie")) & Trim(Rs.Item("FOLIO"))))
             Loop
         End If
+        Rs.Close()
 
         Me.Cursor = Cursors.Default
         Exit Sub

@@ -251,6 +251,12 @@ MyErr:
 
         On Error GoTo MyErr
         rs = Conexiones.SP_ReporteVentas(sOSTaller)
+        ' The row takes one column for each column of the quotation query.
+        Dim dtCotizacion As New DataTable("Cotizacion")
+        For iColumna As Integer = 0 To rs.FieldCount - 1
+            dtCotizacion.Columns.Add(rs.GetName(iColumna))
+        Next
+        datarowReporte = dtCotizacion.NewRow
         ' Each row read overwrites the same fields, so only the last row's values remain,
         ' including the seller email.
         While rs.Read

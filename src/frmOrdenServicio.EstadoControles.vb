@@ -375,8 +375,8 @@ Partial Public Class frmOrdenServicio
             sSql = sSql & " left join  Nom_Empleados Em  on R.id_empleado=Em.Id_Empleado   "
 
             ' sOSTaller must be set before this branch runs, because Trim is called on it. It is
-            ' matched against the requisition movement, not the reception movement.
-            sSql = sSql & " where rq.movimiento ='" & Replace(sOSTaller.Trim, "'", "''") & "'"
+            ' matched against the reception movement.
+            sSql = sSql & " where r.movimiento ='" & Replace(sOSTaller.Trim, "'", "''") & "'"
 
             sSql = sSql & " Order By R.folio,Rqd.Renglon"
         End If

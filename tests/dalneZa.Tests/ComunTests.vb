@@ -142,4 +142,14 @@ Public Class ComunTests
         Assert.Equal(2, folios(1))
         Assert.Equal(1, folios(2))
     End Sub
+
+    <Fact>
+    Public Sub LaListaDeVendedoresLosTraeTodos()
+        Dim lista = EnPantalla(Function()
+                                   Dim combo As New ComboBox
+                                   dalneZa.VOficina.CargaVendedores(combo, True)
+                                   Return combo.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToList
+                               End Function)
+        Assert.Equal({"TODOS", "1", "2"}, lista.Take(3))
+    End Sub
 End Class

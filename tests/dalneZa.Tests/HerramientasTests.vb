@@ -182,6 +182,37 @@ Public Class HerramientasTests
         Assert.Equal(2, filas.Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub UnaActividadModificadaPasaAlMecanicoElegido()
+        Dim mecanico = CreaMecanico()
+        Dim otro = CreaMecanico()
+        Dim dia = Today.AddDays(-4)
+        EnPantalla(Sub()
+                       Dim f = Abrir(Of dalneZa.FrmBitacora)("FrmBitacora")
+                       Ctl(Of Button)(f, "CmdNuevo").PerformClick()
+                       EligeEmpleado(mecanico.Item2)
+                       Ctl(Of Button)(f, "BtnBuscaEmpleado").PerformClick()
+                       Ctl(Of ComboBox)(f, "CboClasificacion").SelectedValue = 3
+                       Ctl(Of TextBox)(f, "TxtDescripcion").Text = "LIMPIEZA"
+                       Registra(f, dia, "08:00", "10:00")
+                       Ctl(Of Button)(f, "CmdAceptar").PerformClick()
+                       Ctl(Of DateTimePicker)(f, "dpInicio").Value = dia
+                       Ctl(Of DateTimePicker)(f, "dpFin").Value = dia
+                       Ctl(Of TextBox)(f, "txtId_EmpleadoFiltro").Text = CStr(mecanico.Item1)
+                       Ctl(Of Button)(f, "CmdRefrescar").PerformClick()
+                       Dim grid = Ctl(Of DataGridView)(f, "Grid")
+                       grid.CurrentCell = grid.Rows(0).Cells(0)
+                       Ctl(Of Button)(f, "CmdModificar").PerformClick()
+                       EligeEmpleado(otro.Item2)
+                       Ctl(Of Button)(f, "BtnBuscaEmpleado").PerformClick()
+                       Mensajes.Clear()
+                       Ctl(Of Button)(f, "CmdAceptar").PerformClick()
+                       Assert.Contains(Mensajes, Function(m) m.Contains("Actualizaron Satisfactoriamente"))
+                   End Sub)
+        Assert.Equal(0, CInt(Valor("Select Count(*) From Bitacora Where Id_Empleado = @p0", mecanico.Item1)))
+        Assert.Equal(1, CInt(Valor("Select Count(*) From Bitacora Where Id_Empleado = @p0 And HrInicio = '08:00'", otro.Item1)))
+    End Sub
+
     ''' <summary>A workshop order of the test's own with labour lines of the mechanic and an invoice.</summary>
     Private Shared Sub CreaServicioFacturado(ByVal idEmpleado As Integer, ByVal fecha As Date)
         Dim movimiento = Unico("S")

@@ -122,8 +122,9 @@ Public Class InspeccionesTests
         Mensajes.Clear()
         EnPantalla(Sub()
                        Dim frm = Abrir(Of dalneZa.frmAltaFoliosCheckList)("frmAltaFoliosCheckList")
-                       EmiteFolios(frm, idEmpleado, serie, 1, 2)
-                       EmiteFolios(frm, idEmpleado, serie, 2, 4)
+                       EmiteFolios(frm, idEmpleado, serie, 2, 3)
+                       ' folio 1 is free, 2 is taken: nothing of the range 1 to 4 is issued
+                       EmiteFolios(frm, idEmpleado, serie, 1, 4)
                        frm.Close()
                    End Sub)
         Assert.Contains(Mensajes, Function(m) m.Contains("ya se encuentran usados"))

@@ -429,6 +429,30 @@ Public Class MaquinariaTests
     End Sub
 
     <Fact>
+    Public Sub Maquinaria_UnaUnidadPropiaConDivisionSinDefinirNoSeModifica()
+        Dim serie As String = ""
+        Dim id = NuevaMaquinaria(NuevoCliente(), True, serie)
+        Consulta("Update ModeloMaquinaria Set MNuevaDivision = 'XX' Where Id_Modelo = (Select Id_Modelo From Maquinaria Where Id_Maquinaria = @p0)", id)
+        Dim f = EnPantalla(Function() Abrir(Of dalneZa.FrmMaquinaria)("FrmMaquinaria"))
+        Try
+            EnPantalla(Sub()
+                           f.TxtSerieFiltro.Text = serie
+                           P(f, "CmdRefrescar").PerformClick()
+                           Selecciona(f.Grid, "ColSerie", serie)
+                           Dialogos.Enqueue(Aprueba("SUPERVISOR", "super"))
+                           P(f, "CmdModificar").PerformClick()
+                           f.TxtComentarios.Text = "REVISADA"
+                           Mensajes.Clear()
+                           P(f, "CmdAceptar").PerformClick()
+                       End Sub)
+            Assert.Contains(Mensajes, Function(m) m.Contains("Reviza la Clasificacion"))
+            Assert.Equal("", CStr(Valor("Select Comentarios From Maquinaria Where Id_Maquinaria = @p0", id)).Trim)
+        Finally
+            Cierra(f)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Maquinaria_SinAprobacionDelSupervisorNoSeModifica()
         Dim serie As String = ""
         NuevaMaquinaria(NuevoCliente(), False, serie)

@@ -359,6 +359,10 @@ Public Class TallerTests
     <Fact>
     Public Sub ModificarMuestraYConservaMecanicoTallerYSucursal()
         Dim datos = MaquinaConCheckList()
+        ' the machine was once rented to another client; the reception's client is still its owner
+        Dim otro = "Z" & CStr(datos(0)).Substring(1)
+        Ejecuta("Insert Into Clientes (Id_Cliente, Nombre, Estatus) Values (@p0, @p1, 'NORMAL')", otro, "ARRENDATARIO " & otro)
+        Ejecuta("Insert Into MovimientosMaquinaria (Movimiento, ID_EMPRESA, ID_CLIENTE, Id_Maquinaria, Entrada_Salida, TipoMovimiento, Fecha) Values (@p0, '01', @p0, @p1, 'S', 'RENTA', getdate())", otro, datos(1))
         Dim r = EnPantalla(Function()
                                Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
                                Dim m = RecibeMaquina(frm, datos)
@@ -366,6 +370,7 @@ Public Class TallerTests
                                ContratosTests.AutorizaSupervisor()
                                Llama(frm, "CmdModificar_Click")
                                Dim combos = New Object() {frm.CboTaller.SelectedValue, frm.CboSucursalProveedor.SelectedValue, frm.CboMecanico_R.SelectedValue, frm.CboRecibio.SelectedValue}
+                               Assert.Equal(CStr(datos(0)), frm.TxtId_Cliente.Text)
                                Mensajes.Clear()
                                Llama(frm, "CmdAceptar_Click")
                                frm.Dispose()
