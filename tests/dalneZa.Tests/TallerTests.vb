@@ -362,7 +362,7 @@ Public Class TallerTests
         ' the machine was once rented to another client; the reception's client is still its owner
         Dim otro = "Z" & CStr(datos(0)).Substring(1)
         Ejecuta("Insert Into Clientes (Id_Cliente, Nombre, Estatus) Values (@p0, @p1, 'NORMAL')", otro, "ARRENDATARIO " & otro)
-        Ejecuta("Insert Into MovimientosMaquinaria (Movimiento, ID_EMPRESA, ID_CLIENTE, Id_Maquinaria, Entrada_Salida, TipoMovimiento, Fecha) Values (@p0, '01', @p0, @p1, 'S', 'RENTA', getdate())", otro, datos(1))
+        Ejecuta("Insert Into MovimientosMaquinaria (Movimiento, ID_EMPRESA, ID_CLIENTE, Id_Maquinaria, Entrada_Salida, TipoMovimiento, Fecha) Values (@p2, '01', @p0, @p1, 'S', 'RENTA', getdate())", otro, datos(1), Unico("").Substring(3))
         Dim r = EnPantalla(Function()
                                Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
                                Dim m = RecibeMaquina(frm, datos)
