@@ -268,6 +268,7 @@ Public Class FrmAsigHerramienta
 
         Exit Sub
 L0:
+        If reg1 IsNot Nothing Then reg1.Close()
         reg1 = Nothing
         cmd1 = Nothing
         Me.Cursor = Cursors.Default
@@ -739,6 +740,8 @@ L0:
         If Insertar() Then
             MsgBox("La herramienta se asigno satisfactoriamente", MsgBoxStyle.Information, "Asignacion de herramienta")
             RellenaGrid()
+            ' What is left available now counts the assignment just made.
+            txtDisponible.Text = Conexiones.traeExistenciaHerramienta(TxtArticulo.Text, txt_Id_Sucursal.Text)(1)
         Else
             MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error al asignar herramienta")
         End If

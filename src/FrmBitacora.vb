@@ -333,6 +333,7 @@ Public Class FrmBitacora
         Exit Sub
 
 L0:
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         Cmd = Nothing
 
@@ -417,6 +418,7 @@ L0:
         Exit Function
 
 L0:
+        If Rs IsNot Nothing Then Rs.Close()
         Cmd = Nothing
         Rs = Nothing
         TraerDatos = False

@@ -390,6 +390,7 @@ lerror:
         Exit Sub
 
 lerror:
+        If Registros IsNot Nothing Then Registros.Close()
         Registros = Nothing
         Sqlcmd = Nothing
         Me.Cursor = Cursors.Default

@@ -357,6 +357,7 @@ Mierror:
         Tabla = Nothing
         Exit Sub
 Mierror:
+        If Reg IsNot Nothing Then Reg.Close()
         Cursor = Cursors.Default
         Call MsgBox(Err.Description, MsgBoxStyle.OkOnly,
                     "Error (RellenaGrid)")

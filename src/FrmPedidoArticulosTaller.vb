@@ -767,6 +767,7 @@ L0:
         Else
             TraerDatosRenglon = False
         End If
+        dr.Close()
 
     End Function
     Private Sub cmdBuscaArtiConsulta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuscaArtiConsulta.Click

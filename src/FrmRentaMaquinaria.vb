@@ -579,6 +579,8 @@ L0:
         Select Case iAccionMovMaq
             Case 1
                 Parms = SP_InsertaRentaMaquinaria(ParamValues)
+                ' A failed insert has shown its error; the capture stays as it was.
+                If Parms(0) <> "0" Then Cursor = Cursors.Default : Exit Sub
                 MsgBox("El Movimiento " & Trim(Parms(1)) & "   Ha Sido Dado De Alta Correctamente", MsgBoxStyle.Information, "Movimiento Maquinaria")
                 Cursor = Cursors.Default
 
@@ -588,6 +590,7 @@ L0:
                     Exit Sub
 
                 Parms = SP_ModificaraRentaMaquinaria(ParamValues)
+                If Parms(0) <> "0" Then Cursor = Cursors.Default : Exit Sub
                 MsgBox("El Movimiento " & Trim(txtMovimiento.Text) & " Ha Sido Actualizado Correctamente", MsgBoxStyle.Information, "Movimiento Maquinaria")
                 Cursor = Cursors.Default
 

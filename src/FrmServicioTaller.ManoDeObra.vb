@@ -427,11 +427,11 @@ ManejaError:
     End Sub
 
     ''' <summary>
-    ''' A price of just "." is skipped so that typing a decimal does not fail in CDbl. Total price
-    ''' is billable hours times the hourly price, for example 2.5 × 300 = 750.
+    ''' A price or billable hours of just "." is skipped so that typing a decimal does not fail in
+    ''' CDbl. Total price is billable hours times the hourly price, for example 2.5 × 300 = 750.
     ''' </summary>
     Private Sub txtHrsFacturables_TextChanged(sender As Object, e As EventArgs) Handles txtHrsFacturables.TextChanged
-        If Trim(txtPrecioVta.Text) = "." Then
+        If Trim(txtPrecioVta.Text) = "." Or Trim(txtHrsFacturables.Text) = "." Then
             Exit Sub
         End If
         If Len(Trim(txtHrsFacturables.Text)) > 0 And Len(Trim(txtPrecioVta.Text)) > 0 Then
@@ -444,6 +444,9 @@ ManejaError:
     ''' This works out the same product when the price changes.
     ''' </summary>
     Private Sub txtPrecioVta_TextChanged(sender As Object, e As EventArgs) Handles txtPrecioVta.TextChanged
+        If Trim(txtPrecioVta.Text) = "." Or Trim(txtHrsFacturables.Text) = "." Then
+            Exit Sub
+        End If
         If Len(Trim(txtHrsFacturables.Text)) > 0 And Len(Trim(txtPrecioVta.Text)) > 0 Then
             txtPrecioTotalHrs.Text = Convert.ToString(CDbl(txtHrsFacturables.Text.ToString) * CDbl(txtPrecioVta.Text.ToString))
 

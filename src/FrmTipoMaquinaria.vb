@@ -129,6 +129,7 @@ L0:
         Comando = Nothing
         Exit Function
 L0:
+        If drd IsNot Nothing Then drd.Close()
         drd = Nothing
         Comando = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
@@ -256,6 +257,7 @@ L0:
         Comando = Nothing
         Exit Sub
 L0:
+        If drd IsNot Nothing Then drd.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
     End Sub

@@ -214,9 +214,9 @@ Partial Public Class frmAbcCasos
                 rowTemp("FechaRecepcion") = Format(dtr("FechaRecepcion"), "yyyy/MM/dd")
                 rowTemp("EstatusCaso") = Trim(dtr("EstatusCaso"))
                 ' Genera and Responsable are not wrapped in COALESCE, so a case whose user id has
-                ' no match in Gob_Usuarios gives DBNull here.
-                rowTemp("Genera") = Trim(dtr("Genera"))
-                rowTemp("Responsable") = Trim(dtr("Responsable"))
+                ' no match in Gob_Usuarios gives DBNull here; ToString makes it an empty string.
+                rowTemp("Genera") = Trim(dtr("Genera").ToString)
+                rowTemp("Responsable") = Trim(dtr("Responsable").ToString)
                 rowTemp("Mecanico") = Trim(dtr("Mecanico"))
                 ' Factura and Cotizacion are already COALESCEd to '' in the query and are copied
                 ' untrimmed.

@@ -176,6 +176,7 @@ Public Class frmAltaFoliosCheckList
         cmd = Nothing
         Exit Sub
 L0:
+        If Rs IsNot Nothing Then Rs.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
     End Sub

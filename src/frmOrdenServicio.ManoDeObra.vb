@@ -221,7 +221,7 @@ MyError:
             ' crossing midnight is not wrapped into the next day.
             If hrIni > hrFin Then
                 hrFin = hrIni
-                dtpHrFin.Text = sHora & ":" & sMinutos
+                dtpHrFin.Text = sHora2 & ":" & sMinutos2
             End If
             nHrsMO = hrFin - hrIni
             ' Minutes become a fraction of an hour rounded to 2 decimals, e.g. 1 h 45 min gives 1

@@ -132,8 +132,10 @@ Err:
         cmd = Nothing
         Exit Sub
 Err_Renamed:
+        If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         cmd = Nothing
+        Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
     End Sub
 

@@ -309,6 +309,8 @@ Public Class CasosTests
         Dim maquina = TallerTests.MaquinaConCheckList()
         ' A workshop case whose reception is not there
         Dim sinRecepcion = CInt(NuevoCaso(cliente, "SERVICIO TALLER", "ACTIVO", False)(0))
+        ' ... and assigned to a user who is no longer there
+        Ejecuta("Update Casos Set AsignadoA = 0 Where Caso = @p0", sinRecepcion)
         Dim movimiento As String = Nothing
         Dim tablas = EnPantalla(Function()
                                     ' A reception opens the case of its service
@@ -336,7 +338,9 @@ Public Class CasosTests
         Assert.Equal(CStr(datos(1)), CStr(fila("ServicioTaller")))
         Assert.Equal("FACT-1", CStr(fila("Factura")))
         Assert.Equal("COT-1", CStr(fila("Cotizacion")))
-        Assert.Equal("", CStr(tablas(0).Rows.Cast(Of DataRow).Single(Function(r) CStr(r("FolioCaso")) = CStr(sinRecepcion))("Id_Maquinaria")))
+        Dim filaSinRecepcion = tablas(0).Rows.Cast(Of DataRow).Single(Function(r) CStr(r("FolioCaso")) = CStr(sinRecepcion))
+        Assert.Equal("", CStr(filaSinRecepcion("Id_Maquinaria")))
+        Assert.Equal("", CStr(filaSinRecepcion("Responsable")))
         Dim recibido = tablas(0).Rows.Cast(Of DataRow).Single(Function(r) CStr(r("ServicioTaller")) = movimiento)
         Assert.Equal(CStr(Valor("Select Nombre From Gob_Usuarios Where Usuario = 'ADMIN'")), CStr(recibido("Responsable")))
         Assert.Equal(1, tablas(1).Rows.Count)

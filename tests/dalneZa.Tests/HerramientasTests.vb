@@ -69,6 +69,9 @@ Public Class HerramientasTests
                        Assert.Contains("excede", Mensajes.Last)
                        Agrega(f, "2")
                        Assert.Contains("satisfactoriamente", Mensajes.Last)
+                       ' The same quantity again exceeds what the first assignment left available.
+                       Agrega(f, "2")
+                       Assert.Contains("excede", Mensajes.Last)
                        ' What is left available is the stock less the active assignments (picked by a part of its name).
                        EligeArticulo(articulo, "MIENTA " & articulo)
                        Ctl(Of Button)(f, "BtnBuscaServicioTaller").PerformClick()

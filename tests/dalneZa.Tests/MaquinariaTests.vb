@@ -759,7 +759,7 @@ Public Class MaquinariaTests
 
 #Region "Renta de maquinaria"
     ''' <summary>A new rental of a free own machine, entered through the screen and its picker.</summary>
-    Private Shared Function CapturaRenta(ByVal f As dalneZa.FrmRentaMaquinaria, ByVal cliente As String, ByVal serie As String, ByVal concepto As String) As String
+    Private Shared Function CapturaRenta(ByVal f As dalneZa.FrmRentaMaquinaria, ByVal cliente As String, ByVal serie As String, ByVal concepto As String, Optional ByVal referencia As String = "CONTRATO 9") As String
         EnPantalla(Sub()
                        P(f, "cmdNuevo").PerformClick()
                        f.TxtId_Cliente.Text = cliente
@@ -767,7 +767,7 @@ Public Class MaquinariaTests
                        f.TxtConcepto.Text = concepto
                        f.CboEntrego.Text = "ALMACENISTA"
                        f.TxtComentarios.Text = "RENTA MENSUAL"
-                       f.txtMovtoOrigen.Text = "CONTRATO 9"
+                       f.txtMovtoOrigen.Text = referencia
                        P(f, "pbCheck").Image = Imagen()
                        Dialogos.Enqueue(Sub(d)
                                             Dim s = DirectCast(d, dalneZa.frmSelMaquinariaRenta)
@@ -800,6 +800,11 @@ Public Class MaquinariaTests
         Dim concepto = Unico("RENTA ")
         Dim f = EnPantalla(Function() Abrir(Of dalneZa.FrmRentaMaquinaria)("FrmRentaMaquinaria"))
         Try
+            ' A reference longer than its column is not saved: no success is shown and the capture stays
+            Assert.Null(CapturaRenta(f, cliente, serie, concepto, "CONTRATO DE RENTA NUMERO 9"))
+            Assert.DoesNotContain(Mensajes, Function(m) m.Contains("Dado De Alta"))
+            Assert.Equal(concepto, EnPantalla(Function() f.TxtConcepto.Text))
+            EnPantalla(Sub() P(f, "CmdCancela").PerformClick())
             Dim mov = CapturaRenta(f, cliente, serie, concepto)
             Dim r = Consulta("Select * From RentaMaquinaria Where Movimiento = @p0", mov).Rows(0)
             Assert.Equal("CAPTURA", CStr(r("Estatus")).Trim)

@@ -99,6 +99,10 @@ Public Class OrdenServicioTests
                                Mensajes.Clear()
                                Dim frm = OrdenesDelServicio(CStr(datos(1)))
                                Dim o = NuevaOrden(frm, CInt(datos(0)), Mecanico())
+                               ' An end picked before the start is moved up to the start
+                               frm.dtpHrInicio.Value = Today.AddHours(9)
+                               frm.dtpHrFin.Value = Today.AddHours(8)
+                               Dim finMovido = frm.dtpHrFin.Value.TimeOfDay
                                AgregaManoDeObra(frm, "CAMBIO DE ACEITE Y FILTROS")
                                Dim renglones = frm.GridMO.Rows.Count
                                Llama(frm, "CmdCancela_Click")
@@ -113,9 +117,10 @@ Public Class OrdenServicioTests
                                Dim editable = Not frm.GridMO.Rows(0).Cells(col).ReadOnly
                                Llama(frm, "CmdCancela_Click")
                                frm.Dispose()
-                               Return New Object() {o, renglones, editable}
+                               Return New Object() {o, renglones, editable, finMovido}
                            End Function)
         Dim orden = CStr(r(0))
+        Assert.Equal(New TimeSpan(9, 0, 0), CType(r(3), TimeSpan))
         Assert.Equal(1, CInt(r(1)))
         Assert.True(CBool(r(2)))
         Assert.Equal("COMPROBACION", CStr(Valor("Select Estatus From OrdenesServicio Where Orden = @p0", orden)))

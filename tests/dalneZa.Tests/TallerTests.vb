@@ -267,7 +267,12 @@ Public Class TallerTests
                                Dim finMovido = frm.dtpHrFin.Value.TimeOfDay
                                frm.dtpHrInicio.Value = Date.Today.AddHours(12)
                                frm.dtpHrFin.Value = Date.Today.AddHours(14.5)
+                               ' a price or billable hours begun with the decimal point wait for their digits
+                               frm.txtPrecioVta.Text = "."
                                frm.txtPrecioVta.Text = "300"
+                               Dim horas = frm.txtHrsFacturables.Text
+                               frm.txtHrsFacturables.Text = "."
+                               frm.txtHrsFacturables.Text = horas
                                frm.TxtDescripcion.Text = "CAMBIO DE FILTROS"
                                Llama(frm, "BtnAgregarMO_Click")
                                Dim renglones = frm.GridMO.Rows.Count
