@@ -355,6 +355,7 @@ L0:
 
         Exit Function
 L0:
+        If reg1 IsNot Nothing Then reg1.Close()
         cmd1 = Nothing
         reg1 = Nothing
         TraerDatos = False
@@ -754,8 +755,8 @@ L0:
             TxtId_Empleado.Text = ""
             TxtNomEmpleado.Text = ""
         Else
-            ' The name is looked up only when empty, so typing a different ID keeps the previous
-            ' name.
+            ' The name is looked up only when empty; TxtId_Empleado_TextChanged clears it when the
+            ' ID changes.
             If Not Len(TxtNomEmpleado.Text.Trim) > 0 Then
                 TxtNomEmpleado.Text = Conexiones.TraeEmpleado(CInt(Trim(TxtId_Empleado.Text)))
             End If
@@ -786,7 +787,7 @@ L0:
     End Sub
 
     Private Sub TxtId_Empleado_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtId_Empleado.TextChanged
-
+        TxtNomEmpleado.Text = ""
     End Sub
 
     Private Sub BtnExportarAExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExportarAExcel.Click

@@ -473,6 +473,7 @@ Merr:
 
         Exit Sub
 Merr:
+        If Reg IsNot Nothing Then Reg.Close()
         Reg = Nothing
         Co = Nothing
         Me.Cursor = Cursors.Default

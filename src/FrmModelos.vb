@@ -472,10 +472,10 @@ MError:
     ''' only Estatus '1', so the model disappears from the grid.
     ''' </summary>
     Private Function EliminarModeloMaquinaria(ByVal Id As Integer) As Boolean
+        Dim ELiminar As SqlTransaction = Nothing
         Try
             Cursor = Cursors.Default
             Dim Sql As String
-            Dim ELiminar As SqlTransaction
             ELiminar = Glb_cnnServer.BeginTransaction()
             Sql = ""
             Sql = Sql & " Update ModeloMaquinaria   "
@@ -493,6 +493,8 @@ MError:
             EliminarModeloMaquinaria = False
             Call MsgBox(Err.Description, MsgBoxStyle.OkOnly,
                         "Error ( EliminarModeloMaquinaria )")
+            ' A transaction still open is rolled back, so the shared connection is free again.
+            If ELiminar IsNot Nothing AndAlso ELiminar.Connection IsNot Nothing Then ELiminar.Rollback()
         End Try
     End Function
 

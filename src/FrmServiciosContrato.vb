@@ -217,6 +217,7 @@ L0:
         Cmd = Nothing
         Exit Sub
 L0:
+        If DReg IsNot Nothing Then DReg.Close()
         DReg = Nothing
         Cmd = Nothing
         Me.Cursor = Cursors.Default
@@ -553,6 +554,7 @@ L0:
         Cmd = Nothing
         Exit Sub
 L3:
+        If DReg IsNot Nothing Then DReg.Close()
         DReg = Nothing
         Cmd = Nothing
         Me.Cursor = Cursors.Default
@@ -684,6 +686,7 @@ L3:
         End If
         Accion = 2
         sMovimiento = GridServicios.Rows(GridServicios.CurrentCell.RowIndex).Cells("ColMovimiento").Value
+        Id_Recepcion = sMovimiento
         frmSupervisor.txtPermisoAutorizacion.Text = "MODIFICAR_SERVICIOxCONTRATO"
         frmSupervisor.ShowDialog()
         ' frmSupervisor sets the global Supervisor to "SI" only when it grants the permission key
@@ -756,6 +759,7 @@ L3:
 
         Exit Function
 L0:
+        If DReg IsNot Nothing Then DReg.Close()
         Cmd = Nothing
         DReg = Nothing
 
@@ -792,6 +796,7 @@ L0:
         End If
         Accion = 4
         sMovimiento = GridServicios.Rows(GridServicios.CurrentCell.RowIndex).Cells("ColMovimiento").Value
+        Id_Recepcion = sMovimiento
 
         frmSupervisor.txtPermisoAutorizacion.Text = "ELIMINAR_SERVICIOxCONTRATO"
 

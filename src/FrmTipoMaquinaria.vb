@@ -291,6 +291,7 @@ L0:
         Exit Function
     End Function
     Private Function Modificar(ByVal Id As Integer) As Boolean
+        On Error GoTo L0
         Dim Sql As String = ""
         Sql = Sql & " Update TipoMaquinaria Set "
         Sql = Sql & " TipoMaquinaria = @TipoMaquinaria,"
@@ -307,6 +308,9 @@ L0:
         Comando.ExecuteNonQuery()
         Comando = Nothing
         Return True
+L0:
+        Modificar = False
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( Modificar )")
     End Function
     Private Function EliminarTipoMaquinaria(ByVal Id As String) As Boolean
         Dim Sql_Tr As SqlClient.SqlTransaction = Nothing

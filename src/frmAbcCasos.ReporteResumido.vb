@@ -125,9 +125,9 @@ Partial Public Class frmAbcCasos
             If CboFiltrar.Text.Trim.ToUpper = "CASO" Then
                 FiltroCasos = FiltroCasos & " And Casos.Caso = @Filtro"
             Else
-                ' The text is compared numerically with 0, so "0" or "00" gives an exact folio
-                ' match. Text that is not a number raises an exception before the query runs.
-                If TxtFiltro.Text = 0 Then
+                ' A numeric filter of 0 ("0" or "00") gives an exact folio match; any other text
+                ' matches as a suffix.
+                If IsNumeric(TxtFiltro.Text) AndAlso TxtFiltro.Text = 0 Then
                     Consulta = Consulta & " And Casos.id_FolioServicio = @Filtro"
                 Else
                     ' This is a suffix match: "45" matches every folio ending in 45.

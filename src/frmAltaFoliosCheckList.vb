@@ -247,8 +247,8 @@ L0:
         Me.Close()
     End Sub
     Private Sub cmdAgregar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAgregar.Click
-        ' Both range boxes must be filled while the range group is visible.
-        If (Trim(TxtRangoFolio1.Text) = "" Or Trim(TxtRangoFolio2.Text) = "") And GbRangoFolios.Visible = True Then
+        ' Both range boxes must hold whole numbers while the range group is visible.
+        If (Not Integer.TryParse(TxtRangoFolio1.Text, Nothing) Or Not Integer.TryParse(TxtRangoFolio2.Text, Nothing)) And GbRangoFolios.Visible = True Then
             MsgBox("Por favor agrege el rango de folios.", MsgBoxStyle.Critical, "Falta rango de folios")
             TxtRangoFolio1.Focus()
             Exit Sub

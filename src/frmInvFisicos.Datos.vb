@@ -558,7 +558,7 @@ errores:
                 [ParamArray](0) = Movimiento.Trim
                 [ParamArray](1) = Articulo.Trim
                 [ParamArray](2) = 0
-                [ParamArray](3) = Me.GridArti.Rows(e.RowIndex).Cells("ARANCEL").Value.trim()
+                [ParamArray](3) = Me.GridArti.Rows(e.RowIndex).Cells("ARANCEL").Value.ToString.Trim()
                 [ParamArray](4) = 2
 
                 ResultadoSp = SP_UpdateInventFisicosDetXArticulo([ParamArray])

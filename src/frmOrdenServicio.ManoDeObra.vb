@@ -455,6 +455,13 @@ MyError:
     ''' green; in any other status they stay read-only and yellow.
     ''' </summary>
     Private Sub GridMO_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles GridMO.RowsAdded
+        ' Binding can add several rows in one event; each of them is set up as a single row.
+        If e.RowCount > 1 Then
+            For iRow As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
+                GridMO_RowsAdded(sender, New DataGridViewRowsAddedEventArgs(iRow, 1))
+            Next
+            Exit Sub
+        End If
         If UCase(Trim(sEstatusOSTaller)) = "COMPROBACION" Then
             ' Each cell is made current before it is unlocked, so after this handler the selection
             ' rests on COLPRECIO of the added row.

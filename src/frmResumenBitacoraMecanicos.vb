@@ -22,9 +22,8 @@ Public Class frmResumenBitacoraMecanicos
     Private Function EstableceSql() As String
         Dim Sql As String = ""
         Sql = Sql & " SELECT  P.Puesto , E.NOMBRE  as  Empleado ,"
-        ' DATEDIFF(HH) counts hour boundaries crossed, not elapsed time: 08:50 to 09:10 gives 1
-        ' and 08:10 to 08:50 gives 0.
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        ' Hours are the elapsed minutes over 60, to two decimals: 08:10 to 08:50 gives 0.67.
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         ' Week of month is the week number of the date minus the week number of the 1st of that
         ' month, plus 1. If the 1st falls in week 35 and the date in week 37, the date is in week
         ' 3.
@@ -36,42 +35,42 @@ Public Class frmResumenBitacoraMecanicos
 
         ' Each weekday is matched by its Spanish or English name, so the day columns fill under
         ' either server language.
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         Sql = Sql _
         & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
         & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
         & "( DATENAME(WEEKDAY ,B.Fecha )='MARTES' OR DATENAME(WEEKDAY ,B.Fecha )='TUESDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
         & " GROUP BY B.FECHA) AS MARTES,"
 
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         Sql = Sql _
         & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
         & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
         & "( DATENAME(WEEKDAY ,B.Fecha )='MIERCOLES' OR DATENAME(WEEKDAY ,B.Fecha )='WEDNESDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
         & " GROUP BY B.FECHA) AS MIERCOLES,"
 
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         Sql = Sql _
         & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
         & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
         & "( DATENAME(WEEKDAY ,B.Fecha )='JUEVES' OR DATENAME(WEEKDAY ,B.Fecha )='THURSDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
         & " GROUP BY B.FECHA) AS JUEVES,"
 
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         Sql = Sql _
         & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
         & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
         & "( DATENAME(WEEKDAY ,B.Fecha )='VIERNES' OR DATENAME(WEEKDAY ,B.Fecha )='FRIDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
         & " GROUP BY B.FECHA) AS VIERNES,"
 
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         Sql = Sql _
         & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
         & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
         & "( DATENAME(WEEKDAY ,B.Fecha )='SABADO' OR DATENAME(WEEKDAY ,B.Fecha )='SATURDAY') and year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
         & " GROUP BY B.FECHA) AS SABADO,"
 
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         Sql = Sql _
         & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
         & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
@@ -79,14 +78,14 @@ Public Class frmResumenBitacoraMecanicos
         & " GROUP BY B.FECHA) AS DOMINGO,"
 
 
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         Sql = Sql _
         & " WHERE B.Id_Empleado=E.ID_EMPLEADO AND " _
         & "(datepart(week,b.Fecha)- datepart(week, dateadd(dd,-day(b.Fecha)+1,b.Fecha))+1 = " & Val(CboSemana.Text) & ")  AND " _
         & " year(b.fecha)=" & Val(CboEjercicio.Text) & " and month(b.Fecha) =" & Val(CboMes.SelectedValue) & "" _
         & " ) AS HORASLABORADAS,"
 
-        Sql = Sql & " (SELECT   sum(DATEDIFF(HH,B.HrInicio,B.hrfin))  as hrs FROM Bitacora B "
+        Sql = Sql & " (SELECT   cast(sum(DATEDIFF(MI,B.HrInicio,B.hrfin))/60.0 as decimal(10,2))  as hrs FROM Bitacora B "
         Sql = Sql & " WHERE EXISTS (SELECT R.Movimiento FROM RecepcionMaquinaria R "
         Sql = Sql & " INNER JOIN facturas F ON F.MovimientoTaller=R.MOVIMIENTO"
         ' Billed hours count the logged hours of services with MO or MOP lines commissioned to the
@@ -125,8 +124,8 @@ Public Class frmResumenBitacoraMecanicos
         ' handler and leaves the previous rows on screen.
         Grid.Rows.Clear()
         Cursor = Cursors.WaitCursor
-        Dim tmpKm As Integer = 0
-        Dim tmpHoras As Integer = 0
+        Dim tmpKm As Double = 0
+        Dim tmpHoras As Double = 0
         Dim tmpEfiencia As Integer = 0
         If Data.HasRows = True Then
             Do While Data.Read

@@ -322,11 +322,18 @@ Public Class CasosTests
                                     Dim frm = ListaDelCliente("", caso)
                                     Llama(frm, "CmdResumidoServicio_Click")
                                     Application.DoEvents()
-                                    Dim resumido = CType(Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last.Visor.Grid.DataSource, DataTable)
+                                    Dim resumido = CType(Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last.Visor.Grid.DataSource, DataTable).Copy
                                     frm.VerDetalle()
                                     Llama(frm, "btnRptServicio_Click")
                                     Application.DoEvents()
                                     Dim movimientos = CType(Application.OpenForms.OfType(Of dalneZa.FrmReporte).Last.Visor.Grid.DataSource, DataTable)
+                                    ' A service folio that is not a number matches no case: no report opens
+                                    Dim visores = Application.OpenForms.OfType(Of dalneZa.FrmReporte).Count
+                                    frm.CboFiltrar.SelectedIndex = 1
+                                    frm.TxtFiltro.Text = "AB"
+                                    Llama(frm, "CmdResumidoServicio_Click")
+                                    Application.DoEvents()
+                                    Assert.Equal(visores, Application.OpenForms.OfType(Of dalneZa.FrmReporte).Count)
                                     For Each v In Application.OpenForms.OfType(Of dalneZa.FrmReporte).ToList
                                         v.Close()
                                     Next

@@ -134,10 +134,20 @@ Public Class ContratosTests
                                               MaquinariaTests.Dispara(frm.GridServicios, metodo, clic)
                                           Next
                                       Next
+                                      Dim elegido = GetType(dalneZa.FrmServiciosContrato).GetField("sMovimiento", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+                                      ' Modificar asks for the contract chosen, not for the one viewed before.
+                                      Clic(frm, "CmdConsultar")
+                                      Clic(frm, "CmdCancela")
+                                      Busca(frm, segundo)
+                                      AutorizaSupervisor()
+                                      Respuestas.Enqueue(DialogResult.No)
+                                      Mensajes.Clear()
+                                      Clic(frm, "CmdModificar")
                                       frm.Close()
-                                      Return GetType(dalneZa.FrmServiciosContrato).GetField("sMovimiento", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+                                      Return elegido
                                   End Function)
         Assert.Equal(CStr(InspeccionesTests.Ejecuta("Select Movimiento From ServiciosContrato Where Contrato = @p0", primero)), CStr(escogido))
+        Assert.Contains("Folio: " & CInt(InspeccionesTests.Ejecuta("Select Movimiento From ServiciosContrato Where Contrato = @p0", segundo)) & "?", Mensajes.Last)
     End Sub
 
     <Fact>

@@ -54,12 +54,16 @@ Public Class HerramientasTests
     <Fact>
     Public Sub AsignarHerramientaRespetaLaExistenciaDisponible()
         Dim mecanico = CreaMecanico()
+        Dim otro = CreaMecanico()
         Dim articulo = HerramientaConExistencia(3)
         EnPantalla(Sub()
                        Dim f = Abrir(Of dalneZa.FrmAsigHerramienta)("FrmAsigHerramienta")
                        Ctl(Of Button)(f, "CmdNuevo").PerformClick()
-                       EligeEmpleado(mecanico.Item2)
+                       ' Another mechanic is picked first, then the mechanic's own number is typed over his.
+                       EligeEmpleado(otro.Item2)
                        Ctl(Of Button)(f, "BtnBuscaEmpleado").PerformClick()
+                       Ctl(Of TextBox)(f, "TxtId_Empleado").Text = CStr(mecanico.Item1)
+                       CasosTests.Llama(f, "TxtId_Empleado_LostFocus")
                        EligeArticulo(articulo)
                        Ctl(Of Button)(f, "BtnBuscaServicioTaller").PerformClick()
                        Assert.Equal(articulo & " - HERRAMIENTA " & articulo, Ctl(Of TextBox)(f, "txtNomArticulo").Text)
@@ -80,10 +84,11 @@ Public Class HerramientasTests
                        Assert.Contains("excede", Mensajes.Last)
                        Ctl(Of Button)(f, "CmdAceptar").PerformClick()
                    End Sub)
-        Dim filas = Consulta("Select cantidad, estatus From AsigHerramienta Where id_empleado = @p0", mecanico.Item1)
+        Dim filas = Consulta("Select cantidad, estatus, nom_empleado From AsigHerramienta Where id_empleado = @p0", mecanico.Item1)
         Assert.Equal(1, filas.Rows.Count)
         Assert.Equal(2, CInt(filas.Rows(0)("cantidad")))
         Assert.Equal(1, CInt(filas.Rows(0)("estatus")))
+        Assert.Equal("MECANICO " & mecanico.Item2, CStr(filas.Rows(0)("nom_empleado")))
     End Sub
 
     <Fact>
@@ -316,7 +321,7 @@ Public Class HerramientasTests
                    End Sub)
         Assert.Equal(servicio, CStr(Valor("Select Servicio From Bitacora Where Id_Empleado = (Select Id_Empleado From Nom_Empleados Where Cve_Empleado = 'T001') And Fecha = @p0", semana.Item1)))
         Dim fila = ResumenDeLaSemana(semana).Rows.Cast(Of DataRow).Single(Function(r) r("Nombre").ToString = "ROBERTO SANCHEZ RUIZ")
-        Assert.Equal("2", fila("Lunes").ToString)
+        Assert.Equal("2.00", fila("Lunes").ToString)
     End Sub
 
     <Fact>
@@ -324,18 +329,19 @@ Public Class HerramientasTests
         Dim mecanico = CreaMecanico()
         Dim semana = LunesDePrueba()
         Dim lunes = semana.Item1
-        For Each registro In {Tuple.Create(lunes, "08:00", "10:00"), Tuple.Create(lunes.AddDays(6), "09:00", "12:00"),
+        For Each registro In {Tuple.Create(lunes, "08:00", "10:00"), Tuple.Create(lunes.AddDays(6), "09:00", "11:40"),
                               Tuple.Create(lunes.AddDays(-1), "08:00", "09:00"), Tuple.Create(lunes.AddDays(7), "08:00", "09:00")}
             Ejecuta("Insert Into Bitacora (Id_Empleado, Id_Clasificacion, Fecha, HrInicio, HrFin, Descripcion, Clasificacion, Id_Usuario, Fum) Values (@p0, 3, @p1, @p2, @p3, 'X', 'LIMPIEZA DE TALLER', 1, getdate())",
                     mecanico.Item1, registro.Item1, registro.Item2, registro.Item3)
         Next
         ' The Sunday before and the Monday after belong to other weeks.
         Dim fila = ResumenDeLaSemana(semana).Rows.Cast(Of DataRow).Single(Function(r) r("Nombre").ToString = "MECANICO " & mecanico.Item2)
-        Assert.Equal("2", fila("Lunes").ToString)
-        Assert.Equal("3", fila("Domingo").ToString)
+        ' Hours are elapsed time: 09:00 to 11:40 is 2.67 hours.
+        Assert.Equal("2.00", fila("Lunes").ToString)
+        Assert.Equal("2.67", fila("Domingo").ToString)
         Assert.Equal("0", fila("Martes").ToString)
-        Assert.Equal("5", fila("Horas Laboradas").ToString)
+        Assert.Equal("4.67", fila("Horas Laboradas").ToString)
         Assert.Equal("0", fila("Horas Facturadas").ToString)
-        Assert.Equal("5", fila("Horas NO Facturadas").ToString)
+        Assert.Equal("4.67", fila("Horas NO Facturadas").ToString)
     End Sub
 End Class

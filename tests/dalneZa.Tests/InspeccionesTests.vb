@@ -125,9 +125,13 @@ Public Class InspeccionesTests
                        EmiteFolios(frm, idEmpleado, serie, 2, 3)
                        ' folio 1 is free, 2 is taken: nothing of the range 1 to 4 is issued
                        EmiteFolios(frm, idEmpleado, serie, 1, 4)
+                       ' a range that is not a number is asked for again
+                       frm.TxtRangoFolio1.Text = "A1"
+                       Clic(frm, "cmdAgregar")
                        frm.Close()
                    End Sub)
         Assert.Contains(Mensajes, Function(m) m.Contains("ya se encuentran usados"))
+        Assert.Contains("agrege el rango de folios", Mensajes.Last)
         Assert.Equal(2, FoliosEmitidos(serie))
     End Sub
 

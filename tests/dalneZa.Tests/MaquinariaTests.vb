@@ -150,11 +150,16 @@ Public Class MaquinariaTests
             Assert.Equal("TPR", EnPantalla(Function() f.txtPrefijo.Text))
             EnPantalla(Sub() P(f, "CmdCancela").PerformClick())
 
-            ' modify
+            ' modify: a rate the database refuses gives its error, then a whole rate is saved
             EnPantalla(Sub()
                            Selecciona(f.Grid, f.Grid.Columns(0).Name, CStr(id))
                            P(f, "CmdModificar").PerformClick()
                            f.TxtTipoMaquinaria.Text = nombre & "X"
+                           f.txtIVA.Text = "99999999999"
+                           Mensajes.Clear()
+                           P(f, "CmdAceptar").PerformClick()
+                           Assert.DoesNotContain(Mensajes, Function(m) m.Contains("Se Modifico Correctamente"))
+                           f.txtIVA.Text = "8"
                            P(f, "CmdAceptar").PerformClick()
                        End Sub)
             Assert.Equal(nombre & "X", CStr(Valor("Select TipoMaquinaria From TipoMaquinaria Where Id_TipoMaquinaria = @p0", id)))

@@ -67,9 +67,10 @@ Public Class TallerTests
 
     ''' <summary>
     ''' Answers the line dialog: picks the article through its search (FrmSelArtTaldedex), adds it
-    ''' with the quantity and leaves with the dialog's Salir.
+    ''' with the quantity and leaves with the dialog's Salir. Antes, when given, runs on the dialog
+    ''' once the article is picked.
     ''' </summary>
-    Private Shared Sub AgregaRenglon(ByVal articulo As String, ByVal cantidad As Decimal)
+    Private Shared Sub AgregaRenglon(ByVal articulo As String, ByVal cantidad As Decimal, Optional ByVal antes As Action(Of dalneZa.FrmPedidoArticulosTaller) = Nothing)
         Dialogos.Enqueue(Sub(f)
                              Dim d = CType(f, dalneZa.FrmPedidoArticulosTaller)
                              Dialogos.Enqueue(Sub(b)
@@ -81,6 +82,7 @@ Public Class TallerTests
                                               End Sub)
                              Llama(d, "cmdBuscaArtiConsulta_Click")
                              Llama(d, "TxtArticulo_LostFocus")
+                             If antes IsNot Nothing Then antes(d)
                              d.TxtCantidad.Text = CStr(cantidad)
                              Llama(d, "TxtCantidad_LostFocus")
                              Llama(d, "CmdAceptar_Click")
@@ -418,8 +420,21 @@ Public Class TallerTests
                                     Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
                                     AbreServicio(frm, RecibeMaquina(frm, datos))
                                     Dim p = NuevoPedido(frm, "REF-FILTRO-01", 2)
-                                    AgregaRenglon("REF-BANDA-02", 1)
+                                    ' A quantity that is not a number, then an empty price, are refused by Aceptar.
+                                    Dim precioVacio As String = Nothing
+                                    AgregaRenglon("REF-BANDA-02", 1, Sub(d)
+                                                                         d.TxtCantidad.Text = "UNO"
+                                                                         Llama(d, "TxtCantidad_LostFocus")
+                                                                         Dim precio = d.txtPrecioVta.Text
+                                                                         d.txtPrecioVta.Text = ""
+                                                                         Llama(d, "txtPrecioVta_LostFocus")
+                                                                         Mensajes.Clear()
+                                                                         Llama(d, "CmdAceptar_Click")
+                                                                         precioVacio = Mensajes.LastOrDefault
+                                                                         d.txtPrecioVta.Text = precio
+                                                                     End Sub)
                                     Llama(frm, "CmdAgregaArticulos_Click")
+                                    Assert.Contains("No tiene Precio de Venta", precioVacio)
                                     ' The dialog closed by its own Salir leaves the main window usable.
                                     Assert.True(Principal().Enabled)
                                     frm.Dispose()
