@@ -802,8 +802,9 @@ L0:
     ''' Recalculates both the cost and sale sides from the current quantity, cost, price and IVA.
     ''' </summary>
     Private Sub TxtCantidad_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCantidad.LostFocus
-        ' A quantity that is not a number is left for Aceptar to refuse with its message.
-        If IsNumeric(TxtCantidad.Text) = False Then Exit Sub
+        ' A quantity that is not a number, or an empty price, is left for Aceptar to refuse with its
+        ' message.
+        If IsNumeric(TxtCantidad.Text) = False Or (txtPrecioVta.Text.Trim.Length > 0) = False Then Exit Sub
         txtImporteC.Text = TxtCantidad.Text * CDec(TxtCosto.Text)
         txtImporteP.Text = TxtCantidad.Text * CDec(txtPrecioVta.Text)
 
@@ -822,6 +823,7 @@ L0:
                 txtPrecioVta.Text = 0
                 CmdAceptar.Enabled = True
             End If
+            If IsNumeric(TxtCantidad.Text) = False Then Exit Sub
 
             txtImporteC.Text = TxtCantidad.Text * CDec(TxtCosto.Text)
             txtImporteP.Text = TxtCantidad.Text * CDec(txtPrecioVta.Text)
@@ -832,8 +834,9 @@ L0:
             txtTotalC.Text = CDec(TxtImpuestosC.Text) + CDec(txtImporteC.Text)
             txtTotalP.Text = CDec(txtImpuestoP.Text) + CDec(txtImporteP.Text)
         Else
-            ' An empty price is left for Aceptar to refuse with its message.
-            If (txtPrecioVta.Text.Trim.Length > 0) = False Then Exit Sub
+            ' An empty price, or a quantity that is not a number, is left for Aceptar to refuse with
+            ' its message.
+            If (txtPrecioVta.Text.Trim.Length > 0) = False Or IsNumeric(TxtCantidad.Text) = False Then Exit Sub
             ' Example: with a list price of 500, entering 450 asks for authorization. Answering
             ' Yes leaves the totals at the previous price.
             If CDbl(txtPrecioVta.Text) < CDbl(TxtPrecioLista.Text) Then

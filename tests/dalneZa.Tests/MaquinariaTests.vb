@@ -155,7 +155,7 @@ Public Class MaquinariaTests
                            Selecciona(f.Grid, f.Grid.Columns(0).Name, CStr(id))
                            P(f, "CmdModificar").PerformClick()
                            f.TxtTipoMaquinaria.Text = nombre & "X"
-                           f.txtIVA.Text = "99999999999"
+                           f.txtIVA.Text = "9,"
                            Mensajes.Clear()
                            P(f, "CmdAceptar").PerformClick()
                            Assert.DoesNotContain(Mensajes, Function(m) m.Contains("Se Modifico Correctamente"))

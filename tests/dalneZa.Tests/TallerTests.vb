@@ -420,14 +420,17 @@ Public Class TallerTests
                                     Dim frm = Abrir(Of dalneZa.FrmServicioTaller)("FrmServicioTaller")
                                     AbreServicio(frm, RecibeMaquina(frm, datos))
                                     Dim p = NuevoPedido(frm, "REF-FILTRO-01", 2)
-                                    ' A quantity that is not a number, then an empty price, are refused by Aceptar.
+                                    ' A quantity that is not a number, then an empty price, wait for Aceptar to refuse them.
                                     Dim precioVacio As String = Nothing
                                     AgregaRenglon("REF-BANDA-02", 1, Sub(d)
                                                                          d.TxtCantidad.Text = "UNO"
                                                                          Llama(d, "TxtCantidad_LostFocus")
+                                                                         Llama(d, "txtPrecioVta_LostFocus")
                                                                          Dim precio = d.txtPrecioVta.Text
+                                                                         d.TxtCantidad.Text = "1"
                                                                          d.txtPrecioVta.Text = ""
                                                                          Llama(d, "txtPrecioVta_LostFocus")
+                                                                         Llama(d, "TxtCantidad_LostFocus")
                                                                          Mensajes.Clear()
                                                                          Llama(d, "CmdAceptar_Click")
                                                                          precioVacio = Mensajes.LastOrDefault
